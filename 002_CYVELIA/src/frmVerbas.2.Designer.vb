@@ -1,0 +1,55 @@
+Partial Class frmVerbas
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtCodCliente As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtCNPJ As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtRazaoSocial As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtConta As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtAgencia As C1.Win.C1Input.C1TextBox
+    Friend WithEvents txtPorcentagem As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtValorVerba As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents txtValorVenda As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtPedidos As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtProdutos As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtNegociacao As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents btnLimpar As C1.Win.C1Input.C1Button
+    Friend WithEvents btnSair As C1.Win.C1Input.C1Button
+    Friend WithEvents btnGravar As C1.Win.C1Input.C1Button
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents cmbBanco As C1.Win.C1List.C1Combo
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtPeriodoFim As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents txtPeriodoIni As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtNomeRep As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents txtIE As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents txtCPF As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents txtRG As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents cmbIndustrias As C1.Win.C1List.C1Combo
+    Friend WithEvents txtNomeSV As C1.Win.C1Input.C1TextBox
+End Class
