@@ -136,7 +136,7 @@ Public Class CfgGrid
 
             For intCont As Integer = 0 To QtdColunas - 1
                 .Columns(intCont).HeaderText = ColNome(intCont)
-                .Columns(intCont).Width = ColTamanho(intCont)
+                .Columns(intCont).Width = Math.Max(ColTamanho(intCont), .Columns(intCont).MinimumWidth)
                 .Columns(intCont).Visible = ColVisivel(intCont)
                 .Columns(intCont).DefaultCellStyle.Format = RetornaFormato(ColFormato(intCont))
                 .Columns(intCont).DefaultCellStyle.Alignment = RetornaAlinhamento(ColAlinhamento(intCont))
@@ -208,7 +208,7 @@ Public Class CfgGrid
 
             For intCont As Integer = 1 To QtdColunas - 1
                 .Columns(intCont).HeaderText = ColNome(intCont)
-                .Columns(intCont).Width = ColTamanho(intCont)
+                .Columns(intCont).Width = Math.Max(ColTamanho(intCont), .Columns(intCont).MinimumWidth)
                 .Columns(intCont).Visible = ColVisivel(intCont)
                 .Columns(intCont).DefaultCellStyle.Format = RetornaFormato(ColFormato(intCont))
                 .Columns(intCont).DefaultCellStyle.Alignment = RetornaAlinhamento(ColAlinhamento(intCont))

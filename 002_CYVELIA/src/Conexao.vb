@@ -25,7 +25,7 @@ Public Class Conexao
 
             End If
 
-5:          Return "server=203.0.113.10;user id=USUARIO_BD;password=SENHA_BD;database=BANCO_BD;convert zero datetime=True"
+5:          Return "server=" & My.Settings.ServidorBD & ";user id=USUARIO_BD;password=SENHA_BD;database=BANCO_BD;convert zero datetime=True"
 
         Catch Ex As Exception
 8:          Return ""

@@ -12,7 +12,7 @@ Public Class ConexaoOracle
                 int_Ln = 2
                 StringConexao = "Data Source=(DESCRIPTION=(ADDRESS=(PROTOCOL=TCP)(HOST=192.168.1.120)(PORT=1521))(LOAD_BALANCE=YES)(CONNECT_DATA=(SERVER=DEDICATED)(SERVICE_NAME=REAL)));User Id=verbas;Password=<senha>;"
             Else
-                StringConexao = "Data Source=(DESCRIPTION=(ADDRESS=(PROTOCOL=TCP)(HOST=192.168.2.164)(PORT=1521))(LOAD_BALANCE=YES)(CONNECT_DATA=(SERVER=DEDICATED)(SERVICE_NAME=PROD)));User Id=WIN_VERBA;Password=<senha>;"
+                StringConexao = "Data Source=(DESCRIPTION=(ADDRESS=(PROTOCOL=TCP)(HOST=" & My.Settings.ServidorERP & ")(PORT=1521))(LOAD_BALANCE=YES)(CONNECT_DATA=(SERVER=DEDICATED)(SERVICE_NAME=PROD)));User Id=WIN_VERBA;Password=<senha>;"
             End If
             
 

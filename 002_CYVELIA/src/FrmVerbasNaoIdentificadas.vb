@@ -43,7 +43,7 @@ Public Class FrmVerbasNaoIdentificadas
                                 " where  t.data between  NOW() + interval - 180 day and  NOW() and t.supervisor = " & Conexao.CodSupervisor
             Dim DT As DataTable = Conexao.RetornaDT(SQL)
             For Each DR In DT.Rows
-                strClientes = DR("Clientes")
+                strClientes = DR("Clientes") & ""
             Next
             DT.Dispose()
 
@@ -259,7 +259,7 @@ Public Class FrmVerbasNaoIdentificadas
         ' With no receipt selected, SelectedRows(0) throws and only the message is shown.
         Try
 3:          url = "http://verbas.empresa.example/comprovantes/" & lstNaoIdentificados.SelectedRows(0).Cells(3).Value
-4:          Process.Start(If(TryCast(url, String), ""))
+4:          Process.Start("xdg-open", "'" & url.Replace("'", "'\''") & "'")
 5:
         Catch ex As Exception
 6:          xError.Show(Reflection.Assembly.GetExecutingAssembly.GetName.Name, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, ex.Message.ToString, Erl.ToString, True)

@@ -306,7 +306,7 @@ Public Class RelCreditoLista
                         Etapa = 72
                         ' The page break writes only the footer and returns with HasMorePages
                         ' still True. The frame lines are only drawn on the last page.
-                        If CFGRelatorios.intPosicaoLinha >= 195 Then
+                        If intLin >= 195 Then
                             Etapa = 73
                             intLin += 1
 

@@ -236,7 +236,7 @@ Public Class frmAlteraEquipe
 
             If xMsgBox.Show("Você confirma a alteração do representante: " & vbNewLine &
                             " " & lstSupAtual.Columns(0).Text & " - " & lstSupAtual.Columns(1).Text & " " & vbNewLine &
-                            "do supervidor: " & cmbSupAtual.Columns(0).Text & " para o supervisor " & cmbSupAlteracao.Columns(0).Text & " ?", xMsgBox.Contexto.YesNo, "A T E N Ç Ã O !", xMsgBox.Foco.Botao1, "", "", "", "", xMsgBox.Formato.Erro) = xMsgBox.Retorno Then
+                            "do supervidor: " & cmbSupAtual.Columns(0).Text & " para o supervisor " & cmbSupAlteracao.Columns(0).Text & " ?", xMsgBox.Contexto.YesNo, "A T E N Ç Ã O !", xMsgBox.Foco.Botao1, "", "", "", "", xMsgBox.Formato.Erro) = xMsgBox.enRetorno.Botao1 Then
 
                 iNovaEquipe = cmbSupAlteracao.Columns(0).Value
 

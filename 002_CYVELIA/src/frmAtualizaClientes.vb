@@ -108,7 +108,7 @@ Public Class frmAtualizaClientes
 
     End Sub
 
-    Function VerificaEmail(ByVal emailAddress As String) As Boolean
+    Public Shared Function VerificaEmail(ByVal emailAddress As String) As Boolean
 
         Dim pattern As String = "^[a-zA-Z][\w\.-]*[a-zA-Z0-9]@[a-zA-Z0-9][\w\.-]*[a-zA-Z0-9]\.[a-zA-Z][a-zA-Z\.]*[a-zA-Z]$"
         Dim emailAddressMatch As Match = Regex.Match(emailAddress, pattern)
@@ -144,9 +144,6 @@ Public Class frmAtualizaClientes
             erro = 10 : Dim mailAddressFrom As New MailAddress("verbas@comercial.example", "Exemplo Comercial")
             erro = 11 : Dim smtp As New SmtpClient()
             erro = 12 : smtp.Host = "smtp.comercial.example"
-            erro = 13 : smtp.UseDefaultCredentials = True
-            ' This must come after UseDefaultCredentials = True. Setting that property replaces
-            ' Credentials with the default ones, so reversing the order would drop this login.
             erro = 14 : smtp.Credentials = New NetworkCredential("verbas@comercial.example", "<SMTP_PASSWORD>")
             erro = 15 : smtp.Port = 587
             erro = 16 : smtp.TargetName = "Sistema de Verbas"

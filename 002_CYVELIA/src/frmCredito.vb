@@ -186,7 +186,7 @@ Public Class frmCredito
 
                         Dim Solicitacao As String = leitor("TipoSolicitacao")
 
-                        If InStr(Solicitacao, ",") > 0 Then
+                        If InStr(Solicitacao, ";") > 0 Then
                             If InStr(Solicitacao, "DESBLOQUEIO") > 0 Then
                                 chkDesbloqueio.Checked = True
                             End If

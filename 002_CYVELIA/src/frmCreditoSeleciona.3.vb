@@ -17,7 +17,7 @@ Partial Public Class frmCreditoSeleciona
         ' address is used.
         If Len(link) Then Mid(link, 1, 1) = "?"
         link = "mailto:" & Address & link
-        Process.Start(link)
+        Process.Start("xdg-open", "'" & link.Replace("'", "'\''") & "'")
     End Sub
     ''' <summary>
     ''' Turns a comma-separated list of codes into a normalised numeric list for an SQL IN clause.
@@ -67,11 +67,8 @@ Partial Public Class frmCreditoSeleciona
 
             objEMailPar = New MailAddress("notificacoes@empresa.example")
 
-            ' Order matters here. Credentials is assigned after UseDefaultCredentials, so the
-            ' explicit account replaces the default one.
             Dim smtp As New SmtpClient With {
              .Host = "smtp.gmail.com",
-             .UseDefaultCredentials = True,
              .Credentials = New System.Net.NetworkCredential("notificacoes@empresa.example", "<SMTP_PASSWORD>"),
              .Port = 587,
              .TargetName = "Contrato",
@@ -136,7 +133,7 @@ Partial Public Class frmCreditoSeleciona
                 If cmbSupervisor.Text = "TODOS" Or cmbSupervisor.Text = "" Then
                     sqlCodSupervisor = ""
                 Else
-                    sqlCodSupervisor = " and t.supervisor in(" & ListaCodigos(cmbSupervisor.Text) & ")"
+                    sqlCodSupervisor = " and c.supervisor in(" & ListaCodigos(cmbSupervisor.SelectedValue) & ")"
                 End If
                 If rbTodos.Checked = True Then
                     sqlNivel = ""

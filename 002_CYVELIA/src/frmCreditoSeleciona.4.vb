@@ -132,7 +132,7 @@ Partial Public Class frmCreditoSeleciona
 
     Public Sub ConfiguraComboSupervisor()
         Try
-            Dim strSQL As String = " select  0 as supervisor, 'TODOS' as nome union  select " & vbTab & "t.id as supervisor, t.nome  from   " & vbTab & "tbl_usuarios t  where  " & vbTab & "t.status = 1 and t.nivel = 3  order by 1 "
+            Dim strSQL As String = " select  0 as supervisor, 'TODOS' as nome union  select " & vbTab & "t.supervisor as supervisor, t.nome  from   " & vbTab & "tbl_usuarios t  where  " & vbTab & "t.status = 1 and t.nivel = 3  order by 1 "
             cmbSupervisor.DisplayMember = "nome"
             cmbSupervisor.ValueMember = "supervisor"
             cmbSupervisor.DataSource = Conexao.RetornaDT(strSQL)

@@ -315,7 +315,7 @@ Partial Public Class frmCreditoSeleciona
 
         Try
 3:              strFile = "https://docs.example/anexos/" & lstSolicitacaoCredito.SelectedRows(0).Cells("anexo1").Value
-4:              Process.Start(strFile)
+4:              Process.Start("xdg-open", "'" & strFile.Replace("'", "'\''") & "'")
 5:
         Catch ex As Exception
 6:              xError.Show(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, Me.Name, System.Reflection.MethodBase.GetCurrentMethod().Name, ex.Message.ToString, Erl().ToString, True)
@@ -328,7 +328,7 @@ Partial Public Class frmCreditoSeleciona
 
         Try
 3:              strFile = "https://docs.example/anexos/" & lstSolicitacaoCredito.SelectedRows(0).Cells("anexo2").Value
-4:              Process.Start(strFile)
+4:              Process.Start("xdg-open", "'" & strFile.Replace("'", "'\''") & "'")
 5:
         Catch ex As Exception
 6:              xError.Show(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, Me.Name, System.Reflection.MethodBase.GetCurrentMethod().Name, ex.Message.ToString, Erl().ToString, True)
@@ -341,7 +341,7 @@ Partial Public Class frmCreditoSeleciona
 
         Try
 3:              strFile = "https://docs.example/anexos/" & lstSolicitacaoCredito.SelectedRows(0).Cells("anexo3").Value
-4:              Process.Start(strFile)
+4:              Process.Start("xdg-open", "'" & strFile.Replace("'", "'\''") & "'")
 5:
         Catch ex As Exception
 6:              xError.Show(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, Me.Name, System.Reflection.MethodBase.GetCurrentMethod().Name, ex.Message.ToString, Erl().ToString, True)

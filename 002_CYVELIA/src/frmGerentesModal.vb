@@ -7,6 +7,12 @@ Public Class frmGerentesModal
     Private Conexao As New Conexao
     Private Geral As clsGeral
 
+    ''' <summary>Set by frmSelVerbasPendentes before ShowDialog: Inclui only shows the verba, Altera opens it ready to edit.</summary>
+    Public Enum enumTipoForm
+        Inclui
+        Altera
+    End Enum
+    Public Property TipoForm As enumTipoForm
 
     ''' <summary>
     ''' Fills in either the funding value or the percentage from the other one and the sale value.
@@ -83,7 +89,7 @@ Public Class frmGerentesModal
     End Sub
 
     ''' <summary>
-    ''' Every field is read from the current row of frmGerentesVerbas.lstPendentes by column index,
+    ''' Every field is read from the current row of frmSelVerbasPendentes.lstVerbas by column index,
     ''' so that grid must have a row selected before this form opens. Column 19 holds the status
     ''' code.
     ''' </summary>
@@ -100,7 +106,7 @@ Public Class frmGerentesModal
         cmbTipoVerba.AddItem("GGV")
 
 
-        dSituacao = frmGerentesVerbas.lstPendentes.Columns(19).Text
+        dSituacao = frmSelVerbasPendentes.lstVerbas.Columns(19).Text
         ' Only status 0 leaves Editar enabled. A code outside 0 to 4 leaves the status empty and
         ' the form still editable.
         If dSituacao = "0" Then
@@ -125,29 +131,29 @@ Public Class frmGerentesModal
         End If
 
         ' An empty reason is mapped to "0", and "0" keeps the reason label and box hidden.
-        Dim vl_motivo As String = IIf(frmGerentesVerbas.lstPendentes.Columns(20).Text = "", "0", frmGerentesVerbas.lstPendentes.Columns(20).Text)
+        Dim vl_motivo As String = IIf(frmSelVerbasPendentes.lstVerbas.Columns(20).Text = "", "0", frmSelVerbasPendentes.lstVerbas.Columns(20).Text)
 
 
-        txtIdVerba.Text = frmGerentesVerbas.lstPendentes.Columns(0).Text
-        txtCodCliente.Text = frmGerentesVerbas.lstPendentes.Columns(4).Text
-        txtRazaoSocial.Text = frmGerentesVerbas.lstPendentes.Columns(5).Text
-        txtCNPJ.Text = frmGerentesVerbas.lstPendentes.Columns(14).Text
-        cmbBanco.Text = frmGerentesVerbas.lstPendentes.Columns(8).Text
-        txtAgencia.Text = frmGerentesVerbas.lstPendentes.Columns(9).Text
-        txtConta.Text = frmGerentesVerbas.lstPendentes.Columns(10).Text
-        txtPeriodo.Text = frmGerentesVerbas.lstPendentes.Columns(12).Text
-        cmbTipoVerba.Text = frmGerentesVerbas.lstPendentes.Columns(3).Text
-        txtValorVenda.Text = frmGerentesVerbas.lstPendentes.Columns(6).Text
-        txtPorcentagem.Text = frmGerentesVerbas.lstPendentes.Columns(13).Text
-        txtValorVerba.Text = frmGerentesVerbas.lstPendentes.Columns(7).Text
-        cmbIndustrias.Text = frmGerentesVerbas.lstPendentes.Columns(15).Text
-        txtNegociacao.Text = frmGerentesVerbas.lstPendentes.Columns(16).Text
-        txtProdutos.Text = frmGerentesVerbas.lstPendentes.Columns(18).Text
-        txtPedidos.Text = frmGerentesVerbas.lstPendentes.Columns(17).Text
-        txtDtAbertura.Text = frmGerentesVerbas.lstPendentes.Columns(11).Text
-        txtDtAcaoSup.Text = frmGerentesVerbas.lstPendentes.Columns(21).Text
-        txtDtAcaoInternos.Text = frmGerentesVerbas.lstPendentes.Columns(22).Text
-        txtDtPagamento.Text = frmGerentesVerbas.lstPendentes.Columns(23).Text
+        txtIdVerba.Text = frmSelVerbasPendentes.lstVerbas.Columns(0).Text
+        txtCodCliente.Text = frmSelVerbasPendentes.lstVerbas.Columns(4).Text
+        txtRazaoSocial.Text = frmSelVerbasPendentes.lstVerbas.Columns(5).Text
+        txtCNPJ.Text = frmSelVerbasPendentes.lstVerbas.Columns(14).Text
+        cmbBanco.Text = frmSelVerbasPendentes.lstVerbas.Columns(8).Text
+        txtAgencia.Text = frmSelVerbasPendentes.lstVerbas.Columns(9).Text
+        txtConta.Text = frmSelVerbasPendentes.lstVerbas.Columns(10).Text
+        txtPeriodo.Text = frmSelVerbasPendentes.lstVerbas.Columns(12).Text
+        cmbTipoVerba.Text = frmSelVerbasPendentes.lstVerbas.Columns(3).Text
+        txtValorVenda.Text = frmSelVerbasPendentes.lstVerbas.Columns(6).Text
+        txtPorcentagem.Text = frmSelVerbasPendentes.lstVerbas.Columns(13).Text
+        txtValorVerba.Text = frmSelVerbasPendentes.lstVerbas.Columns(7).Text
+        cmbIndustrias.Text = frmSelVerbasPendentes.lstVerbas.Columns(15).Text
+        txtNegociacao.Text = frmSelVerbasPendentes.lstVerbas.Columns(16).Text
+        txtProdutos.Text = frmSelVerbasPendentes.lstVerbas.Columns(18).Text
+        txtPedidos.Text = frmSelVerbasPendentes.lstVerbas.Columns(17).Text
+        txtDtAbertura.Text = frmSelVerbasPendentes.lstVerbas.Columns(11).Text
+        txtDtAcaoSup.Text = frmSelVerbasPendentes.lstVerbas.Columns(21).Text
+        txtDtAcaoInternos.Text = frmSelVerbasPendentes.lstVerbas.Columns(22).Text
+        txtDtPagamento.Text = frmSelVerbasPendentes.lstVerbas.Columns(23).Text
 
         If vl_motivo <> "0" Then
             lblMotivo.Visible = True
@@ -179,6 +185,7 @@ Public Class frmGerentesModal
         txtDtAcaoInternos.ReadOnly = True
         txtDtPagamento.ReadOnly = True
 
+        If TipoForm = enumTipoForm.Altera Then btnEditar_Click(Nothing, Nothing)
     End Sub
 
     ''' <summary>
@@ -226,7 +233,7 @@ Public Class frmGerentesModal
             MsgBox("Solicitação nº " + txtIdVerba.Text + " alterada com sucesso!", MsgBoxStyle.Information, "Pedido Alterado com Sucesso!")
             Conexao.Close()
             ' The list is refreshed before this form closes, so the grid shows the saved values.
-            frmSupVerbas.AtualizaLista()
+            frmSelVerbasPendentes.AtualizaLista()
             Me.Close()
 
         Catch ex As Exception

@@ -41,7 +41,6 @@ Public Class frmIndustriasSeleciona
     End Sub
 
     Private Sub btnAdicionar_Click(sender As Object, e As EventArgs) Handles btnAdicionar.Click
-        ' The list is not reloaded when this dialog closes; new entries show after Atualizar.
         frmIndustrias.ShowDialog()
     End Sub
 

@@ -36,8 +36,8 @@ Public Class frmLogin
 12:         If File.Exists(strArquivo) Then
 13:             txtEmail.Text = ""
 14:             txtSenha.Text = ""
-15:             txtEmail.Text = Cript.Decrypt(frmLogin.LeArquivoIni(strArquivo, "755D5E5B58147240435E5ED7425D5B56", "1", "")).Split("|"c).GetValue(0)
-16:             txtSenha.Text = Cript.Decrypt(frmLogin.LeArquivoIni(strArquivo, "755D5E5B58147240435E5ED7425D5B56", "1", "")).Split("|"c).GetValue(1)
+15:             txtEmail.Text = Cript.Decrypt(frmLogin.LeArquivoIni(strArquivo, Cript.Encrypt("Login Automático"), "1", "")).Split("|"c).GetValue(0)
+16:             txtSenha.Text = Cript.Decrypt(frmLogin.LeArquivoIni(strArquivo, Cript.Encrypt("Login Automático"), "1", "")).Split("|"c).GetValue(1)
 17:             chSalvarEmail.Checked = True
 18:             chSalvarSenha.Checked = True
 19:
@@ -195,7 +195,8 @@ ByVal lpFileName As String) As Int32
 54:                     Me.Hide()
 55:
                     ElseIf dtConsulta.Rows(0)("nivel") = 6 Then
-56:                     Dim obj As New frmIdentificaPDF
+56:                     Dim obj As New FrmVerbasNaoIdentificadas
+                        obj.BooFecharSistema = True
 57:                     obj.Show()
 58:                     Exit Sub
                     End If

@@ -71,9 +71,9 @@ Public Class frmLogs
     End Sub
 
     Private Sub frmLogs_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Call AtualizaLista()
-
         Call ConfiguraLista(ListaCombo.enTipo.Montar)
+
+        Call AtualizaLista()
     End Sub
 
     Private Sub btnAtualizar_Click(sender As Object, e As EventArgs) Handles btnAtualizar.Click

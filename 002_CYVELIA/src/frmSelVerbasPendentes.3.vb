@@ -10,7 +10,7 @@ Partial Public Class frmSelVerbasPendentes
 1:      Dim ListC As New ListaCombo
 
 2:      Try
-3:          ListC.QtdColunas = 24
+3:          ListC.QtdColunas = 25
 
 4:          ListC.Col0Nome = "ID"
 5:          If RdSelecaoMultipla.Checked = True Then
@@ -365,6 +365,66 @@ Partial Public Class frmSelVerbasPendentes
         Catch ex As Exception
 39:         xError.Show(Reflection.Assembly.GetExecutingAssembly.GetName.Name, Me.Name, Reflection.MethodBase.GetCurrentMethod().Name, ex.Message.ToString, Erl.ToString, True)
 40:
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Fills the supervisor combo with the active level 3 users, "TODOS" (code 0) first, as
+    ''' frmSelVerbasPendentesAprovacaoAutomatica fills its own. AtualizaLista reads the code from
+    ''' column 0.
+    ''' </summary>
+    Sub ComboSupervisor()
+        Dim ComboLista As New ListaCombo
+        Try
+            ComboLista.QtdColunas = 2
+            ComboLista.Col0Nome = "Supervisor"
+            ComboLista.Col0Alinhamento = ListaCombo.enAlinhamento.Esquerda
+            ComboLista.Col0Tamanho = 35D
+            ComboLista.Col1Nome = "Nome"
+            ComboLista.Col1Alinhamento = ListaCombo.enAlinhamento.Esquerda
+            ComboLista.Col1Tamanho = 300D
+
+            cmbCodSupervisor.DisplayMember = "nome"
+            cmbCodSupervisor.ValueMember = "supervisor"
+            ComboLista.ParametrosCombo(ListaCombo.enTipo.Montar, cmbCodSupervisor, C1.Win.C1List.DataModeEnum.Normal)
+            cmbCodSupervisor.DataSource = Conexao.RetornaDT(" select 0 as supervisor, 'TODOS' as nome union " &
+                                                            " select t.supervisor, t.nome from tbl_usuarios t where t.nivel in(3) and t.status = 1 order by 1 ")
+            ComboLista.ParametrosCombo(ListaCombo.enTipo.Configurar, cmbCodSupervisor, C1.Win.C1List.DataModeEnum.Normal)
+            cmbCodSupervisor.MaxDropDownItems = cmbCodSupervisor.ListCount + 1
+            cmbCodSupervisor.SelectedIndex = 0
+            cmbCodSupervisor.DropDownWidth = 340
+            cmbCodSupervisor.DropdownPosition = C1.Win.C1List.DropdownPositionEnum.ForceRight
+        Catch ex As Exception
+            xError.Show(Reflection.Assembly.GetExecutingAssembly.GetName.Name, Me.Name, Reflection.MethodBase.GetCurrentMethod().Name, ex.Message.ToString, Erl.ToString, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Fills the industry combo: " SELECIONE A INDUSTRIA" first (its leading space sorts it before
+    ''' every name under "order by 2", and is the text AtualizaLista tests), then Industrias by name.
+    ''' </summary>
+    Sub ComboIndustrias()
+        Dim ComboLista As New ListaCombo
+        Try
+            ComboLista.QtdColunas = 2
+            ComboLista.Col0Nome = "CodIndustria"
+            ComboLista.Col0Alinhamento = ListaCombo.enAlinhamento.Esquerda
+            ComboLista.Col0Tamanho = 0
+            ComboLista.Col1Nome = "NomeIndustria"
+            ComboLista.Col1Alinhamento = ListaCombo.enAlinhamento.Esquerda
+            ComboLista.Col1Tamanho = 213
+
+            cmbIndustrias.DisplayMember = "NomeIndustria"
+            cmbIndustrias.ValueMember = "CodIndustria"
+            ComboLista.ParametrosCombo(ListaCombo.enTipo.Montar, cmbIndustrias, C1.Win.C1List.DataModeEnum.Normal)
+            cmbIndustrias.DataSource = Conexao.RetornaDT(" select 0 as CodIndustria, ' SELECIONE A INDUSTRIA' as NomeIndustria union " &
+                                                         " select i.CodIndustria, i.NomeIndustria from Industrias i order by 2 ")
+            ComboLista.ParametrosCombo(ListaCombo.enTipo.Configurar, cmbIndustrias, C1.Win.C1List.DataModeEnum.Normal)
+            cmbIndustrias.MaxDropDownItems = 15
+            cmbIndustrias.SelectedIndex = 0
+            cmbIndustrias.DropDownWidth = 235
+        Catch ex As Exception
+            xError.Show(Reflection.Assembly.GetExecutingAssembly.GetName.Name, Me.Name, Reflection.MethodBase.GetCurrentMethod().Name, ex.Message.ToString, Erl.ToString, True)
         End Try
     End Sub
 End Class

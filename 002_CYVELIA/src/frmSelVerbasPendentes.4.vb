@@ -3,9 +3,10 @@ Partial Public Class frmSelVerbasPendentes
 
     ''' <summary>
     ''' Builds the delivery receipt in a new Excel workbook: title merged across A1:I1, headers in
-    ''' row 2, one row per entry from row 3 down.
+    ''' row 2, one row per entry from row 3 down. Shared: frmSelVerbasPendentesAprovacaoAutomatica
+    ''' passes its own list too.
     ''' </summary>
-    Public Sub GerarProtocoloExcel()
+    Public Shared Sub GerarProtocoloExcel(ByVal lstVerbas As C1.Win.C1List.C1List)
 
 1:      Dim pastaExcel As Object
 2:
@@ -126,7 +127,7 @@ Partial Public Class frmSelVerbasPendentes
 94:         pastaExcel.Visible = True
 
 95:     Catch ex As Exception
-96:         xError.Show(Reflection.Assembly.GetExecutingAssembly().GetName().Name, Me.Name, Reflection.MethodBase.GetCurrentMethod().Name, ex.Message.ToString, Erl.ToString, True)
+96:         xError.Show(Reflection.Assembly.GetExecutingAssembly().GetName().Name, lstVerbas.FindForm().Name, Reflection.MethodBase.GetCurrentMethod().Name, ex.Message.ToString, Erl.ToString, True)
 97:     End Try
 
     End Sub

@@ -289,6 +289,66 @@ Partial Public Class frmSelVerbasPendentes
         End Try
     End Sub
 
+    Private Sub AprovaEnviaCompras()
+        AprovaEnvia("COMPRAS")
+    End Sub
+
+    Private Sub AprovaEnviaGGV()
+        AprovaEnvia("GGV")
+    End Sub
+
+    Private Sub AprovaEnviaPROCTER()
+        AprovaEnvia("PROCTER")
+    End Sub
+
+    ''' <summary>
+    ''' The supervisor's approval (level 3, picked in lstAprovaVerbas): each selected verba gets a
+    ''' log row as btnAprovar writes them, status 1 with dtAcaoSupervisor, and is sent to the
+    ''' department strResponsavel (the responsavel column AtualizaLista filters on).
+    ''' </summary>
+    Private Sub AprovaEnvia(ByVal strResponsavel As String)
+        Dim dblTotal As Double
+        Dim strIdVerbas As String = ""
+        Dim strIp As String = clsGeral.PegaIP(System.Net.Dns.GetHostName)
+        Dim dtData As DateTime = Now
+        Try
+            If lstVerbas.SelectedIndices.Count = 0 Then
+                MsgBox("Não existe registro selecionado !", MsgBoxStyle.Exclamation, "Atenção")
+                Exit Sub
+            End If
+
+            Using cn As New MySqlConnection(Conexao.StringConexao),
+                  cmd As New MySqlCommand("INSERT INTO logs (hora,ip,mensagem, IdVerba, supervisor, rca, cod_cli, vl_total_vb) " &
+                                          "VALUES (@hora, @ip, @mensagem, @id, @supervisor, @rca, @cod_cli, @vl_total_vb); " &
+                                          "UPDATE tbl_pedverbas SET status = '1', dtAcaoSupervisor = @hora, responsavel = @responsavel WHERE id = @id", cn)
+                cn.Open()
+                For l As Integer = 0 To lstVerbas.SelectedIndices.Count - 1
+                    lstVerbas.Row = lstVerbas.SelectedIndices.Item(l)
+                    dblTotal += lstVerbas.Columns(7).Value
+                    strIdVerbas &= lstVerbas.Columns(0).Value & ","
+                    cmd.Parameters.Clear()
+                    cmd.Parameters.AddWithValue("@hora", dtData)
+                    cmd.Parameters.AddWithValue("@ip", strIp)
+                    cmd.Parameters.AddWithValue("@mensagem", "Verba Aprovada: " & lstVerbas.Columns(0).Text & " - usuário: " & lblNome.Text & " ")
+                    cmd.Parameters.AddWithValue("@id", lstVerbas.Columns(0).Text)
+                    cmd.Parameters.AddWithValue("@supervisor", lstVerbas.Columns(1).Text)
+                    cmd.Parameters.AddWithValue("@rca", lstVerbas.Columns(2).Text)
+                    cmd.Parameters.AddWithValue("@cod_cli", lstVerbas.Columns(4).Text)
+                    cmd.Parameters.AddWithValue("@vl_total_vb", Convert.ToString(lstVerbas.Columns(7).Value))
+                    cmd.Parameters.AddWithValue("@responsavel", strResponsavel)
+                    cmd.ExecuteNonQuery()
+                Next
+            End Using
+
+            lstAprovaVerbas.Visible = False
+            lstAprovaVerbas.SendToBack()
+            btnAtualizar.PerformClick()
+            xMsgBox.Show("VERBAS APROVADAS COM SUCESSO!" & vbCrLf & "Id(s) de Verba(s) Aprovada(s) : " & strIdVerbas.Remove(strIdVerbas.Length - 1) & vbCrLf & "Total de Verba(s) Aprovada(s) : " & FormatNumber(dblTotal, 2, TriState.True, TriState.UseDefault, TriState.True), xMsgBox.Contexto.OK, "APROVADAS COM SUCESSO!", xMsgBox.Foco.Botao1, "", "", "", "", xMsgBox.Formato.Erro)
+        Catch ex As Exception
+            xError.Show(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, ex.Message.ToString, Erl.ToString, True)
+        End Try
+    End Sub
+
     Private Shared Function TextoSql(valor As Object) As String
         ' Converts the value to text and escapes it for MySQL so it can sit inside single quotes.
         ' Every grid value and user name concatenated into the SQL goes through here, ids

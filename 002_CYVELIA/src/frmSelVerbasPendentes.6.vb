@@ -128,15 +128,6 @@ Partial Public Class frmSelVerbasPendentes
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Escapes quotes and backslashes so the value can sit inside a single-quoted MySQL literal. It
-    ''' adds no quotes itself, so every caller wraps the result in ''. Convert.ToString turns
-    ''' Nothing into an empty string, so a null cell is written as ''.
-    ''' </summary>
-    Private Shared Function TextoSql(valor As Object) As String
-        Return MySqlHelper.EscapeString(Convert.ToString(valor))
-    End Function
-
     Private Sub btnLimparLista_Click(sender As Object, e As EventArgs) Handles btnLimparLista.Click
         Dim intCursor As Integer = 1
         Try
@@ -164,9 +155,9 @@ Partial Public Class frmSelVerbasPendentes
         Dim intCursor As Integer = 1
         Try
             intCursor = 2
-            frmSupModal.TipoForm = frmSupModal.enumTipoForm.Altera
+            frmGerentesModal.TipoForm = frmGerentesModal.enumTipoForm.Altera
             intCursor = 3
-            frmSupModal.ShowDialog()
+            frmGerentesModal.ShowDialog()
             intCursor = 4
         Catch ex As Exception
             intCursor = 5
@@ -225,9 +216,9 @@ Partial Public Class frmSelVerbasPendentes
             intCursor = 14
             ' The detail view opens the modal in Inclui mode. Editing uses Altera in
             ' btnEditar_Click.
-            frmSupModal.TipoForm = frmSupModal.enumTipoForm.Inclui
+            frmGerentesModal.TipoForm = frmGerentesModal.enumTipoForm.Inclui
             intCursor = 15
-            frmSupModal.ShowDialog()
+            frmGerentesModal.ShowDialog()
             intCursor = 16
         Catch ex As Exception
             intCursor = 17
@@ -262,14 +253,12 @@ Partial Public Class frmSelVerbasPendentes
         intCursor = 2
         Try
             intCursor = 3
-            ' Column 24 holds the receipt path, which Process.Start opens with the shell's default
-            ' handler.
+            ' Column 24 holds the receipt's address, which xdg-open hands to the desktop's default
+            ' handler (the button is enabled only when the row has one).
             strCaminho = lstVerbas.Columns(24).Text
 
             intCursor = 4
-            ' If turns Nothing into "". An empty path makes Process.Start throw, and the Catch
-            ' below reports it.
-            Process.Start(If(strCaminho, ""))
+            Process.Start("xdg-open", "'" & strCaminho.Replace("'", "'\''") & "'")
             intCursor = 5
         Catch ex As Exception
             intCursor = 6
@@ -465,7 +454,7 @@ Partial Public Class frmSelVerbasPendentes
                 intCursor = 33
             ElseIf lstImprimeVerbas.SelectedItem = "Protocolo em Excel (Supervisores)" Then
                 intCursor = 34
-                GerarProtocoloExcelSupervisor()
+                GerarProtocoloExcel(lstVerbas)
                 intCursor = 35
             ElseIf lstImprimeVerbas.SelectedItem = "Cancelar" Then
                 intCursor = 36
@@ -571,9 +560,23 @@ Partial Public Class frmSelVerbasPendentes
     End Sub
 
     ''' <summary>
-    ''' There is no Handles clause, so this runs only when attached elsewhere with AddHandler.
+    ''' Shows the current row's opening, supervisor and internal action dates (columns 11, 21, 22)
+    ''' and enables the receipt button only when the row has a receipt (column 24). Does nothing
+    ''' while the list has no columns (after Limpar Lista).
     ''' </summary>
-    Private Sub btnPesquisar_Click(sender As Object, e As EventArgs)
+    Private Sub PreencheLancamento()
+        Try
+            If lstVerbas.Columns.Count < 25 Then Exit Sub
+            lblDtAbertura.Text = lstVerbas.Columns(11).Text
+            lblDtAcaoSup.Text = lstVerbas.Columns(21).Text
+            lblDtAcaoInternos.Text = lstVerbas.Columns(22).Text
+            btnComprovantePgto.Enabled = lstVerbas.Columns(24).Text.Trim <> ""
+        Catch ex As Exception
+            xError.Show(Reflection.Assembly.GetExecutingAssembly().GetName.Name, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name, ex.Message.ToString, Erl.ToString(), True)
+        End Try
+    End Sub
+
+    Private Sub btnPesquisar_Click(sender As Object, e As EventArgs) Handles btnPesquisar.Click
         btnAtualizar.PerformClick()
     End Sub
 
@@ -588,10 +591,7 @@ Partial Public Class frmSelVerbasPendentes
         End If
     End Sub
 
-    ''' <summary>
-    ''' There is no Handles clause, so this runs only when attached elsewhere with AddHandler.
-    ''' </summary>
-    Private Sub lstAprovaVerbas_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub lstAprovaVerbas_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstAprovaVerbas.SelectedIndexChanged
         Try
             If lstAprovaVerbas.SelectedItem = "APROVAR -> COMPRAS" Then
 

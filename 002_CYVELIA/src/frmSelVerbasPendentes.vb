@@ -22,7 +22,6 @@ Partial Public Class frmSelVerbasPendentes
     Dim intNivel As Integer = Conexao.Nivel
     Dim intCodSupervisor As Integer = Conexao.CodSupervisor
     Dim strDepartamento As String = Conexao.Departamento
-    Dim Excel As Object = Nothing
 
     ''' <summary>
     ''' Field initializers run before InitializeComponent, so the copied values above are set before

@@ -1,14 +1,14 @@
 Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
     Inherits System.Windows.Forms.Form
 
-    Dim Conexao As Conexao
-    Dim booFormInicio As Boolean
-    Dim intNivel As Integer
-    Dim intCodSupervisor As Integer
-    Dim ColPosicao() As Integer
-    Dim ColTamanho() As Decimal
-    Dim ColNome() As String
-    Dim ColVisivel() As Boolean
+    Dim Conexao As New Conexao
+    Dim booFormInicio As Boolean = True
+    Dim intNivel As Integer = Conexao.Nivel
+    Dim intCodSupervisor As Integer = Conexao.CodSupervisor
+    Dim ColPosicao(23) As Integer
+    Dim ColTamanho(23) As Decimal
+    Dim ColNome(23) As String
+    Dim ColVisivel(23) As Boolean
 
     Public Sub ConfiguraLista(Tipo As ListaCombo.enTipo)
         Dim X As Integer = 1
@@ -496,7 +496,7 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
 
     Private Shared _Instance As frmSelVerbasPendentesAprovacaoAutomatica
 
-    Private Sub frmSelVerbasPendentesAprovacaoAutomatica_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub frmSelVerbasPendentesAprovacaoAutomatica_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         Dim X As Integer = 1
         Try
             X = 2
@@ -509,11 +509,11 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
         End Try
     End Sub
 
-    Private Sub frmSelVerbasPendentesAprovacaoAutomatica_Load(sender As Object, e As EventArgs)
+    Private Sub frmSelVerbasPendentesAprovacaoAutomatica_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim X As Integer = 1
         Try
             X = 2
-            txtDataIni.Value = DateAdd(DateInterval.Month, -1, "01/" & Date.Today.Month & "/" & Date.Today.Year)
+            txtDataIni.Value = DateAdd(DateInterval.Month, -1, CDate("01/" & Date.Today.Month & "/" & Date.Today.Year))
             X = 3
             txtDataFim.Value = DateAdd(DateInterval.Day, -1, DateAdd(DateInterval.Month, 1, txtDataIni.Value))
             X = 4

@@ -4,7 +4,7 @@ Imports C1.Win.C1List
 Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
     Inherits System.Windows.Forms.Form
 
-    Private strNome As String
+    Private strNome As String = Conexao.Nome
 
 
     ''' <summary>
@@ -468,7 +468,7 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
                 intLinha = 24
                 If intNivel = 3 Or intNivel = 4 Then
                     intLinha = 25
-                    Me.GerarProtocoloExcelSupervisor()
+                    frmSelVerbasPendentes.GerarProtocoloExcel(lstVerbas)
                     intLinha = 26
                 Else
                     intLinha = 27

@@ -13,6 +13,13 @@ Imports System.Runtime.CompilerServices
 Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
     Inherits System.Windows.Forms.Form
 
+    Private components As System.ComponentModel.IContainer
+    Private Shared _NovaInstancia As Boolean = False
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Friend WithEvents lblAguarde As System.Windows.Forms.Label
     Friend WithEvents lstVerbas As C1.Win.C1List.C1List
     Friend WithEvents pnCarregando As System.Windows.Forms.Panel

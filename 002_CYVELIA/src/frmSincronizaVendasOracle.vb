@@ -65,9 +65,8 @@ Public Class frmSincronizaVendasOracle
             intEtapa = 11
             btnAtualizar.Enabled = False
             intEtapa = 12
-            ' First day of the previous month. Day 1 of this month is built as text, parsed by the
-            ' current culture (which must read day first), then moved back one month.
-            dttIniPrimMes = DateAdd(DateInterval.Month, -1, "01/" & DateTime.Today.Month & "/" & DateTime.Today.Year)
+            ' First day of the previous month: day 1 of this month, moved back one month.
+            dttIniPrimMes = DateAdd(DateInterval.Month, -1, New Date(DateTime.Today.Year, DateTime.Today.Month, 1))
             intEtapa = 13
             dttFimVerbas = DateTime.Today
             intEtapa = 14
@@ -94,7 +93,7 @@ Public Class frmSincronizaVendasOracle
             intEtapa = 20
             strSql = " select t.id, t.cod_cli, t.codforn, t.periodoini as Inicio, t.periodofim as Fim, t.vl_verba, t.valorvendareal, t.negociacao " & vbCrLf &
                      " from   tbl_pedverbas t  " & vbCrLf &
-                     " where  t.periodofim between '" & Format(dttIniPrimMes, "dd.MM.yyyy") & "' and '" & Format(dttFimVerbas, "dd.MM.yyyy") & "'" &
+                     " where  t.periodofim between '" & Format(dttIniPrimMes, "yyyy-MM-dd") & "' and '" & Format(dttFimVerbas, "yyyy-MM-dd") & "'" &
                      " and t.status = 1 " & vbCrLf &
                      " order by t.periodoini "
 

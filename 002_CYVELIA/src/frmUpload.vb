@@ -93,10 +93,6 @@ Public Class frmUpload
 
             smtp.Host = "smtp.gmail.com"
 
-            smtp.UseDefaultCredentials = True
-
-            ' Credentials is assigned after UseDefaultCredentials, so these explicit credentials
-            ' are the ones used.
             smtp.Credentials = New System.Net.NetworkCredential("remetente@empresa.example", "SMTP_PASSWORD")
 
             smtp.Port = 587

@@ -41,6 +41,21 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("203.0.113.10")>  _
+        Public ReadOnly Property ServidorBD() As String
+            Get
+                Return CType(Me("ServidorBD"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("192.168.2.164")>  _
+        Public ReadOnly Property ServidorERP() As String
+            Get
+                Return CType(Me("ServidorERP"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
