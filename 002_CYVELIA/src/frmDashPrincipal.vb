@@ -24,6 +24,7 @@ Public Class frmDashPrincipal
     End Sub
 
     Private Sub btnVerbasPendentes_Click(sender As Object, e As EventArgs) Handles btnVerbasPendentes.Click
+        frmSelVerbasPendentes.TipoVerba = frmSelVerbasPendentes.tpVerba.Pendentes
         frmSelVerbasPendentes.Show()
         frmSelVerbasPendentes.BringToFront()
     End Sub

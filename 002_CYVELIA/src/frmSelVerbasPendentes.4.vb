@@ -6,7 +6,7 @@ Partial Public Class frmSelVerbasPendentes
     ''' row 2, one row per entry from row 3 down. Shared: frmSelVerbasPendentesAprovacaoAutomatica
     ''' passes its own list too.
     ''' </summary>
-    Public Shared Sub GerarProtocoloExcel(ByVal lstVerbas As C1.Win.C1List.C1List)
+    Public Shared Sub GerarProtocoloExcel(ByVal lstVerbas As C1.Win.C1List.C1List, Optional ByVal intColIndustria As Integer = 15)
 
 1:      Dim pastaExcel As Object
 2:
@@ -41,7 +41,7 @@ Partial Public Class frmSelVerbasPendentes
 25:                     pastaExcel.Range("C" & rowExcel).Value = UCase(.Columns(5).Value) 'CLIENTE
 26:                     pastaExcel.Range("D" & rowExcel).Value = .Columns(6).Value 'VLVENDA
 27:                     pastaExcel.Range("E" & rowExcel).Value = .Columns(7).Value
-28:                     pastaExcel.Range("F" & rowExcel).Value = UCase(.Columns(15).Value)
+28:                     pastaExcel.Range("F" & rowExcel).Value = UCase(.Columns(intColIndustria).Value)
 29:                     pastaExcel.Range("G" & rowExcel).Value = .Columns(2).Value 'RCA
 30:                     pastaExcel.Range("H" & rowExcel).Value = Date.Now.ToShortDateString 'DT.ENT.REAL
 31:                     pastaExcel.Range("I" & rowExcel).Value = "" 'ASSINATURA
@@ -57,7 +57,7 @@ Partial Public Class frmSelVerbasPendentes
 40:                     pastaExcel.Range("C" & rowExcel).Value = UCase(.Columns(5).Value) 'CLIENTE
 41:                     pastaExcel.Range("D" & rowExcel).Value = .Columns(6).Value 'VLVENDA
 42:                     pastaExcel.Range("E" & rowExcel).Value = .Columns(7).Value
-43:                     pastaExcel.Range("F" & rowExcel).Value = UCase(.Columns(15).Value)
+43:                     pastaExcel.Range("F" & rowExcel).Value = UCase(.Columns(intColIndustria).Value)
 44:                     pastaExcel.Range("G" & rowExcel).Value = .Columns(2).Value 'RCA
 45:                     pastaExcel.Range("H" & rowExcel).Value = Date.Now.ToShortDateString 'DT.ENT.REAL
 46:                     pastaExcel.Range("I" & rowExcel).Value = "" 'ASSINATURA

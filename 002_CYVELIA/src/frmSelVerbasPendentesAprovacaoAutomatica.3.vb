@@ -468,7 +468,7 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
                 intLinha = 24
                 If intNivel = 3 Or intNivel = 4 Then
                     intLinha = 25
-                    frmSelVerbasPendentes.GerarProtocoloExcel(lstVerbas)
+                    frmSelVerbasPendentes.GerarProtocoloExcel(lstVerbas, 16)
                     intLinha = 26
                 Else
                     intLinha = 27

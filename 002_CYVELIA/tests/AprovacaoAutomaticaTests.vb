@@ -176,8 +176,8 @@ Public Class AprovacaoAutomaticaTests
                End Sub)
         Dim arq = New IO.DirectoryInfo(pasta).GetFiles("*.tsv").Where(Function(a) a.LastWriteTime >= inicio).Single()
         Dim linhas = IO.File.ReadAllLines(arq.FullName).Skip(2).Select(Function(l) l.Split(vbTab(0))).OrderBy(Function(c) c(0)).ToList()
-        Assert.Equal({"2;1002;SUPERMERCADO SEGUNDO LTDA;5000,00;200,00;102", "3;1001;MERCADO PRIMEIRO LTDA;1000,00;30,00;101"},
-                     linhas.Select(Function(c) String.Join(";", c(0), c(1), c(2), c(3), c(4), c(6))))
+        Assert.Equal({"2;1002;SUPERMERCADO SEGUNDO LTDA;5000,00;200,00;INDUSTRIA BETA;102", "3;1001;MERCADO PRIMEIRO LTDA;1000,00;30,00;INDUSTRIA ALFA;101"},
+                     linhas.Select(Function(c) String.Join(";", c(0), c(1), c(2), c(3), c(4), c(5), c(6))))
     End Sub
 
     <Fact>

@@ -113,4 +113,26 @@ Public Class LoginTests
             Ui.ResetDb()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub JanelaPrincipalAbreCadaTela()
+        Ui.Run(Sub()
+                   Ui.Responder()
+                   Ui.Entrar("interno@empresaa.example", "senha1")
+                   Dim p = Aberto(Of frmDashPrincipal)()
+                   Dim telas As New Dictionary(Of Button, Type) From {
+                       {p.btnVerbas, GetType(frmVerbas)}, {p.btnVerbasPendentes, GetType(frmSelVerbasPendentes)},
+                       {p.btnCredito, GetType(frmCreditoSeleciona)}, {p.btnNovoCredito, GetType(frmCredito)},
+                       {p.btnClientes, GetType(frmClientesSeleciona)}, {p.btnBancos, GetType(frmBancosSeleciona)},
+                       {p.btnIndustrias, GetType(frmIndustriasSeleciona)}, {p.btnEquipe, GetType(frmAlteraEquipe)},
+                       {p.btnEmailDigital, GetType(frmAtualizaClientes)}, {p.btnNaoIdentificadas, GetType(FrmVerbasNaoIdentificadas)},
+                       {p.btnUpload, GetType(frmUpload)}, {p.btnLogs, GetType(frmLogs)},
+                       {p.btnWhatsApp, GetType(frmWhatsApp)}, {p.btnSuporte, GetType(frmSuporte)}}
+                   For Each par In telas
+                       par.Key.PerformClick()
+                       Assert.True(Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible AndAlso f.GetType() Is par.Value), par.Value.Name)
+                   Next
+                   Assert.True(Aberto(Of frmSelVerbasPendentes)().lstVerbas.ListCount > 0)
+               End Sub)
+    End Sub
 End Class
