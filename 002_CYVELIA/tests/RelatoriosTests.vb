@@ -20,11 +20,13 @@ Public Class RelatoriosTests
                    Next
                    Dim dt As DataTable = Ui.Sql("select * from Credito")
                    Dim arquivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "lista" & Now.Ticks & ".pdf")
+                   Dim impressora As String = IO.Path.Combine(If(Environment.GetEnvironmentVariable("CYVELIA_STUBS_DIR"), IO.Path.Combine(IO.Path.GetTempPath(), "cyvelia-stubs")), "printer")
+                   Dim impressos As Integer = IO.Directory.GetFiles(impressora, "*.pdf").Length
                    Dim tm As New Timer With {.Interval = 50}
                    AddHandler tm.Tick, Sub()
                                            Dim r = Application.OpenForms.OfType(Of frmRelatorio)().FirstOrDefault(Function(f) f.Visible AndAlso f.Modal)
                                            If r Is Nothing OrElse r.ArquivoPDF <> "" Then Return
-                                           r.chImprimir.Checked = False
+                                           r.chImprimir.Checked = True
                                            r.chSalvar.Checked = True
                                            r.chAbrirDocumento.Checked = False
                                            r.ArquivoPDF = arquivo
@@ -36,6 +38,7 @@ Public Class RelatoriosTests
                    Assert.Equal(96, dt.Rows.Count)
                    Assert.True(Paginas(arquivo) >= 2)
                    IO.File.Delete(arquivo)
+                   Assert.True(Ui.Aguardar(Function() IO.Directory.GetFiles(impressora, "*.pdf").Length > impressos, 30000), "nothing reached the printer")
                End Sub)
         Ui.ResetDb()
     End Sub
