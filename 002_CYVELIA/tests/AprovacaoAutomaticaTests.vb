@@ -165,7 +165,7 @@ Public Class AprovacaoAutomaticaTests
     <Fact>
     Public Sub ProtocoloExcelLevaAsVerbasDaLista()
         Vendas()
-        Dim pasta = IO.Path.Combine(If(Environment.GetEnvironmentVariable("CYVELIA_STUBS_DIR"), IO.Path.Combine(IO.Path.GetTempPath(), "cyvelia-stubs")), "excel")
+        Dim pasta = IO.Path.Combine(Ui.Stubs, "excel")
         Dim inicio = Date.Now
         Ui.Run(Sub()
                    Dim msgs = Ui.Responder()

@@ -1,8 +1,6 @@
 ''' <summary>Issue 12: the registers and small screens the main window opens.</summary>
 Public Class CadastrosTests
     ''' <summary>Where the mail/FTP/opener stand-ins keep what they get (stubs/servers/start.sh's default).</summary>
-    Private Shared ReadOnly Pasta As String = If(Environment.GetEnvironmentVariable("CYVELIA_STUBS_DIR"), "/tmp/cyvelia-stubs")
-
     Public Sub New()
         Ui.ResetDb()
     End Sub
@@ -160,7 +158,7 @@ Public Class CadastrosTests
 
     <Fact>
     Public Sub VerbasNaoIdentificadas_ListaVeEIdentifica()
-        Dim abertos As String = IO.Path.Combine(Pasta, "opened.txt")
+        Dim abertos As String = IO.Path.Combine(Ui.Stubs, "opened.txt")
         If IO.File.Exists(abertos) Then IO.File.Delete(abertos)
         Ui.Run(Sub()
                    Dim msgs = Ui.Responder()
@@ -189,8 +187,8 @@ Public Class CadastrosTests
 
     <Fact>
     Public Sub Upload_EnviaPorFtpEAvisaPorEmail()
-        Dim destino As String = IO.Path.Combine(Pasta, "ftp", "web", "verbas", "comprovantes", "ArquivoMensal")
-        Dim antes As Integer = IO.Directory.GetFiles(IO.Path.Combine(Pasta, "mail")).Length
+        Dim destino As String = IO.Path.Combine(Ui.Stubs, "ftp", "web", "verbas", "comprovantes", "ArquivoMensal")
+        Dim antes As Integer = IO.Directory.GetFiles(IO.Path.Combine(Ui.Stubs, "mail")).Length
         Dim pdf As String = IO.Path.GetTempFileName()
         IO.File.WriteAllText(pdf, "%PDF-1.4 comprovante")
         Ui.Run(Sub()
@@ -204,7 +202,7 @@ Public Class CadastrosTests
                End Sub)
         Dim enviado = New IO.DirectoryInfo(destino).GetFiles("Arquivo*.pdf").OrderBy(Function(a) a.LastWriteTime).Last()
         Assert.Equal("%PDF-1.4 comprovante", IO.File.ReadAllText(enviado.FullName))
-        Dim mails = New IO.DirectoryInfo(IO.Path.Combine(Pasta, "mail")).GetFiles().OrderBy(Function(a) a.Name).ToList()
+        Dim mails = New IO.DirectoryInfo(IO.Path.Combine(Ui.Stubs, "mail")).GetFiles().OrderBy(Function(a) a.Name).ToList()
         Assert.Equal(antes + 1, mails.Count)
         Assert.Contains(enviado.Name, IO.File.ReadAllText(mails.Last().FullName))
         IO.File.Delete(pdf)

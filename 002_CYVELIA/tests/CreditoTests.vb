@@ -3,12 +3,6 @@ Imports System.Reflection
 ''' <summary>The credit requests: frmCredito (ask) and frmCreditoSeleciona (decide, list, print).</summary>
 Public Class CreditoTests
 
-    Private Shared ReadOnly Stubs As String = If(Environment.GetEnvironmentVariable("CYVELIA_STUBS_DIR"), IO.Path.Combine(IO.Path.GetTempPath(), "cyvelia-stubs"))
-
-    Private Shared Function Aberto(Of T As Form)() As T
-        Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-    End Function
-
     Private Shared Sub Protegido(alvo As Object, metodo As String, ParamArray args() As Object)
         Dim t As Type = alvo.GetType()
         While t.GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly) Is Nothing
@@ -191,14 +185,14 @@ Public Class CreditoTests
         Ui.ResetDb()
         Ui.Run(Sub()
                    Ui.Responder()
-                   Dim antes = IO.Directory.GetFiles(IO.Path.Combine(Stubs, "mail"))
+                   Dim antes = IO.Directory.GetFiles(IO.Path.Combine(Ui.Stubs, "mail"))
                    Dim f = Lista("credito1@empresaa.example", "senha4")
                    Clicar(f, 2)
                    f.chkPendFinanceira.Checked = True
                    f.btnSalvar.PerformClick()
                    Assert.Equal("S", Valor("select LiberacaoGerFin from Credito where id = 2"))
                    Assert.Empty(Ids(f))
-                   Dim novo = IO.Directory.GetFiles(IO.Path.Combine(Stubs, "mail")).Except(antes).Single()
+                   Dim novo = IO.Directory.GetFiles(IO.Path.Combine(Ui.Stubs, "mail")).Except(antes).Single()
                    Assert.Contains("beatriz.souza@empresa.example", IO.File.ReadAllText(novo))
                End Sub)
     End Sub
@@ -284,7 +278,7 @@ Public Class CreditoTests
         Ui.ResetDb()
         Ui.Sql("update Credito set anexo2 = 'contrato 2.pdf' where id = 2")
         Ui.Run(Sub()
-                   Dim abertos = IO.Path.Combine(Stubs, "opened.txt")
+                   Dim abertos = IO.Path.Combine(Ui.Stubs, "opened.txt")
                    If IO.File.Exists(abertos) Then IO.File.Delete(abertos)
                    Dim f = Lista("credito1@empresaa.example", "senha4")
                    Clicar(f, 2)

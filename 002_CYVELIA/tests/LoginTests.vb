@@ -1,10 +1,6 @@
 ''' <summary>The start-up jobs: frmLogin, the program's message box, the login routing and the forced update.</summary>
 Public Class LoginTests
 
-    Private Shared Function Aberto(Of T As Form)() As T
-        Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-    End Function
-
     <Fact>
     Public Sub MsgBoxSimNaoDevolveOBotaoEscolhido()
         Ui.Run(Sub()

@@ -20,7 +20,7 @@ Public Class RelatoriosTests
                    Next
                    Dim dt As DataTable = Ui.Sql("select * from Credito")
                    Dim arquivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "lista" & Now.Ticks & ".pdf")
-                   Dim impressora As String = IO.Path.Combine(If(Environment.GetEnvironmentVariable("CYVELIA_STUBS_DIR"), IO.Path.Combine(IO.Path.GetTempPath(), "cyvelia-stubs")), "printer")
+                   Dim impressora As String = IO.Path.Combine(Ui.Stubs, "printer")
                    Dim impressos As Integer = IO.Directory.GetFiles(impressora, "*.pdf").Length
                    Dim tm As New Timer With {.Interval = 50}
                    AddHandler tm.Tick, Sub()

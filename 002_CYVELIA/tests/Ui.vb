@@ -8,6 +8,13 @@ Imports System.Threading
 ''' </summary>
 Public Module Ui
     Public ReadOnly Raiz As String = AcharRaiz()
+    ''' <summary>The folder where the outside-server stand-ins keep what they received.</summary>
+    Public ReadOnly Stubs As String = If(Environment.GetEnvironmentVariable("CYVELIA_STUBS_DIR"), IO.Path.Combine(IO.Path.GetTempPath(), "cyvelia-stubs"))
+
+    ''' <summary>The visible open form of that type, if any.</summary>
+    Public Function Aberto(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+    End Function
 
     Sub New()
         Global.CYVELIA.My.MySettings.Default("ServidorBD") = "127.0.0.1"

@@ -2,8 +2,6 @@
 Public Class VerbasPendentesTests
 
     ''' <summary>Where the Excel and xdg-open stand-ins write (stubs/servers/start.sh's default).</summary>
-    Private Shared ReadOnly Pasta As String = If(Environment.GetEnvironmentVariable("CYVELIA_STUBS_DIR"), IO.Path.Combine(IO.Path.GetTempPath(), "cyvelia-stubs"))
-
     ''' <summary>Logs in, opens the form from the main window (its default instance, which frmGerentesModal reads) and lists.</summary>
     Private Shared Function Abrir(ByVal email As String, ByVal senha As String) As frmSelVerbasPendentes
         Ui.Entrar(email, senha)
@@ -115,7 +113,7 @@ Public Class VerbasPendentesTests
     <Fact>
     Public Sub LinhaMostraAsDatasEAbreOComprovante()
         Ui.ResetDb()
-        Dim abertos As String = IO.Path.Combine(Pasta, "opened.txt")
+        Dim abertos As String = IO.Path.Combine(Ui.Stubs, "opened.txt")
         Dim antes As Long = If(IO.File.Exists(abertos), New IO.FileInfo(abertos).Length, 0)
         Ui.Run(Sub()
                    Dim f = Abrir("interno@empresaa.example", "senha1")
@@ -275,7 +273,7 @@ Public Class VerbasPendentesTests
     <Fact>
     Public Sub ProtocoloEmExcel()
         Ui.ResetDb()
-        Dim dir As String = IO.Path.Combine(Pasta, "excel")
+        Dim dir As String = IO.Path.Combine(Ui.Stubs, "excel")
         Dim antes = If(IO.Directory.Exists(dir), IO.Directory.GetFiles(dir), {})
         Ui.Run(Sub()
                    Dim f = Abrir("interno@empresaa.example", "senha1")
