@@ -282,6 +282,7 @@ Public Class frmAtualizaClientes
 
 
             If Conexao.Executa(vSql) = True Then
+                EmailVerbaDigital(Email, vRazao, vCnpj, ChaveAtivacao)
                 xMsgBox.Show("Parabéns! " & Email & " receberá um e-mail de confirmação " & vbNewLine & " para estar ativo no sistema de Verbas Digitais!",
                     xMsgBox.Contexto.OK, "Ok!", xMsgBox.Foco.Botao1, "", "", "", "", xMsgBox.Formato.Erro)
                 MyBase.Dispose()

@@ -376,7 +376,6 @@ Public Class frmCredito
 
                     MsgBox("Solicitação Editada!", MsgBoxStyle.Information, "Cadastro com Sucesso!!")
                     frmCreditoSeleciona.btnAtualizar.PerformClick()
-                    Me.Dispose()
                     Me.Close()
                 End If
 
@@ -394,7 +393,6 @@ Public Class frmCredito
     End Sub
 
     Private Sub btnSair_Click(sender As Object, e As EventArgs) Handles btnSair.Click
-        Me.Dispose()
         Me.Close()
     End Sub
 End Class

@@ -261,6 +261,7 @@ Partial Public Class frmCreditoSeleciona
 2:              If lstSolicitacaoCredito.SelectedRows.Count > 0 Then
 3:                  frmCredito.idAtual = lstSolicitacaoCredito.SelectedRows(0).Cells(0).Value
 4:                  Call frmCredito.ShowDialog()
+                    frmCredito.Dispose()
 5:
             Else
 6:                  xMsgBox.Show("Não existe Registro Selecionado !", xMsgBox.Contexto.Warning, "Atenção", xMsgBox.Foco.Botao1, vbNullString, vbNullString, vbNullString, vbNullString, xMsgBox.Formato.Erro)

@@ -430,7 +430,7 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
             Conexao.Executa(Sql)
 
             Sql = " update tbl_pedverbas " & _
-                " set    codforn = (select id from Industrias where NomeIndustria = trim(tbl_pedverbas.negociacao) limit 1) " & _
+                " set    codforn = (select CodIndustria from Industrias where NomeIndustria = trim(tbl_pedverbas.negociacao) limit 1) " & _
                 " where  status = 1 and codforn = 0 "
             conexao.Executa(Sql)
 

@@ -300,9 +300,6 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
         Try
 
             intLinha = 2
-            Me.Dispose()
-
-            intLinha = 3
             Me.Close()
 
             intLinha = 4

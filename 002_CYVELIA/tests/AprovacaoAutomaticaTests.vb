@@ -43,6 +43,7 @@ Public Class AprovacaoAutomaticaTests
                    Dim ini = New Date(Today.Year, Today.Month, 1).AddMonths(-1)
                    Assert.Equal("True;" & ini.ToString("yyyy-MM-dd") & ";" & ini.AddMonths(1).AddDays(-1).ToString("yyyy-MM-dd") & ";TODOS3;TODAS3;6", visto)
                    Assert.True(f.IsDisposed)
+                   Assert.True(Ui.Habilitada(p))
                    Assert.Empty(msgs)
                End Sub)
     End Sub
@@ -62,6 +63,14 @@ Public Class AprovacaoAutomaticaTests
                    Assert.Equal(1000D, CDec(f.lstVerbas.Columns(6).CellValue(0)))
                    Assert.Empty(msgs)
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AtualizarGravaOCodigoDaIndustriaQueFaltava()
+        Vendas()
+        Call New Conexao().Executa("update tbl_pedverbas set codforn = 0 where id = 2")
+        Ui.Run(Sub() Abrir())
+        Assert.Equal(502, CInt(Ui.Sql("select codforn from tbl_pedverbas where id = 2").Rows(0)(0)))
     End Sub
 
     <Fact>
@@ -136,7 +145,7 @@ Public Class AprovacaoAutomaticaTests
                    Dim f = Abrir()
                    f.btnLimparLista.PerformClick()
                    Assert.Equal(0, f.lstVerbas.Columns.Count)
-                   Assert.Equal("0;0", f.lblSomaQtd.Text & ";" & f.lblSomaVerbas.Text)
+                   Assert.Equal("0;0", f.lblSomaQtd.Value & ";" & f.lblSomaVerbas.Value)
                End Sub)
     End Sub
 

@@ -130,6 +130,7 @@ Public Class CadastrosTests
 
     <Fact>
     Public Sub AtualizaClientes_GravaEmailConfirmado()
+        Dim antes As String() = IO.Directory.GetFiles(IO.Path.Combine(Ui.Stubs, "mail"))
         Ui.Run(Sub()
                    Dim msgs = Ui.Responder()
                    Dim f = Global.CYVELIA.My.MyProject.Forms.frmAtualizaClientes
@@ -154,6 +155,10 @@ Public Class CadastrosTests
                End Sub)
         Dim r = Ui.Sql("select EmailVerbaDig, EmailEnviado, EmailConfirmado from Entidades where CodEnt = 1003").Rows(0)
         Assert.Equal("compras@emporio.example|N|N", String.Join("|", r.ItemArray))
+        Dim mail = IO.File.ReadAllText(IO.Directory.GetFiles(IO.Path.Combine(Ui.Stubs, "mail")).Except(antes).Single())
+        Assert.Contains("To: compras@emporio.example", mail)
+        Dim corpo = Text.Encoding.UTF8.GetString(Convert.FromBase64String(mail.Substring(mail.IndexOf(vbCrLf & vbCrLf))))
+        Assert.Matches("confirmacao\.php\?chave=\w{8}33333333000193'", corpo)
     End Sub
 
     <Fact>

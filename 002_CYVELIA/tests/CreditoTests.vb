@@ -206,19 +206,26 @@ Public Class CreditoTests
                    Dim s = Lista("supervisor@empresaa.example", "senha3")
                    Clicar(s, 1)
                    Dim marcados As Boolean()
+                   Dim abertos As New List(Of frmCredito)
                    Dim tm As New Timer With {.Interval = 50}
                    AddHandler tm.Tick, Sub()
                                            Dim c = Aberto(Of frmCredito)()
                                            If c Is Nothing Then Return
                                            tm.Stop()
+                                           abertos.Add(c)
+                                           If abertos.Count = 1 Then c.btnSair.PerformClick() : Return
                                            marcados = {c.chkLimite.Checked, c.chkDesbloqueio.Checked, c.chkPrazo.Checked, c.txtCodCliente.Enabled}
                                            c.chkPrazo.Checked = True
                                            c.cmbComboPrazo.SelectedIndex = 2
                                            c.btnGravar.PerformClick()
                                        End Sub
-                   tm.Start()
-                   s.btnEditar.PerformClick()
+                   For Each vez In {"Sair", "Gravar"}
+                       tm.Start()
+                       s.btnEditar.PerformClick()
+                       Assert.True(Ui.Habilitada(s), vez)
+                   Next
                    tm.Dispose()
+                   Assert.True(abertos(0).IsDisposed)
                    Assert.Equal({True, True, True, False}, marcados)
                    Assert.Equal("Solicitação Editada!", msgs.Last())
                    Dim r = Ui.Sql("select TipoSolicitacao, PrazoSolicitado from Credito where id = 1").Rows(0)

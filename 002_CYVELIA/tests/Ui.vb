@@ -80,6 +80,12 @@ Public Module Ui
         Return textos
     End Function
 
+    ''' <summary>Whether the window takes input (Mono disables the other windows while a dialog is modal).</summary>
+    Public Function Habilitada(ByVal f As Form) As Boolean
+        Dim xplat As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Return xplat.GetMethod("IsEnabled", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(Nothing, {f.Handle})
+    End Function
+
     ''' <summary>Pumps the message loop until the condition holds or the time runs out.</summary>
     Public Function Aguardar(ByVal condicao As Func(Of Boolean), Optional ByVal ms As Integer = 10000) As Boolean
         Dim fim As Date = Date.Now.AddMilliseconds(ms)

@@ -51,12 +51,12 @@ namespace C1.Win.C1Input
         public bool TextDetached { get; set; }
         public VisualStyle VisualStyleBaseStyle { get; set; }
 
-        /// <summary>The value shown as the label's text.</summary>
+        /// <summary>The value shown as the label's text, unless TextDetached keeps the two apart.</summary>
         [Bindable(true)]
         public object Value
         {
             get { return _value; }
-            set { _value = value; Text = Convert.ToString(value); }
+            set { _value = value; if (!TextDetached) Text = Convert.ToString(value); }
         }
 
         public void BeginInit() { }
