@@ -315,11 +315,11 @@ namespace LanviVio.TalreNix
 
                             if (ValidarPis(Text))
                             {
-                                // A valid PIS is reformatted through a number. Formatting a double
-                                // drops leading zeros, and the pattern lays out ten digit
-                                // positions.
-                                double tempoTexto = Conversions.ToDouble(Text);
-                                Text = Strings.Format(tempoTexto, @"###\.####\.###\-#");
+                                // A valid PIS is reformatted through a number built from its
+                                // digits. The zero placeholders keep leading zeros, and the
+                                // pattern lays out eleven digit positions.
+                                double tempoTexto = Conversions.ToDouble(LimpaIdentificador(Text));
+                                Text = Strings.Format(tempoTexto, @"000\.0000\.000\-0");
                             }
                             else
                             {
@@ -388,9 +388,9 @@ namespace LanviVio.TalreNix
                         }
                     case "Municipio":
                         {
-                            // The result is acted on when true. ValidaMunicipio returns true only
-                            // for empty text, which OnValidating never passes.
-                            if (ValidaMunicipio(Text))
+                            // The user is returned when ValidaMunicipio returns false, which
+                            // happens for a code of the wrong length.
+                            if (!ValidaMunicipio(Text))
                             {
                                 Focus();
                                 SelectAll();
@@ -402,8 +402,8 @@ namespace LanviVio.TalreNix
                         {
 
                             // Same pattern as Municipio. The field is cleared when ValidaCNAE
-                            // returns true.
-                            if (ValidaCNAE(Text))
+                            // returns false.
+                            if (!ValidaCNAE(Text))
                             {
                                 Text = "";
                                 Focus();
@@ -414,7 +414,7 @@ namespace LanviVio.TalreNix
                         }
                     case "NatJuridica":
                         {
-                            if (ValidaNatJuridica(Text))
+                            if (!ValidaNatJuridica(Text))
                             {
                                 Text = "";
                                 Focus();
@@ -425,7 +425,7 @@ namespace LanviVio.TalreNix
                         }
                     case "Ncm":
                         {
-                            if (ValidaNcm(Text))
+                            if (!ValidaNcm(Text))
                             {
                                 Text = "";
                                 Focus();
@@ -607,6 +607,8 @@ namespace LanviVio.TalreNix
             cnpj = cnpj.Replace(".", "").Replace("-", "").Replace("/", "").Replace("_", "");
             if (cnpj.Length != 14)
                 return false;
+            if (cnpj.Any(c => c < '0' || c > '9'))
+                return false;
 
             tempCnpj = cnpj.Substring(0, 12);
             soma = 0;
@@ -670,6 +672,8 @@ namespace LanviVio.TalreNix
             cpf = cpf.Replace(".", "").Replace("-", "");
             if (cpf.Length != 11)
                 return false;
+            if (cpf.Any(c => c < '0' || c > '9'))
+                return false;
 
             string tempCpf = cpf.Substring(0, 9);
             soma = 0;
@@ -712,9 +716,9 @@ namespace LanviVio.TalreNix
         #region " VALIDA CEI "
 
         /// <summary>
-        /// Expects 12 digits once dots and dashes are removed. Only the first 10 are weighted by
+        /// Expects 12 digits once dots and dashes are removed. The first 11 are weighted by
         /// the digit string in peso. The last digit (index 11) is compared with 10 minus the final
-        /// units value.
+        /// units value, where 10 counts as 0.
         /// </summary>
         private static bool ValidarCei(string cei)
         {
@@ -725,25 +729,27 @@ namespace LanviVio.TalreNix
             cei = cei.Replace(".", "").Replace("-", "");
             if (cei.Length != 12)
                 return false;
+            if (cei.Any(c => c < '0' || c > '9'))
+                return false;
 
             string peso = "74185216374";
             int soma = 0;
 
-            for (int i = 1; i <= 10; i++)
+            for (int i = 1; i <= 11; i++)
             {
                 int multiplicador = System.Convert.ToInt32(peso.Substring(i - 1, 1));
                 int numero = System.Convert.ToInt32(cei.Substring(i - 1, 1));
                 soma = soma + (multiplicador * numero);
             }
 
-            // Math.Round uses round-half-to-even by default, so a sum ending in 5 may round down.
-            int resto = (int)System.Math.Round(soma / 10d);
-            int resto2 = (int)System.Math.Round(soma - ((soma / 10d) * 10d));
+            // Integer division and remainder split the sum into its tens and units.
+            int resto = soma / 10;
+            int resto2 = soma % 10;
             soma = resto + resto2;
-            resto2 = (int)System.Math.Round(soma - ((soma / 10d) * 10d));
+            resto2 = soma % 10;
 
             int ultimoDigito = System.Convert.ToInt32(cei.Substring(11, 1));
-            int digito = 10 - resto2;
+            int digito = (10 - resto2) % 10;
 
             return ultimoDigito == digito;
         }
@@ -752,17 +758,19 @@ namespace LanviVio.TalreNix
         #region " VALIDA PIS "
 
         /// <summary>
-        /// The length is checked before separators are removed, so the raw text must be exactly 11
-        /// characters. Weights 3,2,9..2 cover the first 10 digits. Remainder 0 or 1 gives 0,
+        /// Either the raw text or the text without separators must be exactly 11 characters.
+        /// Weights 3,2,9..2 cover the first 10 digits. Remainder 0 or 1 gives 0,
         /// otherwise 11 minus the remainder.
         /// </summary>
         private static bool ValidarPis(string pis)
             {
                 int[] pesos = new[] { 3, 2, 9, 8, 7, 6, 5, 4, 3, 2 };
-                if (pis.Trim().Length != 11)
+                if (pis.Trim().Length != 11 && pis.Trim().Replace("-", "").Replace(".", "").Length != 11)
                     return false;
                 pis = pis.Trim();
                 pis = pis.Replace("-", "").Replace(".", "").PadLeft(11, '0');
+                if (pis.Any(c => c < '0' || c > '9'))
+                    return false;
                 int soma = 0;
                 for (int i = 0; i <= 9; i++)
                     soma = soma + (int.Parse(pis[i].ToString()) * pesos[i]);
@@ -1034,8 +1042,8 @@ namespace LanviVio.TalreNix
         #region " VERIFICA MUNICIPIO "
 
         /// <summary>
-        /// Counts digits after removing dots and dashes. Empty returns true. Any non-empty value
-        /// returns false, and a message is shown only when the length is not 7.
+        /// Counts digits after removing dots and dashes. Empty returns true. A non-empty value
+        /// whose length is not 7 shows a message and returns false.
         /// </summary>
         private static bool ValidaMunicipio(string Municipio)
         {
@@ -1046,9 +1054,8 @@ namespace LanviVio.TalreNix
                 if (Municipio.ToString().Length != 7)
                 {
                     MsgBox("Codigo Municipio Invalido!!", MsgBoxStyle.Critical, "Erro Código Município!");
+                    return false;
                 }
-
-                return false;
             }
 
             return true;
@@ -1071,9 +1078,8 @@ namespace LanviVio.TalreNix
                 if (Cnae.ToString().Length != 7)
                 {
                     MsgBox("Codigo CNAE Invalido!!", MsgBoxStyle.Critical, "Erro Código CNAE!");
+                    return false;
                 }
-
-                return false;
             }
 
             return true;
@@ -1097,9 +1103,8 @@ namespace LanviVio.TalreNix
                 if (Natureza.ToString().Length != 4)
                 {
                     MsgBox("Codigo Natureza Juridica  Invalida!!", MsgBoxStyle.Critical, "Erro Código Natureza Juridica!");
+                    return false;
                 }
-
-                return false;
             }
 
             return true;
@@ -1110,14 +1115,14 @@ namespace LanviVio.TalreNix
         #region " VERIFICA NATUREZA NCM "
 
         /// <summary>
-        /// Empty passes. Otherwise exactly 10 characters are required after removing dots.
+        /// Empty passes. Otherwise exactly 8 characters are required after removing dots.
         /// </summary>
         private static bool ValidaNcm(string Ncm)
 
         {
             Ncm = Ncm.Trim();
             Ncm = Ncm.Replace(".", "");
-            if (Ncm.ToString().Length != 0 && Ncm.ToString().Length != 10)
+            if (Ncm.ToString().Length != 0 && Ncm.ToString().Length != 8)
             {
                 MsgBox("NCM Inválido!!", MsgBoxStyle.Critical, "Erro NCM!");
                 return false;
@@ -1368,10 +1373,10 @@ namespace LanviVio.TalreNix
                 {
                     if (Keyascii == 44)
                     {
-                        if (this.Text.Length <= 4)
+                        if (this.Text.Length == 4)
                         {
-                            // Substring(2, 2) assumes the text has at least four characters in the
-                            // form "0,dd". Shorter text throws here.
+                            // Substring(2, 2) assumes the text has four characters in the form
+                            // "0,dd". Shorter text is skipped.
                             if (Conversions.ToDouble(this.Text.Substring(2, 2)) > 0d && Conversions.ToDouble(this.Text.Substring(2, 2)) < 99d)
                             {
                                 this.Text = String.Format("{0:N}", Conversions.ToDouble(this.Text) * 100d);
@@ -1407,7 +1412,7 @@ namespace LanviVio.TalreNix
                 // Looks at the character left of the caret before the edit. If it is a separator,
                 // the backspace will remove it, and the mask routine must remove the neighbouring
                 // digit as well.
-                if (this.SelectionStart > 0)
+                if (_backspace && this.SelectionStart > 0)
                 {
                     if (Conversions.ToString(this.Text[this.SelectionStart - 1]) == ".")
                     {
@@ -1432,13 +1437,13 @@ namespace LanviVio.TalreNix
             }
             else if (m_TipoValidacao == "Decimal3")
             {
-                // The Decimal3 comma shortcut expects text of the form "0,ddd" with at least five
+                // The Decimal3 comma shortcut expects text of the form "0,ddd" with five
                 // characters.
                 IntSelecao = this.SelectionStart;
                 short Keyascii = Convert.ToInt16(Strings.Asc(e.KeyChar));
                 if (Keyascii == 44)
                 {
-                    if (this.Text.Length <= 5)
+                    if (this.Text.Length == 5)
                     {
                         if (Conversions.ToDouble(this.Text.Substring(2, 3)) > 0d && Conversions.ToDouble(this.Text.Substring(2, 3)) < 999d)
                         {
@@ -1469,7 +1474,7 @@ namespace LanviVio.TalreNix
 
                 Keyascii = SomenteNumeros(Keyascii);
 
-                if (this.SelectionStart > 0)
+                if (_backspace && this.SelectionStart > 0)
                 {
                     if (Conversions.ToString(this.Text[this.SelectionStart - 1]) == ".")
                     {
@@ -1498,7 +1503,7 @@ namespace LanviVio.TalreNix
                 short Keyascii = Convert.ToInt16(Strings.Asc(e.KeyChar));
                 if (Keyascii == 44)
                 {
-                    if (this.Text.Length <= 6)
+                    if (this.Text.Length == 6)
                     {
                         if (Conversions.ToDouble(this.Text.Substring(2, 4)) > 0d && Conversions.ToDouble(this.Text.Substring(2, 4)) < 9999d)
                         {
@@ -1528,8 +1533,6 @@ namespace LanviVio.TalreNix
 
                 Keyascii = SomenteNumeros(Keyascii);
 
-                // Unlike Moeda and Decimal3, Decimal4 and Decimal6 record the separator next to
-                // the caret only on backspace.
                 if (_backspace)
                 {
 
@@ -1559,7 +1562,7 @@ namespace LanviVio.TalreNix
                 {
                     if (Keyascii == 44)
                     {
-                        if (this.Text.Length <= 8)
+                        if (this.Text.Length == 8)
                         {
                             if (Conversions.ToDouble(this.Text.Substring(2, 6)) > 0d && Conversions.ToDouble(this.Text.Substring(2, 6)) < 999999d)
                             {
