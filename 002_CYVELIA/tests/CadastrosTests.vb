@@ -169,6 +169,9 @@ Public Class CadastrosTests
                    Dim msgs = Ui.Responder()
                    Ui.Entrar("comprovantes@empresaa.example", "senha6")
                    Dim f = Application.OpenForms.OfType(Of FrmVerbasNaoIdentificadas)().Single()
+                   Dim protegido = Function(nome As String) GetType(Control).GetMethod(nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                   protegido("OnKeyPress").Invoke(f.txtValorVerba, {New KeyPressEventArgs(","c)})
+                   Assert.Equal("", f.txtValorVerba.Text)
                    f.BtnSelecionarComprovantes.PerformClick()
                    Assert.Equal(3, f.lstNaoIdentificados.Rows.Count)
                    f.txtClienteNaoIdentificados.Text = "SEG"
@@ -184,6 +187,9 @@ Public Class CadastrosTests
                    f.BtnIdentificarVerbas.PerformClick()
                    Assert.Equal({"Confirma a Identificação das Verbas Selecionadas com o Comprovante Selecionado ?", "Verba Identificada com Sucesso !"}, msgs)
                    Assert.Equal(0, f.lstNaoIdentificados.Rows.Count)
+                   f.TxtCNPJ.Text = "11.222.333/000 18"
+                   protegido("OnValidating").Invoke(f.TxtCNPJ, {New ComponentModel.CancelEventArgs()})
+                   Assert.Equal("CNPJ Inválido!!!", msgs.Last())
                End Sub)
         Assert.Equal("http://verbas.empresa.example/comprovantes/comprovante_1002_200.pdf", IO.File.ReadAllText(abertos).Trim())
         Assert.Equal(1, Ui.Sql("select id from tbl_pedverbas where id = 2 and comprovante like '%comprovante_1002_200.pdf' and dtPgto is not null").Rows.Count)
