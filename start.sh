@@ -6,5 +6,5 @@ set -euo pipefail
 cd "$(dirname "$0")"
 bash .ci/setup.sh
 export LANG=pt_BR.UTF-8 MONO_IOMAP=all
-cd 002_CYVELIA/src/bin/Debug/net48
+cd CYVELIA/src/bin/Debug/net48
 if [ -n "${DISPLAY:-}" ]; then exec mono CYVELIA.exe "$@"; else exec xvfb-run -a mono CYVELIA.exe "$@"; fi

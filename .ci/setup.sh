@@ -16,10 +16,10 @@ fi
 # The forced update saves the installer on the desktop.
 mkdir -p "$HOME/Desktop"
 gcc -shared -fPIC -O2 -o stubs/kernel32/libKernel32.so stubs/kernel32/kernel32.c
-bash 002_CYVELIA/db/setup.sh
+bash CYVELIA/db/setup.sh
 bash stubs/erp/setup.sh
 bash stubs/servers/start.sh
 [ ! -f stubs/printer/setup.sh ] || bash stubs/printer/setup.sh
-dotnet build 002_CYVELIA/tests -v q -nologo
+dotnet build CYVELIA/tests -v q -nologo
 # The program's server settings point at this machine.
-sed -i 's/203\.0\.113\.10\|192\.168\.2\.164/127.0.0.1/' 002_CYVELIA/src/bin/Debug/net48/CYVELIA.exe.config
+sed -i 's/203\.0\.113\.10\|192\.168\.2\.164/127.0.0.1/' CYVELIA/src/bin/Debug/net48/CYVELIA.exe.config

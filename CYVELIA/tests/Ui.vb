@@ -23,7 +23,7 @@ Public Module Ui
 
     Private Function AcharRaiz() As String
         Dim d As String = IO.Path.GetDirectoryName(New Uri(GetType(Ui).Assembly.CodeBase).LocalPath)
-        While d IsNot Nothing AndAlso Not IO.Directory.Exists(IO.Path.Combine(d, "002_CYVELIA"))
+        While d IsNot Nothing AndAlso Not IO.Directory.Exists(IO.Path.Combine(d, "CYVELIA"))
             d = IO.Path.GetDirectoryName(d)
         End While
         Return d
@@ -98,7 +98,7 @@ Public Module Ui
 
     ''' <summary>Reloads the database's schema and seed.</summary>
     Public Sub ResetDb()
-        Dim p As Process = Process.Start(New ProcessStartInfo("bash", IO.Path.Combine(Raiz, "002_CYVELIA", "db", "setup.sh")) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim p As Process = Process.Start(New ProcessStartInfo("bash", IO.Path.Combine(Raiz, "CYVELIA", "db", "setup.sh")) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         p.StandardOutput.ReadToEnd()
         p.WaitForExit()
         If p.ExitCode <> 0 Then Throw New Exception("db/setup.sh failed")
