@@ -1,4 +1,4 @@
-''' <summary>frmSelVerbasPendentesAprovacaoAutomatica (issue 8): last month's pending verbas with their real
+''' <summary>frmSelVerbasPendentesAprovacaoAutomatica: last month's pending verbas with their real
 ''' sales, approving those that met their target.</summary>
 Public Class AprovacaoAutomaticaTests
 

@@ -1,4 +1,4 @@
-''' <summary>Issue 12: the registers and small screens the main window opens.</summary>
+''' <summary>The registers and small screens the main window opens.</summary>
 Public Class CadastrosTests
     ''' <summary>Where the mail/FTP/opener stand-ins keep what they get (stubs/servers/start.sh's default).</summary>
     Public Sub New()

@@ -1,4 +1,4 @@
-''' <summary>The ERP jobs (issue 10): FrmServidor's two workers, frmSincronizaVendasOracle and FrmConsulta,
+''' <summary>The ERP jobs: FrmServidor's two workers, frmSincronizaVendasOracle and FrmConsulta,
 ''' on the seeded ERP stand-in (stubs/erp), and the Oracle SQL the stand-in runs through ConexaoOracle.</summary>
 Public Class ErpTests
 

@@ -1,4 +1,4 @@
-''' <summary>Issue 7: frmSelVerbasPendentes (the verbas to approve) and frmGerentesModal, driven through their own controls.</summary>
+''' <summary>frmSelVerbasPendentes (the verbas to approve) and frmGerentesModal, driven through their own controls.</summary>
 Public Class VerbasPendentesTests
 
     ''' <summary>Where the Excel and xdg-open stand-ins write (stubs/servers/start.sh's default).</summary>

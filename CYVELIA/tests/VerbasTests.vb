@@ -1,4 +1,4 @@
-''' <summary>Issue 6: frmVerbas, where a representative enters a verba request, driven through its own controls.</summary>
+''' <summary>frmVerbas, where a representative enters a verba request, driven through its own controls.</summary>
 Public Class VerbasTests
 
     ''' <summary>Logs in as the representative (rca 101, supervisor 10) and opens frmVerbas from the main window.</summary>
