@@ -23,10 +23,10 @@ namespace LanviVio
         /// </summary>
         public TabControlTalreNix()
         {
-            Disposed += VertTabControl_Disposed;
-            DrawItem += VertTabControl_DrawItem;
-            MouseLeave += VertTabControl_MouseLeave;
-            MouseMove += VertTabControl_MouseMove;
+            Disposed += TabControlTalreNix_Disposed;
+            DrawItem += TabControlTalreNix_DrawItem;
+            MouseLeave += TabControlTalreNix_MouseLeave;
+            MouseMove += TabControlTalreNix_MouseMove;
 
             _HotIndex = -1;
 
@@ -156,12 +156,12 @@ namespace LanviVio
             }
         }
 
-        private void VertTabControl_Disposed(object sender, EventArgs e)
+        private void TabControlTalreNix_Disposed(object sender, EventArgs e)
         {
             _HotBrush.Dispose();
         }
 
-        private void VertTabControl_DrawItem(object sender, DrawItemEventArgs e)
+        private void TabControlTalreNix_DrawItem(object sender, DrawItemEventArgs e)
         {
             // Each tab's background is cleared first so text from earlier hot or normal draws does
             // not overlap.
@@ -188,7 +188,7 @@ namespace LanviVio
             stringFormat.Dispose();
         }
 
-        private void VertTabControl_MouseLeave(object sender, EventArgs e)
+        private void TabControlTalreNix_MouseLeave(object sender, EventArgs e)
         {
             if (HotTrack && _HotIndex != -1)
             {
@@ -200,7 +200,7 @@ namespace LanviVio
             }
         }
 
-        private void VertTabControl_MouseMove(object sender, MouseEventArgs e)
+        private void TabControlTalreNix_MouseMove(object sender, MouseEventArgs e)
         {
             if (HotTrack)
             {

@@ -47,9 +47,6 @@ namespace LanviVio.TalreNix
             _Delete = false;
             m_TipoValidacao = "Default";
         }
-        ~TextBoxTalreNix()
-        {
-        }
 
         public bool Invalido
         {
@@ -71,11 +68,6 @@ namespace LanviVio.TalreNix
         /// </summary>
         public class Tipo : StringConverter
         {
-            // Methods
-            public Tipo()
-            {
-            }
-
             public override bool GetStandardValuesSupported(ITypeDescriptorContext context)
             {
                 return true;
@@ -218,15 +210,6 @@ namespace LanviVio.TalreNix
             }
         }
 
-        protected override void OnCreateControl()
-        {
-            base.OnCreateControl();
-        }
-
-        protected override void OnTextChanged(EventArgs e)
-        {
-            base.OnTextChanged(e);
-        }
         /// <summary>
         /// Draws the text at the top-left before the base paint. The base OnPaint runs only when
         /// the control is user-painted.
@@ -318,8 +301,8 @@ namespace LanviVio.TalreNix
                                 // A valid PIS is reformatted through a number built from its
                                 // digits. The zero placeholders keep leading zeros, and the
                                 // pattern lays out eleven digit positions.
-                                double tempoTexto = Conversions.ToDouble(LimpaIdentificador(Text));
-                                Text = Strings.Format(tempoTexto, @"000\.0000\.000\-0");
+                                double numeroPis = Conversions.ToDouble(LimpaIdentificador(Text));
+                                Text = Strings.Format(numeroPis, @"000\.0000\.000\-0");
                             }
                             else
                             {
@@ -512,12 +495,12 @@ namespace LanviVio.TalreNix
             }
             else
             {
-                strTexto = strTexto.ToString().PadLeft(8, '0');
+                strTexto = strTexto.PadLeft(8, '0');
             }
 
-            string mascaraCEP = strTexto.ToString().Insert(2, ".");
+            string mascaraCEP = strTexto.Insert(2, ".");
             // Index 6 already counts the dot inserted at index 2.
-            mascaraCEP = mascaraCEP.ToString().Insert(6, "-");
+            mascaraCEP = mascaraCEP.Insert(6, "-");
             return mascaraCEP;
         }
 
@@ -554,8 +537,6 @@ namespace LanviVio.TalreNix
         /// </summary>
         public static string LimpaIdentificador(string strNumero)
         {
-            string LimpaIdentificadorRet;
-
             try
             {
                 int intLen;
@@ -575,9 +556,7 @@ namespace LanviVio.TalreNix
                     intPos = intPos + 1;
                 }
 
-                LimpaIdentificadorRet = strTexto;
-
-                return LimpaIdentificadorRet;
+                return strTexto;
             }
             catch (Exception)
             {
@@ -597,7 +576,7 @@ namespace LanviVio.TalreNix
         private static bool ValidarCnpj(string cnpj)
         {
 
-            int[] multipicador1 = new[] { 5, 4, 3, 2, 9, 8, 7, 6, 5, 4, 3, 2 };
+            int[] multiplicador1 = new[] { 5, 4, 3, 2, 9, 8, 7, 6, 5, 4, 3, 2 };
             int[] multiplicador2 = new[] { 6, 5, 4, 3, 2, 9, 8, 7, 6, 5, 4, 3, 2 };
             int soma;
             int resto;
@@ -614,7 +593,7 @@ namespace LanviVio.TalreNix
             soma = 0;
 
             for (int i = 0; i <= 11; i++)
-                soma = soma + (int.Parse(tempCnpj[i].ToString()) * multipicador1[i]);
+                soma = soma + (int.Parse(tempCnpj[i].ToString()) * multiplicador1[i]);
 
             // Remainder 0 or 1 gives digit 0, otherwise 11 minus the remainder. For example, a sum
             // of 101 gives 101 % 11 = 2, so the digit is 9.
@@ -743,13 +722,13 @@ namespace LanviVio.TalreNix
             }
 
             // Integer division and remainder split the sum into its tens and units.
-            int resto = soma / 10;
-            int resto2 = soma % 10;
-            soma = resto + resto2;
-            resto2 = soma % 10;
+            int dezenas = soma / 10;
+            int unidades = soma % 10;
+            soma = dezenas + unidades;
+            unidades = soma % 10;
 
             int ultimoDigito = System.Convert.ToInt32(cei.Substring(11, 1));
-            int digito = (10 - resto2) % 10;
+            int digito = (10 - unidades) % 10;
 
             return ultimoDigito == digito;
         }
@@ -800,52 +779,52 @@ namespace LanviVio.TalreNix
         private static bool IsEmail(string Email)
         {
             bool IsEmailRet = false;
-            int d;
-            bool BooPos;
+            int qtdArroba;
+            bool BooCaractereInvalido;
             int I;
             string LetraEmail;
-            bool stop_Renamed = default;
+            bool booFormatoInvalido = default;
             if (Email != "" & (InStr(1, Email, "@", CompareMethod.Binary) > 0 & InStr(1, Email, ".", CompareMethod.Binary) > 0))
             {
-                d = 0;
-                BooPos = false;
+                qtdArroba = 0;
+                BooCaractereInvalido = false;
                 int tam = Len(Email);
                 for (I = 1; I <= tam; I++)
                 {
                     LetraEmail = Mid(Email, I, 1);
                     if (LetraEmail == "@")
-                        d = d + 1;
+                        qtdArroba = qtdArroba + 1;
                     // The ordinal ranges reject space through ',', ':' through '?', '[' through
                     // '^', '/', '`', and everything from '{' upward. The last range also rejects
                     // all non-ASCII letters.
                     if (string.CompareOrdinal(LetraEmail, " ") >= 0 & string.CompareOrdinal(LetraEmail, ",") <= 0)
-                        BooPos = true;
+                        BooCaractereInvalido = true;
                     if (LetraEmail == "/" | LetraEmail == "`" | string.CompareOrdinal(LetraEmail, "{") >= 0)
-                        BooPos = true;
+                        BooCaractereInvalido = true;
                     if (string.CompareOrdinal(LetraEmail, ":") >= 0 & string.CompareOrdinal(LetraEmail, "?") <= 0)
-                        BooPos = true;
+                        BooCaractereInvalido = true;
                     if (string.CompareOrdinal(LetraEmail, "[") >= 0 & string.CompareOrdinal(LetraEmail, "^") <= 0)
-                        BooPos = true;
+                        BooCaractereInvalido = true;
                 }
 
-                if (d == 1 & !BooPos)
+                if (qtdArroba == 1 & !BooCaractereInvalido)
                 {
-                    stop_Renamed = false;
+                    booFormatoInvalido = false;
                     string[] PosEmail = Split(Email, "@");
                     string Conta = PosEmail[0]; 
                     string Servidor = PosEmail[1];
                     if (Conta == "" | Servidor == "")
-                        stop_Renamed = true;
+                        booFormatoInvalido = true;
                     if (Mid(Servidor, 1, 1) == ".")
-                        stop_Renamed = true;
+                        booFormatoInvalido = true;
                     if (Mid(Servidor, Len(Servidor), 1) == ".")
-                        stop_Renamed = true;
-                    // Set true here, then overridden by stop_Renamed after the block.
+                        booFormatoInvalido = true;
+                    // Set true here, then overridden by booFormatoInvalido after the block.
                     IsEmailRet = true;
                 }
             }
 
-            if (stop_Renamed)
+            if (booFormatoInvalido)
                 IsEmailRet = false;
             return IsEmailRet;
         }
@@ -861,7 +840,7 @@ namespace LanviVio.TalreNix
         {
             Celular = Celular.Trim();
             Celular = Celular.Replace("(", "").Replace(")", "").Replace("-", "").Replace(" ", "");
-            if (Celular.ToString().Length != 0 && Celular.ToString().Length != 11)
+            if (Celular.Length != 0 && Celular.Length != 11)
             {
                 MsgBox("Número de \"Celular\" incorreto!\r\nDigite o DDD + o Número.\r\nEx: (11) 99999-9999 (somente os números)!", MsgBoxStyle.Critical, "Erro Nº Telefone!");
                 return false;
@@ -880,7 +859,7 @@ namespace LanviVio.TalreNix
         {
             Telefone = Telefone.Trim();
             Telefone = Telefone.Replace("(", "").Replace(")", "").Replace("-", "").Replace(" ", "");
-            if (Telefone.ToString().Length != 0 && Telefone.ToString().Length != 10)
+            if (Telefone.Length != 0 && Telefone.Length != 10)
             {
                 MsgBox("Número de \"Telefone\" incorreto!\r\nDigite o DDD + o Número.\r\nEx: (11) 4324-4444 (somente os 10 dígitos)!", MsgBoxStyle.Critical, "Erro Nº Telefone!");
                 return false;
@@ -899,23 +878,18 @@ namespace LanviVio.TalreNix
         /// </summary>
         private static bool IsData(string DataPar)
         {
-            bool IsDataRet = default;
             try
             {
                 if (Information.IsDate(Conversions.ToDate(DataPar)))
                 {
-                    IsDataRet = true;
-                    return IsDataRet;
+                    return true;
                 }
 
-                IsDataRet = false;
-
-                return IsDataRet;
+                return false;
             }
             catch (Exception)
             {
-                IsDataRet = false;
-                return IsDataRet;
+                return false;
             }
         }
         #endregion " VALIDA DATA "
@@ -1010,12 +984,12 @@ namespace LanviVio.TalreNix
 
         /// <summary>
         /// Checks only the length of the masked text: "00.000-000" is 10 characters. The IsNothing
-        /// branch cannot be reached after Cep.ToString() has succeeded.
+        /// branch cannot be reached after Cep.Length has been read.
         /// </summary>
         private static bool ValidaCep(string Cep)
         {
             bool ValidaCepRet = default;
-            if (Cep.ToString().Length != 10)
+            if (Cep.Length != 10)
             {
                 MsgBox("Cep incorreto!", Microsoft.VisualBasic.MsgBoxStyle.YesNo | Microsoft.VisualBasic.MsgBoxStyle.Question, "Erro de Cep");
                 ValidaCepRet = false;
@@ -1029,7 +1003,7 @@ namespace LanviVio.TalreNix
                         ValidaCepRet = false;
                     }
                 }
-                else if (Cep.ToString().Length == 10)
+                else if (Cep.Length == 10)
                 {
                     ValidaCepRet = true;
                 }
@@ -1049,9 +1023,9 @@ namespace LanviVio.TalreNix
         {
             Municipio = Municipio.Trim();
             Municipio = Municipio.Replace(".", "").Replace("-", "");
-            if (Municipio.ToString().Length != 0)
+            if (Municipio.Length != 0)
             {
-                if (Municipio.ToString().Length != 7)
+                if (Municipio.Length != 7)
                 {
                     MsgBox("Codigo Municipio Invalido!!", MsgBoxStyle.Critical, "Erro Código Município!");
                     return false;
@@ -1073,9 +1047,9 @@ namespace LanviVio.TalreNix
         {
             Cnae = Cnae.Trim();
             Cnae = Cnae.Replace(".", "").Replace("-", "").Replace("/", "");
-            if (Cnae.ToString().Length != 0)
+            if (Cnae.Length != 0)
             {
-                if (Cnae.ToString().Length != 7)
+                if (Cnae.Length != 7)
                 {
                     MsgBox("Codigo CNAE Invalido!!", MsgBoxStyle.Critical, "Erro Código CNAE!");
                     return false;
@@ -1098,9 +1072,9 @@ namespace LanviVio.TalreNix
         {
             Natureza = Natureza.Trim();
             Natureza = Natureza.Replace("-", "");
-            if (Natureza.ToString().Length != 0)
+            if (Natureza.Length != 0)
             {
-                if (Natureza.ToString().Length != 4)
+                if (Natureza.Length != 4)
                 {
                     MsgBox("Codigo Natureza Juridica  Invalida!!", MsgBoxStyle.Critical, "Erro Código Natureza Juridica!");
                     return false;
@@ -1122,7 +1096,7 @@ namespace LanviVio.TalreNix
         {
             Ncm = Ncm.Trim();
             Ncm = Ncm.Replace(".", "");
-            if (Ncm.ToString().Length != 0 && Ncm.ToString().Length != 8)
+            if (Ncm.Length != 0 && Ncm.Length != 8)
             {
                 MsgBox("NCM Inválido!!", MsgBoxStyle.Critical, "Erro NCM!");
                 return false;
@@ -1143,9 +1117,9 @@ namespace LanviVio.TalreNix
         {
             CFOP = CFOP.Trim();
             CFOP = CFOP.Replace(".", "");
-            if (CFOP.ToString().Length != 0 && CFOP != "0")
+            if (CFOP.Length != 0 && CFOP != "0")
             {
-                if (CFOP.ToString().Length != 4)
+                if (CFOP.Length != 4)
                 {
                     MsgBox("CFOP Inválido!!", MsgBoxStyle.Critical, "Erro CFOP!");
                     return false;
@@ -1173,9 +1147,9 @@ namespace LanviVio.TalreNix
         {
             CFOP = CFOP.Trim();
             CFOP = CFOP.Replace(".", "");
-            if (CFOP.ToString().Length != 0 && CFOP != "0")
+            if (CFOP.Length != 0 && CFOP != "0")
             {
-                if (CFOP.ToString().Length != 4)
+                if (CFOP.Length != 4)
                 {
                     MsgBox("CFOP Inválido!!", MsgBoxStyle.Critical, "Erro CFOP!");
                     return false;
@@ -1204,9 +1178,9 @@ namespace LanviVio.TalreNix
         {
             CFOP = CFOP.Trim();
             CFOP = CFOP.Replace(".", "");
-            if (CFOP.ToString().Length != 0 && CFOP != "0")
+            if (CFOP.Length != 0 && CFOP != "0")
             {
-                if (CFOP.ToString().Length != 4)
+                if (CFOP.Length != 4)
                 {
                     MsgBox("CFOP Inválido!!", MsgBoxStyle.Critical, "Erro CFOP!");
                     return false;
@@ -1223,14 +1197,14 @@ namespace LanviVio.TalreNix
         /// <summary>
         /// Empty passes. Otherwise exactly 6 characters are required after removing dots.
         /// </summary>
-        private static bool ValidaMaskCondominio(string Natureza)
+        private static bool ValidaMaskCondominio(string Condominio)
 
         {
-            Natureza = Natureza.Trim();
-            Natureza = Natureza.Replace(".", "");
-            if (Natureza.ToString().Length != 0)
+            Condominio = Condominio.Trim();
+            Condominio = Condominio.Replace(".", "");
+            if (Condominio.Length != 0)
             {
-                if (Natureza.ToString().Length != 6)
+                if (Condominio.Length != 6)
                 {
                     MsgBox("Código Conta Invalida!!", MsgBoxStyle.Critical, "Erro Conta Condomínio !");
                     return false;
@@ -1251,9 +1225,9 @@ namespace LanviVio.TalreNix
         {
             Controle = Controle.Trim();
             Controle = Controle.Replace(".", "");
-            if (Controle.ToString().Length != 0)
+            if (Controle.Length != 0)
             {
-                if (Controle.ToString().Length != 7)
+                if (Controle.Length != 7)
                 {
                     MsgBox("Código Controle Invalido!!", MsgBoxStyle.Critical, "Erro Código Controle!");
                     return false;
@@ -1269,14 +1243,14 @@ namespace LanviVio.TalreNix
         /// <summary>
         /// Empty passes. Otherwise exactly 6 digits are required after removing dots and dashes.
         /// </summary>
-        private static bool ValidaCBO(string Controle)
+        private static bool ValidaCBO(string Cbo)
 
         {
-            Controle = Controle.Trim();
-            Controle = Controle.Replace(".", "").Replace("-", "");
-            if (Controle.ToString().Length != 0)
+            Cbo = Cbo.Trim();
+            Cbo = Cbo.Replace(".", "").Replace("-", "");
+            if (Cbo.Length != 0)
             {
-                if (Controle.ToString().Length != 6)
+                if (Cbo.Length != 6)
                 {
                     MsgBox("CBO Invalido!!", MsgBoxStyle.Critical, "Erro CBO!");
                     return false;
@@ -1371,16 +1345,13 @@ namespace LanviVio.TalreNix
                 // before the comma.
                 if (Keyascii == 44)
                 {
-                    if (Keyascii == 44)
+                    if (this.Text.Length == 4)
                     {
-                        if (this.Text.Length == 4)
+                        // Substring(2, 2) assumes the text has four characters in the form
+                        // "0,dd". Shorter text is skipped.
+                        if (Conversions.ToDouble(this.Text.Substring(2, 2)) > 0d && Conversions.ToDouble(this.Text.Substring(2, 2)) < 99d)
                         {
-                            // Substring(2, 2) assumes the text has four characters in the form
-                            // "0,dd". Shorter text is skipped.
-                            if (Conversions.ToDouble(this.Text.Substring(2, 2)) > 0d && Conversions.ToDouble(this.Text.Substring(2, 2)) < 99d)
-                            {
-                                this.Text = String.Format("{0:N}", Conversions.ToDouble(this.Text) * 100d);
-                            }
+                            this.Text = String.Format("{0:N}", Conversions.ToDouble(this.Text) * 100d);
                         }
                     }
 
@@ -1560,15 +1531,12 @@ namespace LanviVio.TalreNix
                 short Keyascii = Convert.ToInt16(Strings.Asc(e.KeyChar));
                 if (Keyascii == 44)
                 {
-                    if (Keyascii == 44)
+                    if (this.Text.Length == 8)
                     {
-                        if (this.Text.Length == 8)
+                        if (Conversions.ToDouble(this.Text.Substring(2, 6)) > 0d && Conversions.ToDouble(this.Text.Substring(2, 6)) < 999999d)
                         {
-                            if (Conversions.ToDouble(this.Text.Substring(2, 6)) > 0d && Conversions.ToDouble(this.Text.Substring(2, 6)) < 999999d)
-                            {
-                                this.Text = String.Format("{0:N6}", Conversions.ToDouble(this.Text) * 1000000d);
-                            } 
-                        }
+                            this.Text = String.Format("{0:N6}", Conversions.ToDouble(this.Text) * 1000000d);
+                        } 
                     }
 
                     if (this.Text.Length == 8)
@@ -1786,19 +1754,19 @@ namespace LanviVio.TalreNix
                 if (this.SelectionStart != 0)
                     IntSelecao = this.SelectionStart;
 
-                var MoedaTemp = Strings.Split(Moeda.Text.ToString(), ",");
+                var MoedaTemp = Strings.Split(Moeda.Text, ",");
                 if (MoedaTemp.Length > 1)
                 {
-                    if (MoedaTemp[0].ToString() != "")
+                    if (MoedaTemp[0] != "")
                     {
                         if (MoedaTemp[0].Substring(0, 1) == ".")
                             MoedaTemp[0] = MoedaTemp[0].Remove(0, 1);
                         // With a zero integer part and fewer than two decimals left after a
                         // deletion, the decimals are left-padded so the cents keep their place.
                         // For example, "0,5" becomes "0,05".
-                        if (MoedaTemp[1].Length < 2 & Conversions.ToLong(MoedaTemp[0].ToString()) == 0L)
+                        if (MoedaTemp[1].Length < 2 & Conversions.ToLong(MoedaTemp[0]) == 0L)
                         {
-                            strValor = MoedaTemp[0].ToString() + "," + MoedaTemp[1].PadLeft(2, '0');
+                            strValor = MoedaTemp[0] + "," + MoedaTemp[1].PadLeft(2, '0');
                             IntSelecao = IntSelecao + 1;
                         }
                     }
@@ -1831,7 +1799,7 @@ namespace LanviVio.TalreNix
             {
                 if (this.SelectionStart > 0)
                     IntSelecao = this.SelectionStart;
-                var MoedaTemp = Strings.Split(Moeda.Text.ToString(), ",");
+                var MoedaTemp = Strings.Split(Moeda.Text, ",");
                 if (MoedaTemp.Count() > 1)
                 {
                     // A third decimal digit means a key was typed inside the decimals. The extra
@@ -1839,19 +1807,19 @@ namespace LanviVio.TalreNix
                     // zero the user did not type (BooDigitouZero false), it is also dropped.
                     if (MoedaTemp[1].Length > 2)
                     {
-                        if (MoedaTemp[0].ToString() != "0")
+                        if (MoedaTemp[0] != "0")
                         {
                             if (strValor.Length == 4 | (this.SelectionStart > 0 & this.SelectionStart <= 4))
                             {
-                                MoedaTemp[1] = MoedaTemp[1].ToString().Remove(MoedaTemp[1].Length-1, 1);
-                                strValor = String.Format("{0:N}", MoedaTemp[0].ToString() + MoedaTemp[1].ToString());
+                                MoedaTemp[1] = MoedaTemp[1].Remove(MoedaTemp[1].Length-1, 1);
+                                strValor = String.Format("{0:N}", MoedaTemp[0] + MoedaTemp[1]);
                             }
                             else if (strValor.Length == 5 | this.SelectionStart >= 5)
                             {
                                 if (MoedaTemp[1].Substring(2, 1) == "0" & BooDigitouZero == false)
                                 {
-                                    MoedaTemp[1] = MoedaTemp[1].ToString().Remove(MoedaTemp[1].Length - 1, 1);
-                                    strValor = String.Format("{0:N}", MoedaTemp[0].ToString() + MoedaTemp[1].ToString());
+                                    MoedaTemp[1] = MoedaTemp[1].Remove(MoedaTemp[1].Length - 1, 1);
+                                    strValor = String.Format("{0:N}", MoedaTemp[0] + MoedaTemp[1]);
                                 }
                             }
                         }
@@ -1859,7 +1827,7 @@ namespace LanviVio.TalreNix
                 }
                 else
                 {
-                    strValor = MoedaTemp[0].ToString();
+                    strValor = MoedaTemp[0];
                 }
             }
 
@@ -1887,9 +1855,9 @@ namespace LanviVio.TalreNix
                 if (_backspace)
                 {
                     var Tempo = Strings.Split(Moeda.Text, ",");
-                    if (Tempo[0].ToString() != "")
+                    if (Tempo[0] != "")
                     {
-                        if (Conversions.ToLong(Tempo[0].ToString()) > 0L)
+                        if (Conversions.ToLong(Tempo[0]) > 0L)
                         {
                             if (IntSelecao > Moeda.TextLength)
                                 this.SelectionStart = Moeda.TextLength;
@@ -1908,7 +1876,7 @@ namespace LanviVio.TalreNix
                 {
                     if (IntSelecao != 0)
                     {
-                        var Tempo = Strings.Split(Moeda.Text.ToString(), ".");
+                        var Tempo = Strings.Split(Moeda.Text, ".");
                         // Each group dot added by formatting lies left of the caret. Adding the
                         // number of dots moves the caret past them. For example, "1.234,56" splits
                         // into two parts, which adds 1.
@@ -1936,17 +1904,17 @@ namespace LanviVio.TalreNix
             {
                 if (this.SelectionStart != 0)
                     IntSelecao = this.SelectionStart;
-                var MoedaTemp = Strings.Split(Moeda.Text.ToString(), ",");
+                var MoedaTemp = Strings.Split(Moeda.Text, ",");
                 if (MoedaTemp.Length > 1)
                 {
-                    if (MoedaTemp[0].ToString() != "")
+                    if (MoedaTemp[0] != "")
                     {
                         if (MoedaTemp[0].Substring(0, 1) == ".")
                             MoedaTemp[0] = MoedaTemp[0].Remove(0, 1);
 
-                        if (MoedaTemp[1].Length < 3 & Conversions.ToLong(MoedaTemp[0].ToString()) == 0L)
+                        if (MoedaTemp[1].Length < 3 & Conversions.ToLong(MoedaTemp[0]) == 0L)
                         {
-                            strValor = MoedaTemp[0].ToString() + "," + MoedaTemp[1].PadLeft(3, '0');
+                            strValor = MoedaTemp[0] + "," + MoedaTemp[1].PadLeft(3, '0');
                             IntSelecao = IntSelecao + 1;
                         }
                     }
@@ -1979,7 +1947,7 @@ namespace LanviVio.TalreNix
             {
                 if (this.SelectionStart > 0)
                     IntSelecao = this.SelectionStart;
-                var MoedaTemp = Strings.Split(Moeda.Text.ToString(), ",");
+                var MoedaTemp = Strings.Split(Moeda.Text, ",");
                 if (MoedaTemp.Count() > 1)
                 {
 
@@ -1988,13 +1956,13 @@ namespace LanviVio.TalreNix
                         // With a zero integer part, a fourth decimal digit drops the leading
                         // decimal zero instead of the last digit, so digits keep shifting in from
                         // the right. For example, "0,0123" becomes "0,123".
-                        if (MoedaTemp[0].ToString() == "0")
+                        if (MoedaTemp[0] == "0")
                         {
 
                             if (MoedaTemp[1].Substring(0, 1) == "0")
                             {
-                                MoedaTemp[1] = MoedaTemp[1].ToString().Remove(0, 1);
-                                strValor = String.Format("{0:N3}", MoedaTemp[0].ToString() + MoedaTemp[1].ToString());
+                                MoedaTemp[1] = MoedaTemp[1].Remove(0, 1);
+                                strValor = String.Format("{0:N3}", MoedaTemp[0] + MoedaTemp[1]);
                             }
                         }
                         else
@@ -2003,15 +1971,15 @@ namespace LanviVio.TalreNix
                             if (strValor.Length == 5 | (this.SelectionStart > 0 & this.SelectionStart <= 5))
                             {
 
-                                MoedaTemp[1] = MoedaTemp[1].ToString().Remove(MoedaTemp[1].Length-1, 1);
-                                strValor = String.Format("{0:N3}", MoedaTemp[0].ToString() + MoedaTemp[1].ToString());
+                                MoedaTemp[1] = MoedaTemp[1].Remove(MoedaTemp[1].Length-1, 1);
+                                strValor = String.Format("{0:N3}", MoedaTemp[0] + MoedaTemp[1]);
                             }
                             else if (strValor.Length == 6 | this.SelectionStart >= 6)
                             {
                                 if (MoedaTemp[1].Substring(3, 1) == "0" & BooDigitouZero == false)
                                 {
-                                    MoedaTemp[1] = MoedaTemp[1].ToString().Remove(MoedaTemp[1].Length-1, 1);
-                                    strValor = String.Format("{0:N3}", MoedaTemp[0].ToString() + MoedaTemp[1].ToString());
+                                    MoedaTemp[1] = MoedaTemp[1].Remove(MoedaTemp[1].Length-1, 1);
+                                    strValor = String.Format("{0:N3}", MoedaTemp[0] + MoedaTemp[1]);
                                 }
                             }
                         }
@@ -2019,7 +1987,7 @@ namespace LanviVio.TalreNix
                 }
                 else
                 {
-                    strValor = MoedaTemp[0].ToString();
+                    strValor = MoedaTemp[0];
                 }
             }
             string strTempo = strValor.Replace(",", "").Replace(".", "");
@@ -2037,7 +2005,7 @@ namespace LanviVio.TalreNix
                 if (_backspace)
                 {
                     var Tempo = Strings.Split(Moeda.Text, ",");
-                    if (Conversions.ToLong(Tempo[0].ToString()) > 0L)
+                    if (Conversions.ToLong(Tempo[0]) > 0L)
                     {
                         if (IntSelecao > Moeda.TextLength)
                             this.SelectionStart = Moeda.TextLength;
@@ -2055,7 +2023,7 @@ namespace LanviVio.TalreNix
                 {
                     if (IntSelecao != 0)
                     {
-                        var Tempo = Strings.Split(Moeda.Text.ToString(), ".");
+                        var Tempo = Strings.Split(Moeda.Text, ".");
                         this.SelectionStart = IntSelecao + (Tempo.Length - 1);
                     }
                     else
@@ -2079,17 +2047,17 @@ namespace LanviVio.TalreNix
             {
                 if (this.SelectionStart != 0)
                     IntSelecao = this.SelectionStart;
-                var MoedaTemp = Strings.Split(Moeda.Text.ToString(), ",");
+                var MoedaTemp = Strings.Split(Moeda.Text, ",");
                 if (MoedaTemp.Length > 1)
                 {
-                    if (MoedaTemp[0].ToString() != "")
+                    if (MoedaTemp[0] != "")
                     {
                         if (MoedaTemp[0].Substring(0, 1) == ".")
                             MoedaTemp[0] = MoedaTemp[0].Remove(0, 1);
 
-                        if (MoedaTemp[1].Length < 4 & Conversions.ToLong(MoedaTemp[0].ToString()) == 0L)
+                        if (MoedaTemp[1].Length < 4 & Conversions.ToLong(MoedaTemp[0]) == 0L)
                         {
-                            strValor = MoedaTemp[0].ToString() + "," + MoedaTemp[1].PadLeft(4, '0');
+                            strValor = MoedaTemp[0] + "," + MoedaTemp[1].PadLeft(4, '0');
                             IntSelecao = IntSelecao + 1;
                         }
                     }
@@ -2120,19 +2088,19 @@ namespace LanviVio.TalreNix
             {
                 if (this.SelectionStart > 0)
                     IntSelecao = this.SelectionStart;
-                var MoedaTemp = Strings.Split(Moeda.Text.ToString(), ",");
+                var MoedaTemp = Strings.Split(Moeda.Text, ",");
                 if (MoedaTemp.Count() > 1)
                 {
 
                     if (MoedaTemp[1].Length > 4)
                     {
-                        if (MoedaTemp[0].ToString() == "0")
+                        if (MoedaTemp[0] == "0")
                         {
 
                             if (MoedaTemp[1].Substring(0, 1) == "0")
                             {
-                                MoedaTemp[1] = MoedaTemp[1].ToString().Remove(0, 1);
-                                strValor = String.Format("{0:N4}", MoedaTemp[0].ToString() + MoedaTemp[1].ToString());
+                                MoedaTemp[1] = MoedaTemp[1].Remove(0, 1);
+                                strValor = String.Format("{0:N4}", MoedaTemp[0] + MoedaTemp[1]);
                             }
                         }
                         else
@@ -2141,15 +2109,15 @@ namespace LanviVio.TalreNix
                             if (strValor.Length == 6 | (this.SelectionStart > 0 & this.SelectionStart <= 6))
                             {
 
-                                MoedaTemp[1] = MoedaTemp[1].ToString().Remove(MoedaTemp[1].Length-1, 1);
-                                strValor = String.Format("{0:N4}", MoedaTemp[0].ToString() + MoedaTemp[1].ToString());
+                                MoedaTemp[1] = MoedaTemp[1].Remove(MoedaTemp[1].Length-1, 1);
+                                strValor = String.Format("{0:N4}", MoedaTemp[0] + MoedaTemp[1]);
                             }
                             else if (strValor.Length == 7 | this.SelectionStart >= 7)
                             {
                                 if (MoedaTemp[1].Substring(4, 1) == "0" & BooDigitouZero == false)
                                 {
-                                    MoedaTemp[1] = MoedaTemp[1].ToString().Remove(MoedaTemp[1].Length-1, 1);
-                                    strValor = String.Format("{0:N4}", MoedaTemp[0].ToString() + MoedaTemp[1].ToString());
+                                    MoedaTemp[1] = MoedaTemp[1].Remove(MoedaTemp[1].Length-1, 1);
+                                    strValor = String.Format("{0:N4}", MoedaTemp[0] + MoedaTemp[1]);
                                 }
                             }
                         }
@@ -2157,7 +2125,7 @@ namespace LanviVio.TalreNix
                 }
                 else
                 {
-                    strValor = MoedaTemp[0].ToString();
+                    strValor = MoedaTemp[0];
                 }
             }
 
@@ -2176,7 +2144,7 @@ namespace LanviVio.TalreNix
                 if (_backspace)
                 {
                     var Tempo = Strings.Split(Moeda.Text, ",");
-                    if (Conversions.ToLong(Tempo[0].ToString()) > 0L)
+                    if (Conversions.ToLong(Tempo[0]) > 0L)
                     {
                         if (IntSelecao > Moeda.TextLength)
                             this.SelectionStart = Moeda.TextLength;
@@ -2194,7 +2162,7 @@ namespace LanviVio.TalreNix
                 {
                     if (IntSelecao != 0)
                     {
-                        var Tempo = Strings.Split(Moeda.Text.ToString(), ".");
+                        var Tempo = Strings.Split(Moeda.Text, ".");
                         this.SelectionStart = IntSelecao + (Tempo.Length - 1);
                     }
                     else
@@ -2219,17 +2187,17 @@ namespace LanviVio.TalreNix
             {
                 if (this.SelectionStart != 0)
                     IntSelecao = this.SelectionStart;
-                var MoedaTemp = Strings.Split(Moeda.Text.ToString(), ",");
+                var MoedaTemp = Strings.Split(Moeda.Text, ",");
                 if (MoedaTemp.Length > 1)
                 {
-                    if (MoedaTemp[0].ToString() != "")
+                    if (MoedaTemp[0] != "")
                     {
                         if (MoedaTemp[0].Substring(0, 1) == ".")
                             MoedaTemp[0] = MoedaTemp[0].Remove(0, 1);
 
-                        if (MoedaTemp[1].Length < 6 & Conversions.ToLong(MoedaTemp[0].ToString()) == 0L)
+                        if (MoedaTemp[1].Length < 6 & Conversions.ToLong(MoedaTemp[0]) == 0L)
                         {
-                            strValor = MoedaTemp[0].ToString() + "," + MoedaTemp[1].PadLeft(6, '0');
+                            strValor = MoedaTemp[0] + "," + MoedaTemp[1].PadLeft(6, '0');
                             IntSelecao = IntSelecao + 1;
                         }
                     }
@@ -2260,21 +2228,21 @@ namespace LanviVio.TalreNix
             {
                 if (this.SelectionStart > 0)
                     IntSelecao = this.SelectionStart;
-                var MoedaTemp = Strings.Split(Moeda.Text.ToString(), ",");
+                var MoedaTemp = Strings.Split(Moeda.Text, ",");
                 if (MoedaTemp.Count() > 1)
                 {
 
                     if (MoedaTemp[1].Length > 6)
                     {
-                        if (MoedaTemp[0].ToString() == "0")
+                        if (MoedaTemp[0] == "0")
                         {
 
                             if (MoedaTemp[1].Substring(0, 1) == "0")
                             {
-                                MoedaTemp[1] = MoedaTemp[1].ToString().Remove(0, 1);
+                                MoedaTemp[1] = MoedaTemp[1].Remove(0, 1);
                                 // This branch formats with "{0:N}" instead of "{0:N6}". The text
                                 // is rebuilt afterwards with N6 from the digits alone.
-                                strValor = String.Format("{0:N}", MoedaTemp[0].ToString() + MoedaTemp[1].ToString());
+                                strValor = String.Format("{0:N}", MoedaTemp[0] + MoedaTemp[1]);
                             }
                         }
                         else
@@ -2284,16 +2252,16 @@ namespace LanviVio.TalreNix
                             if (strValor.Length == 8 | (this.SelectionStart > 0 & this.SelectionStart <= 8))
                             {
 
-                                MoedaTemp[1] = MoedaTemp[1].ToString().Remove(MoedaTemp[1].Length-1, 1);
-                                strValor = String.Format("{0:N6}", MoedaTemp[0].ToString() + MoedaTemp[1].ToString());
+                                MoedaTemp[1] = MoedaTemp[1].Remove(MoedaTemp[1].Length-1, 1);
+                                strValor = String.Format("{0:N6}", MoedaTemp[0] + MoedaTemp[1]);
                             }
                             else if (strValor.Length == 9 | this.SelectionStart >= 9)
                             {
                              
                                 if (MoedaTemp[1].Substring(6, 1) == "0" & BooDigitouZero == false)
                                 {
-                                    MoedaTemp[1] = MoedaTemp[1].ToString().Remove(MoedaTemp[1].Length-1, 1);
-                                    strValor = String.Format("{0:N6}", MoedaTemp[0].ToString() + MoedaTemp[1].ToString());
+                                    MoedaTemp[1] = MoedaTemp[1].Remove(MoedaTemp[1].Length-1, 1);
+                                    strValor = String.Format("{0:N6}", MoedaTemp[0] + MoedaTemp[1]);
                                 }
                             }
                         }
@@ -2301,7 +2269,7 @@ namespace LanviVio.TalreNix
                 }
                 else
                 {
-                    strValor = MoedaTemp[0].ToString();
+                    strValor = MoedaTemp[0];
                 }
             }
 
@@ -2320,7 +2288,7 @@ namespace LanviVio.TalreNix
                 if (_backspace)
                 {
                     var Tempo = Strings.Split(Moeda.Text, ",");
-                    if (Conversions.ToLong(Tempo[0].ToString()) > 0L)
+                    if (Conversions.ToLong(Tempo[0]) > 0L)
                     {
                         if (IntSelecao > Moeda.TextLength)
                             this.SelectionStart = Moeda.TextLength;
@@ -2338,7 +2306,7 @@ namespace LanviVio.TalreNix
                 {
                     if (IntSelecao != 0)
                     {
-                        var Tempo = Strings.Split(Moeda.Text.ToString(), ".");
+                        var Tempo = Strings.Split(Moeda.Text, ".");
                         this.SelectionStart = IntSelecao + (Tempo.Length - 1);
                     }
                     else
@@ -2909,22 +2877,22 @@ namespace LanviVio.TalreNix
         /// <summary>
         /// The MascaraCondominio mask puts '.' after two digits.
         /// </summary>
-        private void ValidaMaskCondominio(TextBox Natureza)
+        private void ValidaMaskCondominio(TextBox Condominio)
 
         {
             if (_backspace)
                 return;
-            if (Natureza.TextLength == 2)
+            if (Condominio.TextLength == 2)
             {
-                Natureza.Text = Natureza.Text + ".";
-                Natureza.SelectionStart = Natureza.TextLength + 1;
+                Condominio.Text = Condominio.Text + ".";
+                Condominio.SelectionStart = Condominio.TextLength + 1;
             }
-            else if (Natureza.TextLength == 3)
+            else if (Condominio.TextLength == 3)
             {
-                if (Natureza.Text.Substring(2, 1) != ".")
+                if (Condominio.Text.Substring(2, 1) != ".")
                 {
-                    Natureza.Text = Natureza.Text.Insert(2, ".");
-                    Natureza.SelectionStart = Natureza.TextLength + 1;
+                    Condominio.Text = Condominio.Text.Insert(2, ".");
+                    Condominio.SelectionStart = Condominio.TextLength + 1;
                 }
             }
         }
@@ -2966,27 +2934,27 @@ namespace LanviVio.TalreNix
         /// <summary>
         /// The CBO mask gives "dddd.dd", 7 characters.
         /// </summary>
-        private void ValidaMaskCBO(TextBox Controle)
+        private void ValidaMaskCBO(TextBox Cbo)
 
         {
             if (_backspace)
                 return;
             if (_Delete == true)
             {
-                Controle.SelectionStart = 0;
+                Cbo.SelectionStart = 0;
                 this.ScrollToCaret();
             }
-            else if (Controle.TextLength == 4)
+            else if (Cbo.TextLength == 4)
             {
-                Controle.Text = Controle.Text + ".";
-                Controle.SelectionStart = Controle.TextLength + 1;
+                Cbo.Text = Cbo.Text + ".";
+                Cbo.SelectionStart = Cbo.TextLength + 1;
             }
-            else if (Controle.TextLength == 5)
+            else if (Cbo.TextLength == 5)
             {
-                if (Controle.Text.Substring(4, 1) != ".")
+                if (Cbo.Text.Substring(4, 1) != ".")
                 {
-                    Controle.Text = Controle.Text.Insert(4, ".");
-                    Controle.SelectionStart = Controle.TextLength + 1;
+                    Cbo.Text = Cbo.Text.Insert(4, ".");
+                    Cbo.SelectionStart = Cbo.TextLength + 1;
                 }
             }
         }
