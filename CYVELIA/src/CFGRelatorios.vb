@@ -26,7 +26,7 @@ Public Class CFGRelatorios
     Public Shared Linha030 As New Pen(Color.Black, 0.3)
     Public Shared Linha040 As New Pen(Color.Black, 0.4)
     Public Shared AlinhaDireita As New StringFormat(StringFormatFlags.DirectionRightToLeft)
-    Public Shared AlinhaVertifcal As New StringFormat(StringFormatFlags.DirectionVertical)
+    Public Shared AlinhaVertical As New StringFormat(StringFormatFlags.DirectionVertical)
 
     ''' <summary>
     ''' Shared page and line counters; only one report can track its position at a time.

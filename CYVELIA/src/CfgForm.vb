@@ -162,7 +162,6 @@ Public Class CfgForm
         Dim intAux As Integer = 1
         Dim strTEXTO As String
         Dim dblValor As Double
-        Dim i As Integer
         intAux = 2
         intAux = 3
         Try

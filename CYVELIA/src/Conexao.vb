@@ -33,15 +33,15 @@ Public Class Conexao
 
     End Function
 
-    Public Function RetornaDT(ByVal strString As String) As DataTable
+    Public Function RetornaDT(ByVal strSQL As String) As DataTable
 
 1:      Try
 
 2:          Dim dt As New DataTable
 3:
-4:          cmdSQLDiretoWeb = New MySqlCommand(strString, New MySqlConnection(StringConexao))
+4:          cmdSQLDiretoWeb = New MySqlCommand(strSQL, New MySqlConnection(StringConexao))
 
-5:          cmdMySQLDireto.CommandText = strString
+5:          cmdMySQLDireto.CommandText = strSQL
 
 6:          cmdSQLDiretoWeb.CommandTimeout = 1200
 
@@ -53,21 +53,21 @@ Public Class Conexao
 10:         Return dt
 
         Catch Ex As Exception
-12:         xError.Show(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Conexao", System.Reflection.MethodBase.GetCurrentMethod().Name, Ex.Message.ToString & " Query : " & strString, Erl().ToString, False)
+12:         xError.Show(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Conexao", System.Reflection.MethodBase.GetCurrentMethod().Name, Ex.Message.ToString & " Query : " & strSQL, Erl().ToString, False)
 13:         Return Nothing
         End Try
 
     End Function
 
-    Public Function RetornaDS(ByVal strString As String, Optional ByRef strRetorno As String = "") As DataSet
+    Public Function RetornaDS(ByVal strSQL As String, Optional ByRef strRetorno As String = "") As DataSet
 
 1:      Try
 
 2:          Dim ds As New DataSet
 3:
-4:          cmdSQLDiretoWeb = New MySqlCommand(strString, New MySqlConnection(StringConexao))
+4:          cmdSQLDiretoWeb = New MySqlCommand(strSQL, New MySqlConnection(StringConexao))
 
-5:          cmdMySQLDireto.CommandText = strString
+5:          cmdMySQLDireto.CommandText = strSQL
 
 6:          cmdSQLDiretoWeb.CommandTimeout = 1200
 
@@ -80,17 +80,17 @@ Public Class Conexao
 10:         Return ds
 
         Catch Ex As Exception
-12:         xError.Show(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Conexao", System.Reflection.MethodBase.GetCurrentMethod().Name, Ex.Message.ToString & " Query : " & strString, Erl().ToString, False)
+12:         xError.Show(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Conexao", System.Reflection.MethodBase.GetCurrentMethod().Name, Ex.Message.ToString & " Query : " & strSQL, Erl().ToString, False)
 13:         Return Nothing
         End Try
 
     End Function
 
-    Public Function Executa(ByVal strString As String) As Boolean
+    Public Function Executa(ByVal strSQL As String) As Boolean
 
 1:      Try
 
-2:          If strString.Trim = "" Then Return True
+2:          If strSQL.Trim = "" Then Return True
 
 3:          If cmdSQLDiretoWeb.Connection Is Nothing Then
                 Open()
@@ -99,7 +99,7 @@ Public Class Conexao
                 Open()
             End If
 
-5:          cmdSQLDiretoWeb.CommandText = strString
+5:          cmdSQLDiretoWeb.CommandText = strSQL
 
 6:          cmdSQLDiretoWeb.CommandTimeout = 1200
 7:          cmdSQLDiretoWeb.ExecuteNonQuery()
@@ -107,13 +107,13 @@ Public Class Conexao
 8:          Return True
 
         Catch Ex As Exception
-10:         xError.Show(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Conexao", System.Reflection.MethodBase.GetCurrentMethod().Name, Ex.Message.ToString & " Query : " & strString, Erl().ToString, False)
+10:         xError.Show(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Conexao", System.Reflection.MethodBase.GetCurrentMethod().Name, Ex.Message.ToString & " Query : " & strSQL, Erl().ToString, False)
 11:         Return False
         End Try
 
     End Function
 
-    Public Function InsertId(ByVal strString As String) As Long
+    Public Function InsertId(ByVal strSQL As String) As Long
 
 1:      Try
 
@@ -131,7 +131,7 @@ Public Class Conexao
 7:
             End Try
 
-8:          cmdSQLDiretoWeb.CommandText = strString
+8:          cmdSQLDiretoWeb.CommandText = strSQL
 9:          cmdSQLDiretoWeb.CommandTimeout = 1200
 10:         Return CLng(cmdSQLDiretoWeb.ExecuteScalar())
 
@@ -139,7 +139,7 @@ Public Class Conexao
 12:         If InStr(ex.Message.ToString.Trim, "Duplicate entry") > 0 Then
 13:             Return 1
             End If
-15:         xError.Show(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Conexao", System.Reflection.MethodBase.GetCurrentMethod().Name, ex.Message.ToString & " Query : " & strString, Erl().ToString, False)
+15:         xError.Show(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Conexao", System.Reflection.MethodBase.GetCurrentMethod().Name, ex.Message.ToString & " Query : " & strSQL, Erl().ToString, False)
 16:         Return Nothing
         End Try
 

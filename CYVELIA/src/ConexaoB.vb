@@ -62,13 +62,13 @@ Public Class ConexaoB
             Dim reader As StreamReader = New StreamReader(stream)
             Dim responseData As String = reader.ReadToEnd()
 
-            Dim dtDataRegistros As ArrayList = JsonConvert.DeserializeObject(Of ArrayList)(responseData)
+            Dim lstRegistros As ArrayList = JsonConvert.DeserializeObject(Of ArrayList)(responseData)
 
             stream.Dispose()
             myResponse.Close()
             reader.Dispose()
 
-            Return dtDataRegistros
+            Return lstRegistros
 
         Catch ex As Exception
             Return Nothing
@@ -77,18 +77,18 @@ Public Class ConexaoB
 
     End Function
 
-    Public Function RetornaDT(ByVal strString As String) As DataTable
+    Public Function RetornaDT(ByVal strSQL As String) As DataTable
 
-        Dim strConectionString As String = ""
+        Dim strStringConexao As String = ""
         Dim dt As New DataTable
 
         Try
 
-            strConectionString = "server=db-liberacao.example;user id=USUARIO_BD;password=SENHA_BD;database=BANCO_BD;convert zero datetime=True"
+            strStringConexao = "server=db-liberacao.example;user id=USUARIO_BD;password=SENHA_BD;database=BANCO_BD;convert zero datetime=True"
 
-            cmdSQLDiretoWeb = New MySqlCommand(strString, New MySqlConnection(strConectionString))
+            cmdSQLDiretoWeb = New MySqlCommand(strSQL, New MySqlConnection(strStringConexao))
 
-            cmdMySQLDireto.CommandText = strString
+            cmdMySQLDireto.CommandText = strSQL
             cmdSQLDiretoWeb.CommandTimeout = 0
 
             Dim DataAdapter As New MySqlDataAdapter
@@ -118,18 +118,18 @@ Public Class ConexaoB
 
     End Function
 
-    Public Function RetornaDS(ByVal strString As String, Optional ByRef strRetorno As String = "") As DataSet
+    Public Function RetornaDS(ByVal strSQL As String, Optional ByRef strRetorno As String = "") As DataSet
 
-        Dim strConectionString As String = ""
+        Dim strStringConexao As String = ""
         Dim ds As New DataSet
 
         Try
 
-            strConectionString = "server=db-liberacao.example;user id=USUARIO_BD;password=SENHA_BD;database=BANCO_BD;convert zero datetime=True"
+            strStringConexao = "server=db-liberacao.example;user id=USUARIO_BD;password=SENHA_BD;database=BANCO_BD;convert zero datetime=True"
 
-            cmdSQLDiretoWeb = New MySqlCommand(strString, New MySqlConnection(strConectionString))
+            cmdSQLDiretoWeb = New MySqlCommand(strSQL, New MySqlConnection(strStringConexao))
 
-            cmdMySQLDireto.CommandText = strString
+            cmdMySQLDireto.CommandText = strSQL
             cmdSQLDiretoWeb.CommandTimeout = 0
 
             Dim DataAdapter As New MySqlDataAdapter
@@ -146,9 +146,9 @@ Public Class ConexaoB
 
     End Function
 
-    Public Function Executa(ByVal strString As String) As Boolean
+    Public Function Executa(ByVal strSQL As String) As Boolean
 
-        If strString.Trim = "" Then Return True
+        If strSQL.Trim = "" Then Return True
 
         Try
 
@@ -166,7 +166,7 @@ Public Class ConexaoB
                 Open()
             End Try
 
-            cmdSQLDiretoWeb.CommandText = strString
+            cmdSQLDiretoWeb.CommandText = strSQL
             cmdSQLDiretoWeb.CommandTimeout = 1200
             cmdSQLDiretoWeb.ExecuteNonQuery()
 
@@ -184,7 +184,7 @@ Public Class ConexaoB
                     Open()
                 End If
 
-                cmdSQLDiretoWeb.CommandText = strString
+                cmdSQLDiretoWeb.CommandText = strSQL
                 cmdSQLDiretoWeb.CommandTimeout = 1200
                 cmdSQLDiretoWeb.ExecuteNonQuery()
 
@@ -200,12 +200,12 @@ Public Class ConexaoB
 
     Public Function Open() As Boolean
 
-        Dim strConectionString As String = ""
+        Dim strStringConexao As String = ""
 
         Try
-            strConectionString = "server=db-liberacao.example;user id=USUARIO_BD;password=SENHA_BD;database=BANCO_BD;convert zero datetime=True"
+            strStringConexao = "server=db-liberacao.example;user id=USUARIO_BD;password=SENHA_BD;database=BANCO_BD;convert zero datetime=True"
 
-            connWeb = New MySqlConnection(strConectionString)
+            connWeb = New MySqlConnection(strStringConexao)
             connWeb.Open()
 
             cmdSQLDiretoWeb = New MySqlCommand

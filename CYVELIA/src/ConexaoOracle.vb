@@ -21,15 +21,15 @@ Public Class ConexaoOracle
             StringConexao = ""
         End Try
     End Function
-    Function RetornaDT(ByVal strString As String, ByRef dtTable As DataTable) As Boolean
+    Function RetornaDT(ByVal strSQL As String, ByRef dtTable As DataTable) As Boolean
         Dim ln_Number As Integer = 1
         Dim Adapter As OracleDataAdapter
         ln_Number = 2
         Try
             ln_Number = 3
-            cmdSQL = New OracleCommand(strString, New OracleConnection(StringConexao))
+            cmdSQL = New OracleCommand(strSQL, New OracleConnection(StringConexao))
             ln_Number = 4
-            cmdSQL.CommandText = strString
+            cmdSQL.CommandText = strSQL
             ln_Number = 5
             cmdSQL.CommandType = CommandType.Text
             ln_Number = 6
@@ -51,13 +51,13 @@ Public Class ConexaoOracle
 
 
     End Function
-    Function Executa(ByVal strString As String) As Boolean
+    Function Executa(ByVal strSQL As String) As Boolean
         Dim ln_Number As Integer = 1
         Try
             ln_Number = 2
-            cmdSQL = New OracleCommand(strString, New OracleConnection(StringConexao))
+            cmdSQL = New OracleCommand(strSQL, New OracleConnection(StringConexao))
             ln_Number = 3
-            cmdSQL.CommandText = strString
+            cmdSQL.CommandText = strSQL
             ln_Number = 4
             cmdSQL.CommandType = CommandType.Text
             ln_Number = 5
@@ -71,28 +71,28 @@ Public Class ConexaoOracle
 
         Catch ex As Exception
             ln_Number = 10
-            xError.Show(Reflection.Assembly.GetExecutingAssembly.GetName.Name, "ExecutaProcedure", Reflection.MethodBase.GetCurrentMethod.Name, ex.Message.ToString + " - Query : " + strString, Erl.ToString, True)
+            xError.Show(Reflection.Assembly.GetExecutingAssembly.GetName.Name, "ExecutaProcedure", Reflection.MethodBase.GetCurrentMethod.Name, ex.Message.ToString + " - Query : " + strSQL, Erl.ToString, True)
             ln_Number = 11
             Return False
         End Try
     End Function
 
 
-        Function ExecutaProcedure(ByVal strProcedure As String, ByRef Comand As OracleCommand) As Boolean
+        Function ExecutaProcedure(ByVal strProcedure As String, ByRef Comando As OracleCommand) As Boolean
             Dim ln_Number As Integer = 1
         Try
             ln_Number = 2
-            Comand.CommandText = strProcedure
+            Comando.CommandText = strProcedure
             ln_Number = 3
-            Comand.Connection = New OracleConnection(StringConexao)
+            Comando.Connection = New OracleConnection(StringConexao)
             ln_Number = 4
-            Comand.CommandType = CommandType.StoredProcedure
+            Comando.CommandType = CommandType.StoredProcedure
             ln_Number = 5
-            Comand.CommandTimeout = 0
+            Comando.CommandTimeout = 0
             ln_Number = 6
-            Comand.Connection.Open()
+            Comando.Connection.Open()
             ln_Number = 7
-            Comand.ExecuteNonQuery()
+            Comando.ExecuteNonQuery()
             ln_Number = 8
             ExecutaProcedure = True
 
@@ -105,7 +105,7 @@ Public Class ConexaoOracle
     End Function
         Function LancamentoVerba(ByVal strIDs As String, ByRef lblStatus As Label) As Boolean
 
-            Dim objList As DataTable
+            Dim dtVerbas As DataTable
             Dim strQuery As String
 
             Dim conn As New Conexao
@@ -130,9 +130,9 @@ Public Class ConexaoOracle
                    " from    tbl_pedverbas t " & _
                    " where   t.id in (" & strIDsSeguros & ")"
 
-                objList = conn.RetornaDT(strQuery)
+                dtVerbas = conn.RetornaDT(strQuery)
 
-                For Each dr In objList.Rows
+                For Each dr In dtVerbas.Rows
 
                     Dim CmdLancto As New OracleCommand
 
@@ -218,7 +218,7 @@ Public Class ConexaoOracle
 
                 Next
 
-                objList.Dispose()
+                dtVerbas.Dispose()
 
                 Return True
 

@@ -6,16 +6,16 @@ Public Class Geral
         Try
             If number = 0 Then Return "Zero Reais"
 
-            Dim p As Integer = CInt(Math.Round((number - Int(number)) * 100, MidpointRounding.ToEven))
+            Dim intCentavos As Integer = CInt(Math.Round((number - Int(number)) * 100, MidpointRounding.ToEven))
 
             number = Int(number)
-            If p > 0 Then
+            If intCentavos > 0 Then
                 If number = 1 Then
-                    Return "Um Real e " & getDecimal(p) & "centavos"
+                    Return "Um Real e " & getDecimal(intCentavos) & "centavos"
                 ElseIf number = 0 Then
-                    Return getDecimal(p) & "centavos"
+                    Return getDecimal(intCentavos) & "centavos"
                 Else
-                    Return getInteger(number) & " Reais e " & getDecimal(p) & "centavos"
+                    Return getInteger(number) & " Reais e " & getDecimal(intCentavos) & "centavos"
                 End If
             Else
                 If number = 1 Then
@@ -149,7 +149,6 @@ Public Class Geral
         Dim myDoc As PrintDocument
         Dim i As Integer
 
-        Dim docAux As PrintDocument
         Dim TamanhoPapel As PaperSize
 
         TamanhoPapel = New PaperSize
@@ -158,17 +157,16 @@ Public Class Geral
         Try
 
             myDoc = New PrintDocument()
-            docAux = myDoc 'objeto com as configurações já setadas
 
             Application.DoEvents()
-            For i = 0 To docAux.PrinterSettings.PaperSizes.Count - 1 ' lista os tamanhos de papel da impressora
+            For i = 0 To myDoc.PrinterSettings.PaperSizes.Count - 1 ' lista os tamanhos de papel da impressora
 
 
                 Application.DoEvents()
-                If docAux.PrinterSettings.PaperSizes(i).Kind = myKind Then
+                If myDoc.PrinterSettings.PaperSizes(i).Kind = myKind Then
 
                     Application.DoEvents()
-                    TamanhoPapel = docAux.PrinterSettings.PaperSizes(i)
+                    TamanhoPapel = myDoc.PrinterSettings.PaperSizes(i)
 
                     Exit Try
 
@@ -180,7 +178,7 @@ Public Class Geral
             Next i
             Application.DoEvents()
 
-            docAux = Nothing
+            myDoc = Nothing
         Catch ex As Exception
 
             xMsgBox.Show(ex.ToString(), xMsgBox.Contexto.Warning, "Atenção", xMsgBox.Foco.Botao1, "", "", "", "", xMsgBox.Formato.Erro)

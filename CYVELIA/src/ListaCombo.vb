@@ -599,7 +599,7 @@ Public Class ListaCombo
             Lista.DataMode = Modo
 
             'Titulo do Grid
-            CType(Lista, C1.Win.C1List.ListBase.Frame).Caption = ""
+            Lista.Caption = ""
 
 
             If Tipo = enTipo.Montar Then

@@ -121,7 +121,7 @@ Public Class RelCreditoLista
         Dim Etapa As Integer = 1
 
         Etapa = 2
-        Dim intLinCabecalh As Integer = 0
+        Dim intLinTopoQuadro As Integer = 0
 
         Etapa = 3
         Try
@@ -160,7 +160,7 @@ Public Class RelCreditoLista
                     Etapa = 13
                     ' Top of the outer frame, which includes the title band. The column separators
                     ' start lower, at intLinCabecalho, so the title is not split into cells.
-                    intLinCabecalh = intLin
+                    intLinTopoQuadro = intLin
                     Etapa = 14
                     intLin += 1
                     Etapa = 15
@@ -328,7 +328,7 @@ Public Class RelCreditoLista
                     Etapa = 81
                     LinhaHorizontal(TpLinha.Grossa, 5, 205, intLin, e)
                     Etapa = 82
-                    LinhaVertical(TpLinha.Grossa, intLinCabecalh, intLin, "5,205", e)
+                    LinhaVertical(TpLinha.Grossa, intLinTopoQuadro, intLin, "5,205", e)
                     Etapa = 83
                     ' The separators sit 1 mm to the left of each column's text position (18, 45,
                     ' 120, 140, 160, 180).

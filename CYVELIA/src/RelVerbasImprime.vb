@@ -147,7 +147,6 @@ Public Class RelVerbasImprime
         ' row, and the next call continues from here. It is reset only when booInicio is True,
         ' which Imprimir sets before every run.
         Static iCont As Long = 0
-        Dim ptbLogo As New PictureBox
 
         Try
             With e
@@ -200,43 +199,42 @@ Public Class RelVerbasImprime
                         myFrmRelatorio.Progresso(iCont, "")
 
                         intLin += 15
-                        Dim n As String = ""
-                        Dim c As String = ""
-                        Dim e1 As String = ""
-                        Dim e2 As String = ""
-                        Dim fp As String = ""
-                        Dim a As String = ""
+                        Dim strNomeFornecedor As String = ""
+                        Dim strFornecedorLinha1 As String = ""
+                        Dim strFornecedorLinha2 As String = ""
+                        Dim strLocalAssinatura As String = ""
+                        Dim strCnpjFornecedor As String = ""
 
                         ' The supplier's name, registration and address depend only on whether
                         ' this file exists in the startup folder. The check is repeated for every
                         ' row.
                         If File.Exists(Application.StartupPath & "\SVNS.dll") Then
-                            n = "Fornecedora Alfa Comércio Ltda."
-                            c = "00.000.000/0001-00, I.E: 000000000, End.: Rod. Exemplo "
-                            e1 = "S/N, Centro - Cidade Exemplo - MT - CEP: 00000-000"
-                            fp = " Cidade Exemplo "
-                            a = " 00.000.000/0001-00 "
+                            strNomeFornecedor = "Fornecedora Alfa Comércio Ltda."
+                            strFornecedorLinha1 = "00.000.000/0001-00, I.E: 000000000, End.: Rod. Exemplo "
+                            strFornecedorLinha2 = "S/N, Centro - Cidade Exemplo - MT - CEP: 00000-000"
+                            strLocalAssinatura = " Cidade Exemplo "
+                            strCnpjFornecedor = " 00.000.000/0001-00 "
 
                         Else
-                            n = "Fornecedora Beta Comércio Ltda."
-                            c = " 11.111.111-0001-11, e IE: 11111111, End.: Rua 01, esq. c/ 02, "
-                            e1 = " Qd. 01 Lt. 01 - Polo Exemplo - CEP: 00.000-000 "
-                            fp = " Cidade Modelo "
-                            a = " 11.111.111-0001-11 "
+                            strNomeFornecedor = "Fornecedora Beta Comércio Ltda."
+                            strFornecedorLinha1 = " 11.111.111-0001-11, e IE: 11111111, End.: Rua 01, esq. c/ 02, "
+                            strFornecedorLinha2 = " Qd. 01 Lt. 01 - Polo Exemplo - CEP: 00.000-000 "
+                            strLocalAssinatura = " Cidade Modelo "
+                            strCnpjFornecedor = " 11.111.111-0001-11 "
 
                         End If
 
 
-                        Mensagem = "FORNECEDOR: " & n & ", empresa "
+                        Mensagem = "FORNECEDOR: " & strNomeFornecedor & ", empresa "
                         .DrawString(Mensagem, CFGRelatorios.Fonte8B, Brushes.Black, x, intLin)
                         intLin += 5
                         Mensagem = "com  personalidade  jurídica  de  direito  privado,  inscrita  no  CNPJ:"
                         .DrawString(Mensagem, CFGRelatorios.Fonte8, Brushes.Black, x, intLin)
                         intLin += 5
-                        Mensagem = c
+                        Mensagem = strFornecedorLinha1
                         .DrawString(Mensagem, CFGRelatorios.Fonte8, Brushes.Black, x, intLin)
                         intLin += 5
-                        Mensagem = e1
+                        Mensagem = strFornecedorLinha2
                         .DrawString(Mensagem, CFGRelatorios.Fonte8, Brushes.Black, x, intLin)
                         intLin += 15
                         Mensagem = "CLIENTE ACORDANTE: "
@@ -259,7 +257,7 @@ Public Class RelVerbasImprime
                             End If
 
                         Else
-                            Mensagem = If(Razao, "")
+                            Mensagem = Razao
                             .DrawString(Mensagem, CFGRelatorios.Fonte8, Brushes.Black, x, intLin)
                         End If
                         intLin += 5
@@ -462,13 +460,13 @@ Public Class RelVerbasImprime
                         .DrawString(Mensagem, CFGRelatorios.Fonte8, Brushes.Black, x1, intLin)
 
 
-                        Mensagem = fp & ": _____/_____/__________"
+                        Mensagem = strLocalAssinatura & ": _____/_____/__________"
                         .DrawString(Mensagem, CFGRelatorios.Fonte8, Brushes.Black, x1, 230)
                         Mensagem = "____________________________________________"
                         .DrawString(Mensagem, CFGRelatorios.Fonte9B, Brushes.Black, x1, 260)
-                        Mensagem = n
+                        Mensagem = strNomeFornecedor
                         .DrawString(Mensagem, CFGRelatorios.Fonte9B, Brushes.Black, x1, 265)
-                        Mensagem = a
+                        Mensagem = strCnpjFornecedor
                         .DrawString(Mensagem, CFGRelatorios.Fonte9B, Brushes.Black, x1, 270)
 
 

@@ -68,14 +68,10 @@ Public Class clsGeral
 
 #Region " Rotina para converter data dd/mm/aaaa retornar aaaa/mm/dd "
     Public Shared Function ConverteData(ByVal strData As String)
-        Dim strNewData As String
-
         ' Uses fixed positions: "25/12/2023" gives "2023-12-25". The separators are not checked,
         ' and input shorter than 10 characters makes Substring throw. With no As clause the
         ' function returns Object.
-        strNewData = strData.Substring(6, 4) + "-" + strData.Substring(3, 2) + "-" + strData.Substring(0, 2)
-
-        Return strNewData
+        Return strData.Substring(6, 4) + "-" + strData.Substring(3, 2) + "-" + strData.Substring(0, 2)
 
     End Function
 #End Region
@@ -109,9 +105,9 @@ Public Class clsGeral
             SoNumeros = Keyascii
         End If
         Select Case Keyascii
-            Case 8
+            Case System.Windows.Forms.Keys.Back
                 SoNumeros = Keyascii
-            Case 13
+            Case System.Windows.Forms.Keys.Enter
                 SoNumeros = Keyascii
             Case System.Windows.Forms.Keys.Space '32
                 SoNumeros = Keyascii
@@ -236,26 +232,26 @@ Public Class clsGeral
     ''' <summary>
     ''' Objeto is late-bound and must expose Text.
     ''' </summary>
-    Private Shared Function ValidaKeyMoeda(ByVal Objeto As Object, ByVal lngKey As Integer) As Integer
+    Private Shared Function ValidaKeyMoeda(ByVal Objeto As Object, ByVal intKeyAscii As Integer) As Integer
         Dim strValid As String = "0123456789-,"
         Dim intPos As Integer
 
         intPos = InStr(1, Objeto.Text, ",", CompareMethod.Text)
 
-        If lngKey = 8 Or lngKey = 27 Then
-            ValidaKeyMoeda = lngKey
-        ElseIf lngKey = 46 Then  'ponto
+        If intKeyAscii = 8 Or intKeyAscii = 27 Then
+            ValidaKeyMoeda = intKeyAscii
+        ElseIf intKeyAscii = 46 Then  'ponto
             ' A typed "." is turned into "," as the decimal separator.
             ValidaKeyMoeda = 44
-        ElseIf lngKey = 45 And Objeto.Text <> "" Then
+        ElseIf intKeyAscii = 45 And Objeto.Text <> "" Then
             ValidaKeyMoeda = 0
-        ElseIf lngKey = 44 And intPos <> 0 Then
+        ElseIf intKeyAscii = 44 And intPos <> 0 Then
             ValidaKeyMoeda = 0
         Else
-            If InStr(strValid, Chr(lngKey)) = 0 Then
+            If InStr(strValid, Chr(intKeyAscii)) = 0 Then
                 ValidaKeyMoeda = 0
             Else
-                ValidaKeyMoeda = lngKey
+                ValidaKeyMoeda = intKeyAscii
             End If
         End If
 

@@ -59,7 +59,6 @@ Public Class frmInputBox
     Function SomenteTexto(ByVal KeyAscii As Integer) As Integer
         ' Upper-cases first so lower-case letters match the list, e.g. "é" becomes "É".
         KeyAscii = Asc(UCase(Chr(KeyAscii)))
-        Dim ua, ub, uc As Boolean
         If InStr("AÃÁBCÇDEÉÊFGHIÍJKLMNOPQRSTUÚVWXYZ", Chr(KeyAscii)) = 0 Then
             Return 0
         Else
