@@ -13,7 +13,6 @@ Public Class FrmConsulta
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim tabela As New DataTable
         Dim Conexao As New ConexaoOracle
         Try
             If TxtConsulta.Text.Trim <> "" Then

@@ -8,7 +8,7 @@ Public Class FrmServidor
 2:      Dim dt As New DataTable
 3:      Dim Conbd As New ConexaoOracle
 4:      Dim con As New Conexao
-5:      Dim strLetImportante As String = ""
+5:      Dim strSqlLote As String = ""
 6:      Dim strAgencia As String = ""
 7:      Dim strDigAgencia As String = ""
 8:      Dim intContador As Integer = 0
@@ -48,14 +48,14 @@ Public Class FrmServidor
 
 31:                     If strAgencia.Trim <> "" And strDigAgencia.Trim <> "" Then strAgencia = strAgencia & "-" & strDigAgencia
 
-32:                     If strLetImportante.Trim <> "" Then strLetImportante = strLetImportante & " ; "
+32:                     If strSqlLote.Trim <> "" Then strSqlLote = strSqlLote & " ; "
 
 33:                     Dim dblLimite As Double = IIf(IsDBNull(dr("limite")) = True, 0, dr("limite"))
 34:                     Dim dblDisponivel As Double = IIf(IsDBNull(dr("limite_disponivel")) = True, 0, dr("limite_disponivel"))
 35:                     Dim dblReceber As Double = IIf(IsDBNull(dr("vlr_receber")) = True, 0, dr("vlr_receber"))
 36:                     Dim dblPendentes As Double = IIf(IsDBNull(dr("vl_pedidos")) = True, 0, dr("vl_pedidos"))
 
-37:                     strLetImportante = strLetImportante & " REPLACE INTO Entidades  (CodEnt,RazaoSocial,Fantasia,CNPJ,Banco,Agencia,Conta,Ativo,Inscricao,Cidade,UF,Ramo,DtNow,LimiteAtual,LimiteDisp,LimiteUtilizado," &
+37:                     strSqlLote = strSqlLote & " REPLACE INTO Entidades  (CodEnt,RazaoSocial,Fantasia,CNPJ,Banco,Agencia,Conta,Ativo,Inscricao,Cidade,UF,Ramo,DtNow,LimiteAtual,LimiteDisp,LimiteUtilizado," &
                                            "   CodPLPag,Prazo,CodCob,CNPJMatriz,Bloqueio,ValorVencidoMaior3Dias,ValorVencidoMaior1Dia) values  " &
                                            " (" & dr("codcli") & ",'" &
                                            TextoSql(Geral.RetiraAcentos(IIf(IsDBNull(dr("razao")) = True, "", dr("razao").ToString))) & "','" & TextoSql(Geral.RetiraAcentos(IIf(IsDBNull(dr("fantasia")) = True, "", dr("fantasia").ToString))) & "','" & TextoSql(dr("cnpj")) & "', " &
@@ -69,9 +69,9 @@ Public Class FrmServidor
 39:                         lblStatusClientes.Text = "Atualizando Informações Banco Web"
 
 40:                         Application.DoEvents()
-41:                         con.Executa(strLetImportante)
+41:                         con.Executa(strSqlLote)
 42:                         intContador = 0
-43:                         strLetImportante = ""
+43:                         strSqlLote = ""
 44:                     End If
 
 45:                     Application.DoEvents()
@@ -81,7 +81,7 @@ Public Class FrmServidor
 
 48:             dt.Dispose()
 
-49:             If strLetImportante.Trim <> "" Then con.Executa(strLetImportante)
+49:             If strSqlLote.Trim <> "" Then con.Executa(strSqlLote)
 
 50:         End If
 
@@ -95,7 +95,7 @@ Public Class FrmServidor
 54:         intContador = 0
 55:         Application.DoEvents()
 
-56:         strLetImportante = ""
+56:         strSqlLote = ""
 
 57:         If File.Exists(Application.StartupPath & "\SVNS.dll") = True Then
 58:             strSql = " Select CODFORNEC,FORNECEDOR from pcfornec  WHERE   dtexclusao Is NULL And revenda = 'S' " &
@@ -125,13 +125,13 @@ Public Class FrmServidor
 69:                     lblStatusClientes.Text = "Alterando Industrias Web - (" & pbClientes.Value & "/" & pbClientes.Maximum & ") - " & dr("CODFORNEC") & " - " & dr("FORNECEDOR")
 70:                     Application.DoEvents()
 
-71:                     If strLetImportante.Trim <> "" Then strLetImportante = strLetImportante & " ; "
+71:                     If strSqlLote.Trim <> "" Then strSqlLote = strSqlLote & " ; "
 
-72:                     strLetImportante = " delete  from Industrias where CodIndustria = " & dr("CODFORNEC") & " ; " &
+72:                     strSqlLote = " delete  from Industrias where CodIndustria = " & dr("CODFORNEC") & " ; " &
                                            " REPLACE into Industrias (CodIndustria,NomeIndustria) values " &
                                            " (" & dr("CODFORNEC") & ",'" &
                                            TextoSql(Geral.RetiraAcentos(IIf(IsDBNull(dr("FORNECEDOR")) = True, "", dr("FORNECEDOR").ToString))) & "') "
-73:                     con.Executa(strLetImportante)
+73:                     con.Executa(strSqlLote)
 
 74:                 Next
 

@@ -399,7 +399,7 @@ Public Class FrmVerbasNaoIdentificadas
         End Try
     End Sub
 
-    Private Sub txtClienteNaoIdentificados_TextChanged_1(sender As Object, e As EventArgs) Handles txtClienteNaoIdentificados.TextChanged
+    Private Sub txtClienteNaoIdentificados_TextChanged(sender As Object, e As EventArgs) Handles txtClienteNaoIdentificados.TextChanged
         If txtClienteNaoIdentificados.Text.Trim.Length = 3 Or txtClienteNaoIdentificados.Text.Trim.Length = 5 Then
             BtnSelecionarComprovantes.PerformClick()
         End If

@@ -231,7 +231,7 @@ Public Class frmAtualizaClientes
     ''' Enter is turned into Tab, so focus leaves the box and triggers the lookup. Setting Handled
     ''' stops the Enter key itself from reaching the box.
     ''' </summary>
-    Private Sub txtCodCliente_TextChanged(sender As Object, e As KeyPressEventArgs) Handles txtCodCliente.KeyPress
+    Private Sub txtCodCliente_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCodCliente.KeyPress
         If Asc(e.KeyChar) = 13 Then
             SendKeys.Send("{TAB}")
             e.Handled = True
@@ -252,10 +252,8 @@ Public Class frmAtualizaClientes
 
         Dim vSql As String
         Dim sData As DateTime
-        Dim ConfEmail As String = ""
         Dim vRazao As String = txtRazaoSocial.Text
         Dim vCnpj As String = txtCNPJ.Text
-        Dim IdCadVerba As String = ""
         Dim ChaveAtivacao As String = ""
         Dim Email As String = ""
 

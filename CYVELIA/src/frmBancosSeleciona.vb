@@ -24,8 +24,6 @@ Public Class frmBancosSeleciona
     Public Sub AtualizaLista()
         Dim sSQL As String = ""
         Dim dt As DataTable
-        Dim sFiltro As String = ""
-        Dim so As String = ""
         Try
             lstBancos.ClearItems()
             ' This lets the cleared list repaint before the query runs.

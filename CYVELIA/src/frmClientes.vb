@@ -16,7 +16,7 @@ Public Class frmClientes
 
 #Region "Sair"
 
-    Private Sub C1Button3_Click(sender As Object, e As EventArgs) Handles btnSair.Click
+    Private Sub btnSair_Click(sender As Object, e As EventArgs) Handles btnSair.Click
         Me.Close()
 
     End Sub

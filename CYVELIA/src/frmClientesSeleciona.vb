@@ -27,7 +27,7 @@ Public Class frmClientesSeleciona
         ClsLst.Col3Nome = "CNPJ/CPF"
         ClsLst.Col3Tamanho = 180
         ClsLst.Col3Alinhamento = ListaCombo.enAlinhamento.Centro
-        ClsLst.Col30Formato = ListaCombo.enFormato.Standard
+        ClsLst.Col3Formato = ListaCombo.enFormato.Standard
 
         'Parametrisar Lista:
         ClsLst.ParametrosLista(Tipo, lstClientes, DataModeEnum.Normal)

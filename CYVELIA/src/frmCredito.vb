@@ -26,8 +26,8 @@ Public Class frmCredito
         Dim strSql As String
         Dim strSql_cred As String
 
-        Dim bancos As DataTable
-        Dim Bco_vencidos As DataTable
+        Dim dtEntidade As DataTable
+        Dim dtSolicitacoesPendentes As DataTable
 
         Dim Bloqueio_txt As String = ""
 
@@ -38,17 +38,17 @@ Public Class frmCredito
                      " FROM    Entidades e" & _
                      " WHERE   e.CodEnt = '" & MySqlHelper.EscapeString(txtCodCliente.Text) & "' "
 
-            bancos = Conexao.RetornaDT(strSql)
+            dtEntidade = Conexao.RetornaDT(strSql)
 
-            If bancos.Rows.Count > 0 Then
+            If dtEntidade.Rows.Count > 0 Then
 
                 'Verifica se cliente já teve um pedido, não pode ter mais de 1
                 strSql_cred = "SELECT * FROM Credito c " &
                               "WHERE c.Cod_Cli = '" & MySqlHelper.EscapeString(txtCodCliente.Text) & "' and c.Situacao in(0,1) "
 
-                Bco_vencidos = Conexao.RetornaDT(strSql_cred)
+                dtSolicitacoesPendentes = Conexao.RetornaDT(strSql_cred)
 
-                If Bco_vencidos.Rows.Count > 0 Then
+                If dtSolicitacoesPendentes.Rows.Count > 0 Then
 
                     MsgBox("Atenção! Já existe solicitação pentende para esse cliente!" & vbCrLf &
                            "Aguarde o retorno do Depto. de Crédito e tente novamente mais tarde...", MsgBoxStyle.Exclamation, "Cliente com pendencia!")
@@ -59,25 +59,25 @@ Public Class frmCredito
 
                 End If
 
-                If CBool(bancos.Rows(0).Item("ValorVencidoMaior3Dias")) Then
+                If CBool(dtEntidade.Rows(0).Item("ValorVencidoMaior3Dias")) Then
                     MsgBox("Atenção! Esse cliente possui pendências." & vbCrLf &
                                 "Clique em OK e continue com sua solicitação.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Cliente com pendencia!")
                 End If
 
-                If bancos.Rows(0).Item("ValorVencidoMaior1Dia") > 100 Then
+                If dtEntidade.Rows(0).Item("ValorVencidoMaior1Dia") > 100 Then
                     MsgBox("Atenção! Esse cliente possui pendências." &
                           vbCrLf &
                           "Clique em OK e continue com sua solicitação.", MsgBoxStyle.Exclamation, "Cliente com pendencia!")
 
                 End If
 
-                If bancos.Rows(0).Item("Bloqueio") = "S" Then
+                If dtEntidade.Rows(0).Item("Bloqueio") = "S" Then
                     Bloqueio_txt = "BLOQUEADO"
                     lblSituacaoCliente.ForeColor = Color.Red
                     lblSituacaoCliente.Image = My.Resources.delete1
 
                 Else
-                    If bancos.Rows(0).Item("Bloqueio") = "N" Then
+                    If dtEntidade.Rows(0).Item("Bloqueio") = "N" Then
                         Bloqueio_txt = "LIBERADO"
                         lblSituacaoCliente.ForeColor = Color.Green
                         lblSituacaoCliente.Image = My.Resources.accept1
@@ -85,16 +85,16 @@ Public Class frmCredito
                 End If
 
 
-                lblCNPJ.Text = Trim(bancos.Rows(0).Item("CNPJ"))
-                lblRazaoSocial.Text = bancos.Rows(0).Item("RazaoSocial")
-                lblLimiteTotal.Text = FormatNumber(bancos.Rows(0).Item("LimiteAtual"), 2, TriState.True, TriState.UseDefault, TriState.True)
-                lblPrazoAtual.Text = bancos.Rows(0).Item("Prazo")
+                lblCNPJ.Text = Trim(dtEntidade.Rows(0).Item("CNPJ"))
+                lblRazaoSocial.Text = dtEntidade.Rows(0).Item("RazaoSocial")
+                lblLimiteTotal.Text = FormatNumber(dtEntidade.Rows(0).Item("LimiteAtual"), 2, TriState.True, TriState.UseDefault, TriState.True)
+                lblPrazoAtual.Text = dtEntidade.Rows(0).Item("Prazo")
 
-                lblCobAtual.Text = bancos.Rows(0).Item("CodCob")
+                lblCobAtual.Text = dtEntidade.Rows(0).Item("CodCob")
 
-                lblCNPJMatriz.Text = bancos.Rows(0).Item("CNPJMatriz")
-                lblLimiteDisponivel.Text = FormatNumber(bancos.Rows(0).Item("LimiteDisp"), 2, TriState.True, TriState.UseDefault, TriState.True)
-                lblLimiteUtilizado.Text = FormatNumber(bancos.Rows(0).Item("LimiteUtilizado"), 2, TriState.True, TriState.UseDefault, TriState.True)
+                lblCNPJMatriz.Text = dtEntidade.Rows(0).Item("CNPJMatriz")
+                lblLimiteDisponivel.Text = FormatNumber(dtEntidade.Rows(0).Item("LimiteDisp"), 2, TriState.True, TriState.UseDefault, TriState.True)
+                lblLimiteUtilizado.Text = FormatNumber(dtEntidade.Rows(0).Item("LimiteUtilizado"), 2, TriState.True, TriState.UseDefault, TriState.True)
 
 
                 lblSituacaoCliente.Text = Bloqueio_txt
@@ -144,7 +144,7 @@ Public Class frmCredito
 
             If idAtual > 0 Then 'Se for edição
 
-                Dim reader As DataTable
+                Dim dtSolicitacao As DataTable
                 Dim strSql As String
 
                 strSql = " SELECT  c.*, e.CodEnt, e.CNPJ, e.RazaoSocial, e.LimiteAtual, e.LimiteDisp, e.LimiteUtilizado," &
@@ -152,39 +152,39 @@ Public Class frmCredito
                          " FROM    Credito c inner join Entidades e on c.Cod_Cli = e.CodEnt " &
                          " WHERE   c.id = " & idAtual
 
-                reader = Conexao.RetornaDT(strSql)
+                dtSolicitacao = Conexao.RetornaDT(strSql)
 
-                If reader.Rows.Count > 0 Then
+                If dtSolicitacao.Rows.Count > 0 Then
 
-                    For Each leitor In reader.Rows
-                        txtCodCliente.Text = leitor("CodEnt")
+                    For Each drSolicitacao In dtSolicitacao.Rows
+                        txtCodCliente.Text = drSolicitacao("CodEnt")
 
-                        If reader.Rows(0).Item("Bloqueio") = "S" Then
+                        If dtSolicitacao.Rows(0).Item("Bloqueio") = "S" Then
                             lblSituacaoCliente.Text = "BLOQUEADO"
                             lblSituacaoCliente.ForeColor = Color.Red
                             lblSituacaoCliente.Image = My.Resources.delete1
                         Else
-                            If reader.Rows(0).Item("Bloqueio") = "N" Then
+                            If dtSolicitacao.Rows(0).Item("Bloqueio") = "N" Then
                                 lblSituacaoCliente.Text = "LIBERADO"
                                 lblSituacaoCliente.ForeColor = Color.Green
                                 lblSituacaoCliente.Image = My.Resources.accept1
                             End If
                         End If
 
-                        lblCNPJ.Text = Trim(reader.Rows(0).Item("CNPJ"))
-                        lblRazaoSocial.Text = reader.Rows(0).Item("RazaoSocial")
-                        lblLimiteTotal.Text = FormatNumber(reader.Rows(0).Item("LimiteAtual"), 2, TriState.True, TriState.UseDefault, TriState.True)
-                        lblPrazoAtual.Text = reader.Rows(0).Item("Prazo")
-                        lblCobAtual.Text = reader.Rows(0).Item("CodCob")
+                        lblCNPJ.Text = Trim(dtSolicitacao.Rows(0).Item("CNPJ"))
+                        lblRazaoSocial.Text = dtSolicitacao.Rows(0).Item("RazaoSocial")
+                        lblLimiteTotal.Text = FormatNumber(dtSolicitacao.Rows(0).Item("LimiteAtual"), 2, TriState.True, TriState.UseDefault, TriState.True)
+                        lblPrazoAtual.Text = dtSolicitacao.Rows(0).Item("Prazo")
+                        lblCobAtual.Text = dtSolicitacao.Rows(0).Item("CodCob")
 
-                        lblCNPJMatriz.Text = reader.Rows(0).Item("CNPJMatriz")
-                        lblLimiteDisponivel.Text = FormatNumber(reader.Rows(0).Item("LimiteDisp"), 2, TriState.True, TriState.UseDefault, TriState.True)
-                        lblLimiteUtilizado.Text = FormatNumber(reader.Rows(0).Item("LimiteUtilizado"), 2, TriState.True, TriState.UseDefault, TriState.True)
+                        lblCNPJMatriz.Text = dtSolicitacao.Rows(0).Item("CNPJMatriz")
+                        lblLimiteDisponivel.Text = FormatNumber(dtSolicitacao.Rows(0).Item("LimiteDisp"), 2, TriState.True, TriState.UseDefault, TriState.True)
+                        lblLimiteUtilizado.Text = FormatNumber(dtSolicitacao.Rows(0).Item("LimiteUtilizado"), 2, TriState.True, TriState.UseDefault, TriState.True)
 
                         txtCodCliente.Enabled = False
-                        txtObs1.Text = leitor("Obs1")
+                        txtObs1.Text = drSolicitacao("Obs1")
 
-                        Dim Solicitacao As String = leitor("TipoSolicitacao")
+                        Dim Solicitacao As String = drSolicitacao("TipoSolicitacao")
 
                         If InStr(Solicitacao, ";") > 0 Then
                             If InStr(Solicitacao, "DESBLOQUEIO") > 0 Then
@@ -196,41 +196,41 @@ Public Class frmCredito
                             End If
                         End If
 
-                        If leitor("LimiteSolicitado") > 0 Then
+                        If drSolicitacao("LimiteSolicitado") > 0 Then
                             chkLimite.Checked = True
-                            txtLimiteTotalDesejado.Text = FormatNumber(leitor("LimiteSolicitado"), 2, TriState.True, TriState.UseDefault, TriState.UseDefault)
+                            txtLimiteTotalDesejado.Text = FormatNumber(drSolicitacao("LimiteSolicitado"), 2, TriState.True, TriState.UseDefault, TriState.UseDefault)
 
                         End If
 
-                        If leitor("PrazoSolicitado") <> "" Then
+                        If drSolicitacao("PrazoSolicitado") <> "" Then
                             chkPrazo.Checked = True
-                            If leitor("PrazoSolicitado") = "A VISTA" Then
+                            If drSolicitacao("PrazoSolicitado") = "A VISTA" Then
                                 cmbComboPrazo.SelectedIndex = 1
-                            ElseIf leitor("PrazoSolicitado") = "7 DIAS" Then
+                            ElseIf drSolicitacao("PrazoSolicitado") = "7 DIAS" Then
                                 cmbComboPrazo.SelectedIndex = 2
-                            ElseIf leitor("PrazoSolicitado") = "14 DIAS" Then
+                            ElseIf drSolicitacao("PrazoSolicitado") = "14 DIAS" Then
                                 cmbComboPrazo.SelectedIndex = 3
-                            ElseIf leitor("PrazoSolicitado") = "21 DIAS" Then
+                            ElseIf drSolicitacao("PrazoSolicitado") = "21 DIAS" Then
                                 cmbComboPrazo.SelectedIndex = 4
                             End If
                         End If
 
-                        If leitor("CobrancaSolicitada") <> "" Then
+                        If drSolicitacao("CobrancaSolicitada") <> "" Then
                             chkCobranca.Checked = True
-                            If leitor("CobrancaSolicitada") = "DH  – A VISTA" Then
+                            If drSolicitacao("CobrancaSolicitada") = "DH  – A VISTA" Then
                                 cmbCobSolicitada.SelectedIndex = 1
-                            ElseIf leitor("CobrancaSolicitada") = "001 – BANCO DO BRASIL" Then
+                            ElseIf drSolicitacao("CobrancaSolicitada") = "001 – BANCO DO BRASIL" Then
                                 cmbCobSolicitada.SelectedIndex = 2
-                            ElseIf leitor("CobrancaSolicitada") = "237 – BRADESCO" Then
+                            ElseIf drSolicitacao("CobrancaSolicitada") = "237 – BRADESCO" Then
                                 cmbCobSolicitada.SelectedIndex = 3
-                            ElseIf leitor("CobrancaSolicitada") = "422 – SAFRA" Then
+                            ElseIf drSolicitacao("CobrancaSolicitada") = "422 – SAFRA" Then
                                 cmbCobSolicitada.SelectedIndex = 4
-                            ElseIf leitor("CobrancaSolicitada") = "756 – SICOOB" Then
+                            ElseIf drSolicitacao("CobrancaSolicitada") = "756 – SICOOB" Then
                                 cmbCobSolicitada.SelectedIndex = 5
                             End If
                         End If
 
-                        If leitor("Situacao") > 0 Or Not Conexao.Nivel = 3 Then
+                        If drSolicitacao("Situacao") > 0 Or Not Conexao.Nivel = 3 Then
                             btnGravar.Visible = False
                         End If
 
@@ -238,7 +238,7 @@ Public Class frmCredito
 
                 End If
 
-                reader.Dispose()
+                dtSolicitacao.Dispose()
 
             End If
         Finally
@@ -250,7 +250,6 @@ Public Class frmCredito
 
         Dim strSql As String
         Dim dtmDataHora = Now()
-        Dim nCredito As Double
         Dim TipoSolicitacao As String = ""
 
         Try

@@ -149,7 +149,6 @@ Partial Public Class frmCreditoSeleciona
         Dim intSolicitacao As Integer
         Dim strSql As String = ""
         Dim dtDataHora As DateTime = Now
-        Dim strCodigoLog As String = ""
 
         Try
             ' Only level 3 can approve here. Other levels leave the method without any
@@ -297,17 +296,16 @@ Partial Public Class frmCreditoSeleciona
     End Sub
 
     Private Sub btnImpressao_Click(sender As Object, e As EventArgs) Handles btnImpressao.Click
-        Dim intSolicitacao As String = ""
+        Dim strSolicitacao As String = ""
 
         If lstSolicitacaoCredito.SelectedRows.Count = 0 Then
             xMsgBox.Show("Não existe registro selecionado !", xMsgBox.Contexto.Warning, "Atenção", xMsgBox.Foco.Botao1, vbNullString, vbNullString, vbNullString, vbNullString, xMsgBox.Formato.Erro)
         Else
-            ' The id is held as a String here. The local frmCredito is a RelCredito report,
-            ' not the frmCredito form opened by btnEditar.
-            intSolicitacao = lstSolicitacaoCredito.SelectedRows(0).Cells(0).Value
+            ' The selected id is passed to the RelCredito report as a String.
+            strSolicitacao = lstSolicitacaoCredito.SelectedRows(0).Cells(0).Value
 
-            Dim frmCredito As New RelCredito
-            frmCredito.Imprimir(False, False, intSolicitacao)
+            Dim objRelatorio As New RelCredito
+            objRelatorio.Imprimir(False, False, strSolicitacao)
         End If
     End Sub
 
@@ -354,7 +352,6 @@ Partial Public Class frmCreditoSeleciona
         Dim intSolicitacao As Integer
         Dim strSql As String = ""
         Dim dtDataHora As DateTime = Now
-        Dim strCodigoLog As String = ""
 
         Try
             If lstSolicitacaoCredito.SelectedRows.Count > 0 Then
@@ -409,15 +406,14 @@ Partial Public Class frmCreditoSeleciona
     End Sub
 
     Private Sub BtnRelatorio_Click(sender As Object, e As EventArgs) Handles BtnRelatorio.Click
-        Dim intSolicitacao As String = ""
 
         ' This checks only that the grid has rows and not that one is selected. The whole
         ' DataSource is printed, not the selected request.
         If lstSolicitacaoCredito.Rows.Count = 0 Then
             xMsgBox.Show("Não existe registro selecionado !", xMsgBox.Contexto.Warning, "Atenção", xMsgBox.Foco.Botao1, vbNullString, vbNullString, vbNullString, vbNullString, xMsgBox.Formato.Erro)
         Else
-            Dim frmCredito As New RelCreditoLista
-            frmCredito.Imprimir(lstSolicitacaoCredito.DataSource)
+            Dim objRelatorio As New RelCreditoLista
+            objRelatorio.Imprimir(lstSolicitacaoCredito.DataSource)
         End If
     End Sub
 #End Region

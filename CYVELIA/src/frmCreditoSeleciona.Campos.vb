@@ -5,7 +5,6 @@ Partial Public Class frmCreditoSeleciona
 
     Dim Conexao As New Conexao
     Dim Geral As New clsGeral()
-    Dim booInicioForm As Boolean = True
     Dim booFormInicio As Boolean = True
     ''' <summary>
     ''' Session values are read once, when the form is built, so they reflect the session at that

@@ -197,7 +197,7 @@ Partial Public Class frmCreditoSeleciona
     ''' The grid is reconfigured in Finally so icons and hidden columns are reapplied even when
     ''' AtualizaLista throws.
     ''' </summary>
-    Private Sub BtnSelecionarComprovantes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAtualizar.Click
+    Private Sub btnAtualizar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAtualizar.Click
         Try
             Me.AtualizaLista()
         Finally

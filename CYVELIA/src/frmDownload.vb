@@ -9,7 +9,7 @@ Public Class frmDownload
     Public Property NomeAtualizacao As String
     Public Property LinkAtualizacao As String
 
-    Private _NomeArquivo As String
+    Private _LinkDownload As String
     Private _LocalSalvar As String
 
     Delegate Sub AlterarTextosSafe(length As Long, position As Integer, percent As Integer, speed As Double)
@@ -66,7 +66,7 @@ Public Class frmDownload
         Dim resp As HttpWebResponse
 
         Try
-            req = WebRequest.Create(_NomeArquivo)
+            req = WebRequest.Create(_LinkDownload)
             resp = req.GetResponse
         Catch ex As Exception
             xMsgBox.Show("Um erro ocorreu durante o download do arquivo. Possíveis causas :" & vbCrLf & _
@@ -74,8 +74,8 @@ Public Class frmDownload
                             "2) Erro no sevidor remoto ", xMsgBox.Contexto.Erro, "Atenção", xMsgBox.Foco.Botao1, "", "", "", "", xMsgBox.Formato.Erro)
 
             ' Atualiza tela
-            Dim dwcs As New DownloadCompletoSafe(AddressOf DownloadComplete)
-            Invoke(dwcs, True)
+            Dim delDownloadCompleto As New DownloadCompletoSafe(AddressOf DownloadComplete)
+            Invoke(delDownloadCompleto, True)
 
             btnFechar.Visible = True
             btnDownload.Visible = True
@@ -83,8 +83,8 @@ Public Class frmDownload
         End Try
 
         Dim length As Long = resp.ContentLength
-        Dim atss As New AlterarTextosSafe(AddressOf AlterarTextos)
-        Invoke(atss, length, 0, 0, 0.0)
+        Dim delAlterarTextos As New AlterarTextosSafe(AddressOf AlterarTextos)
+        Invoke(delAlterarTextos, length, 0, 0, 0.0)
 
         Dim fs As New FileStream(whereToSave, FileMode.Create)
         Dim ts As New Stopwatch
@@ -110,7 +110,7 @@ Public Class frmDownload
             Dim percent As Int16 = numbytes / length * 100
 
             ' Atualiza tela
-            Invoke(atss, length, numbytes, percent, speed)
+            Invoke(delAlterarTextos, length, numbytes, percent, speed)
 
             If bytesread = 0 Then Exit Do
             fs.Write(buffer, 0, bytesread)
@@ -132,27 +132,27 @@ Public Class frmDownload
         If BackgroundWorker1.CancellationPending Then
             File.Delete(whereToSave)
             ' Atualiza tela
-            Dim dwcs As New DownloadCompletoSafe(AddressOf DownloadComplete)
-            Invoke(dwcs, True)
+            Dim delDownloadCompleto As New DownloadCompletoSafe(AddressOf DownloadComplete)
+            Invoke(delDownloadCompleto, True)
         Else
-            Dim dwcs As New DownloadCompletoSafe(AddressOf DownloadComplete)
-            Invoke(dwcs, False)
+            Dim delDownloadCompleto As New DownloadCompletoSafe(AddressOf DownloadComplete)
+            Invoke(delDownloadCompleto, False)
         End If
     End Sub
 
-    Private Sub frmMain_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Dim myVal As Double = 1.1
+    Private Sub frmDownload_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Dim dblOpacidade As Double = 1.1
 
         Do
-            Me.Opacity = myVal
+            Me.Opacity = dblOpacidade
             Me.Refresh()
             System.Threading.Thread.Sleep(50)
-            myVal = myVal - 0.1
-        Loop While myVal >= 0
+            dblOpacidade = dblOpacidade - 0.1
+        Loop While dblOpacidade >= 0
     End Sub
 
-    Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles Me.Load
-        _NomeArquivo = LinkAtualizacao
+    Private Sub frmDownload_Load(sender As Object, e As EventArgs) Handles Me.Load
+        _LinkDownload = LinkAtualizacao
         ' Apaga o arquivo de Atualização caso exista
         If File.Exists(GetFolderPath(SpecialFolder.DesktopDirectory) & "\" & NomeAtualizacao) Then
             File.Delete(GetFolderPath(SpecialFolder.DesktopDirectory) & "\" & NomeAtualizacao)
@@ -170,7 +170,7 @@ Public Class frmDownload
 
     Private Sub btnDownload_Click(sender As Object, e As EventArgs) Handles btnDownload.Click
         If btnDownload.Text = "&Iniciar Download" Then
-            If Not _NomeArquivo.Trim = "" Then
+            If Not _LinkDownload.Trim = "" Then
                 ' Altera botões
                 btnFechar.Visible = False
                 btnDownload.Visible = False

@@ -43,7 +43,7 @@ Public Class frmGerentesModal
 
     Public Sub ComboIndustrias()
         Dim cSQL As String
-        Dim dcCalc As New Conexao
+        Dim objConexao As New Conexao
         Dim Combos As New ListaCombo
 
         ' Sorting by column 2 orders the list by NomeIndustria.
@@ -64,9 +64,9 @@ Public Class frmGerentesModal
 
         cmbIndustrias.DisplayMember = "NomeIndustria"
         cmbIndustrias.ValueMember = "CodIndustria"
-        Combos.ParametrosCombo(ListaCombo.enTipo.Montar, cmbIndustrias, 0)
-        cmbIndustrias.DataSource = dcCalc.RetornaDT(cSQL)
-        Combos.ParametrosCombo(ListaCombo.enTipo.Configurar, cmbIndustrias, 0)
+        Combos.ParametrosCombo(ListaCombo.enTipo.Montar, cmbIndustrias, C1.Win.C1List.DataModeEnum.Normal)
+        cmbIndustrias.DataSource = objConexao.RetornaDT(cSQL)
+        Combos.ParametrosCombo(ListaCombo.enTipo.Configurar, cmbIndustrias, C1.Win.C1List.DataModeEnum.Normal)
         cmbIndustrias.MaxDropDownItems = cmbIndustrias.ListCount + 1
         ' Every time edit mode is entered, this moves the selection to the first industry by name.
         ' It replaces the industry text that was loaded from the list row.
@@ -93,11 +93,11 @@ Public Class frmGerentesModal
     ''' so that grid must have a row selected before this form opens. Column 19 holds the status
     ''' code.
     ''' </summary>
-    Private Sub frmSupModal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmGerentesModal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Save and reset stay disabled until Editar switches the form to edit mode.
         btnGravar.Enabled = False
         btnZerar.Enabled = False
-        Dim dSituacao As String
+        Dim strSituacao As String
         ' The type is set from the row text further down, and that text only shows when it matches
         ' one of these items.
         cmbTipoVerba.AddItem("TRADE MKT")
@@ -106,25 +106,25 @@ Public Class frmGerentesModal
         cmbTipoVerba.AddItem("GGV")
 
 
-        dSituacao = frmSelVerbasPendentes.lstVerbas.Columns(19).Text
+        strSituacao = frmSelVerbasPendentes.lstVerbas.Columns(19).Text
         ' Only status 0 leaves Editar enabled. A code outside 0 to 4 leaves the status empty and
         ' the form still editable.
-        If dSituacao = "0" Then
+        If strSituacao = "0" Then
             pnSituacao.BackColor = Color.Gold
             txtSituacao.Text = "Aguardando ação do Sup."
-        ElseIf dSituacao = "1" Then
+        ElseIf strSituacao = "1" Then
             pnSituacao.BackColor = Color.LimeGreen
             txtSituacao.Text = "Aprovada pelo Sup."
             btnEditar.Enabled = False
-        ElseIf dSituacao = "2" Then
+        ElseIf strSituacao = "2" Then
             pnSituacao.BackColor = Color.Crimson
             txtSituacao.Text = "Reprovada pelo Sup."
             btnEditar.Enabled = False
-        ElseIf dSituacao = "3" Then
+        ElseIf strSituacao = "3" Then
             pnSituacao.BackColor = Color.LimeGreen
             txtSituacao.Text = "Aprovada por Usuários Real"
             btnEditar.Enabled = False
-        ElseIf dSituacao = "4" Then
+        ElseIf strSituacao = "4" Then
             pnSituacao.BackColor = Color.Crimson
             txtSituacao.Text = "Reprovada por Usuários Real"
             btnEditar.Enabled = False

@@ -17,7 +17,7 @@ Public Class frmIndustriasSeleciona
         End With
     End Sub
     Public Sub AtualizaLista()
-        Dim SQL As String = "", dt As DataTable, SqlWhere As String = "", SqlOrder As String = ""
+        Dim SQL As String = "", dt As DataTable
         Try
             Me.lstIndustrias.ClearItems() : Application.DoEvents()
 

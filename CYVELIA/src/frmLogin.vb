@@ -44,7 +44,7 @@ Public Class frmLogin
             End If
 20:         lblversao.Text = System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.Major & "." & Format(System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.Minor, "00") & "-" & Format(System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.Build, "00")
 21:         Geral.VersaoSistema = lblversao.Text
-22:         If clsGeral.ConfiguracaoRegional() <> 0 Then
+22:         If clsGeral.ConfiguracaoRegional() <> clsGeral.enConfigRegional.Portugues Then
 23:             xMsgBox.Show("Para abrir este programa e necessário Alterar nas Configurações Regionais ! " & vbCrLf & "Português Brasil, no Painel de Controle !", xMsgBox.Contexto.Warning, "Atenção", xMsgBox.Foco.Botao1, "", "", "", "", xMsgBox.Formato.Erro)
 24:             Environment.Exit(0)
 25:             Exit Sub

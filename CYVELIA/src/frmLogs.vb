@@ -32,14 +32,13 @@ Public Class frmLogs
 
         Dim dt As DataTable
 
-        Dim msg As String = ""
-        Dim msgID As String = ""
+        Dim strFiltroIdVerba As String = ""
         Try
 
             If txtIdVerba.Text <> "" Then
                 ' Typed text is escaped before going into the quoted LIKE literal; it matches
                 ' anywhere within IdVerba.
-                msgID = " and l.IdVerba like '%" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(txtIdVerba.Text) & "%'"
+                strFiltroIdVerba = " and l.IdVerba like '%" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(txtIdVerba.Text) & "%'"
             End If
 
             lstLogs.ClearItems()
@@ -50,7 +49,7 @@ Public Class frmLogs
             ' Entries with an empty IdVerba are always left out.
             sSQL = " select l.id, l.IdVerba, l.hora, l.mensagem " &
                     " from   logs l " &
-                    " where l.IdVerba <> '' " & msgID &
+                    " where l.IdVerba <> '' " & strFiltroIdVerba &
                     "  order by l.id DESC LIMIT 50 "
 
             dt = Conexao.RetornaDT(sSQL)

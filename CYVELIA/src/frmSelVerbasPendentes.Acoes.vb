@@ -23,10 +23,10 @@ Partial Public Class frmSelVerbasPendentes
 
         intCursor = 2
         intCursor = 3
-        Dim StrIdsEmail As String = String.Empty
+        Dim strIdVerbas As String = String.Empty
 
         intCursor = 4
-        Dim strComandELC As String = String.Empty
+        Dim strSql As String = String.Empty
 
         intCursor = 5
         Dim strIPMaquina As String = clsGeral.PegaIP(System.Net.Dns.GetHostName())
@@ -65,14 +65,14 @@ Partial Public Class frmSelVerbasPendentes
                 intCursor = 18
                 dblValorTotal += lstVerbas.Columns(7).Value
                 intCursor = 19
-                StrIdsEmail = StrIdsEmail & lstVerbas.Columns(0).Value & ","
+                strIdVerbas = strIdVerbas & lstVerbas.Columns(0).Value & ","
 
 
                 intCursor = 20
                 ' Builds one INSERT per selected row, each ending in ";", so the whole set goes to
                 ' the server in the single Executa call below. Grid text passes through TextoSql,
                 ' and the user name has its quotes doubled.
-                strComandELC = strComandELC &
+                strSql = strSql &
                     "INSERT INTO logs (hora,ip,mensagem, IdVerba, supervisor, rca, cod_cli, vl_total_vb) " &
                     "VALUES ('" & clsGeral.ConverteData(Date.Now) & " " & dtHora.ToShortTimeString() & "', " &
                     " '" & strIPMaquina & "','Devolveu Verba(s): " & TextoSql(lstVerbas.Columns(0).Value) & " - usuário: " & Replace(lblNome.Text, "'", "''") & " ','" & TextoSql(lstVerbas.Columns(0).Value) & "', " &
@@ -87,7 +87,7 @@ Partial Public Class frmSelVerbasPendentes
             Conexao.Open()
 
 
-            Conexao.Executa(strComandELC)
+            Conexao.Executa(strSql)
 
             intCursor = 24
 
@@ -97,14 +97,14 @@ Partial Public Class frmSelVerbasPendentes
                 intCursor = 25
                 ' Drops the trailing comma the loop leaves so the list fits IN(...), e.g. "12,15,"
                 ' becomes "12,15". The empty-selection check above guarantees at least one id.
-                StrIdsEmail = StrIdsEmail.Remove(StrIdsEmail.Length - 1)
+                strIdVerbas = strIdVerbas.Remove(strIdVerbas.Length - 1)
 
 
                 intCursor = 26
-                strComandELC = "UPDATE tbl_pedverbas SET status = '0', " &
-                    "dtAcaoInternos = '" & clsGeral.ConverteData(Date.Now) & " " & dtHora.ToShortTimeString() & "' WHERE id in(" & StrIdsEmail & ")"
+                strSql = "UPDATE tbl_pedverbas SET status = '0', " &
+                    "dtAcaoInternos = '" & clsGeral.ConverteData(Date.Now) & " " & dtHora.ToShortTimeString() & "' WHERE id in(" & strIdVerbas & ")"
                 intCursor = 27
-                Conexao.Executa(strComandELC)
+                Conexao.Executa(strSql)
                 intCursor = 28
             End If
 
@@ -117,7 +117,7 @@ Partial Public Class frmSelVerbasPendentes
 
 
             intCursor = 31
-            Call xMsgBox.Show("VERBAS DEVOLVIDAS PARA SUPERVISOR!" & vbCrLf & "Id(s) de Verba(s) Aprovada(s) : " & StrIdsEmail &
+            Call xMsgBox.Show("VERBAS DEVOLVIDAS PARA SUPERVISOR!" & vbCrLf & "Id(s) de Verba(s) Aprovada(s) : " & strIdVerbas &
                               vbCrLf & "Total de Verba(s) Aprovada(s) : " & FormatNumber(dblValorTotal, 2, TriState.True, TriState.UseDefault, TriState.True),
                               xMsgBox.Contexto.OK, "APROVADAS COM SUCESSO!", xMsgBox.Foco.Botao1, "", "", "", "", xMsgBox.Formato.Erro)
             intCursor = 32
@@ -352,7 +352,7 @@ Partial Public Class frmSelVerbasPendentes
 
     Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstImprimeVerbas.SelectedIndexChanged
         Dim intCursor As Integer = 1
-        Dim xx As Integer
+        Dim intCont As Integer
         Dim strIDsAprovar As String
         Try
             intCursor = 2
@@ -376,9 +376,9 @@ Partial Public Class frmSelVerbasPendentes
 
 
                 intCursor = 9
-                For xx = 0 To lstVerbas.SelectedIndices.Count - 1
+                For intCont = 0 To lstVerbas.SelectedIndices.Count - 1
                     intCursor = 10
-                    lstVerbas.Row = lstVerbas.SelectedIndices(xx)
+                    lstVerbas.Row = lstVerbas.SelectedIndices(intCont)
                     intCursor = 11
                     strIDsAprovar = strIDsAprovar & lstVerbas.Columns(0).Value & ","
                     intCursor = 12

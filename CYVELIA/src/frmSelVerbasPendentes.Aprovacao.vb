@@ -82,10 +82,10 @@ Partial Public Class frmSelVerbasPendentes
 6:      Dim dtData As DateTime = Now
 8:      Dim packet As Integer = 0
 9:      Dim gerente As String = ""
-10:     Dim nr_emitente As String = ""
+10:     Dim strRazaoSocial As String = ""
 11:     Dim rca As String = ""
 12:     Dim cod_fil As String = ""
-13:     Dim emitente As Integer = 0
+13:     Dim intCodCliente As Integer = 0
 14:     Dim totalVB As Double = 0
 15:     Dim valor_verba As Double = 0
 16:     Dim cod_cli As String = ""
@@ -124,8 +124,8 @@ Partial Public Class frmSelVerbasPendentes
                     strIdSql &= "'" & TextoSql(lstVerbas.Columns(0).Value) & "',"
                     ' Column 4 is assigned to an Integer, so a non-numeric value throws. Log rows
                     ' for earlier selections are already written by then.
-                    emitente = lstVerbas.Columns(4).Value
-                    nr_emitente = lstVerbas.Columns(5).Value
+                    intCodCliente = lstVerbas.Columns(4).Value
+                    strRazaoSocial = lstVerbas.Columns(5).Value
                     strSql = "INSERT INTO logs (hora,ip,mensagem, IdVerba, supervisor, rca, cod_cli, vl_total_vb) " &
                               "VALUES ('" & clsGeral.ConverteData(Date.Now) & " " & dtData.ToShortTimeString & "', " &
                               " '" & strIp & "','Verba Aprovada: " & TextoSql(lstVerbas.Columns(0).Value) & " - usuário: " & TextoSql(lblNome.Text) &
@@ -167,8 +167,8 @@ Partial Public Class frmSelVerbasPendentes
                     strIdVerbas &= lstVerbas.Columns(0).Value & ","
                     strIdSql &= "'" & TextoSql(lstVerbas.Columns(0).Value) & "',"
 
-                    emitente = lstVerbas.Columns(4).Value
-                    nr_emitente = lstVerbas.Columns(5).Value
+                    intCodCliente = lstVerbas.Columns(4).Value
+                    strRazaoSocial = lstVerbas.Columns(5).Value
                     strSql = "INSERT INTO logs (hora,ip,mensagem, IdVerba, supervisor, rca, cod_cli, vl_total_vb) " &
                               "VALUES ('" & clsGeral.ConverteData(Date.Now) & " " & dtData.ToShortTimeString & "', " &
                               " '" & strIp & "','Verba Aprovada Internos: " & TextoSql(lstVerbas.Columns(0).Value) & " - usuário: " & TextoSql(lblNome.Text) &
@@ -212,12 +212,12 @@ Partial Public Class frmSelVerbasPendentes
 8:      Dim dtData As DateTime = Now
 9:      Dim packet As Integer = 0
 10:     Dim gerente As String = ""
-11:     Dim nr_emitente As String = ""
+11:     Dim strRazaoSocial As String = ""
 12:     Dim rca As String = ""
 13:     Dim AuxMotivo As Object
-15:     Dim emitente As Integer = 0
-16:     Dim descricao As String = "Por que está reprovando os registros selecionados?"
-17:     Dim motivo As String = "Informe o motivo da reprovação!"
+15:     Dim intCodCliente As Integer = 0
+16:     Dim strMsgPrincipal As String = "Por que está reprovando os registros selecionados?"
+17:     Dim strMsgSecundaria As String = "Informe o motivo da reprovação!"
 18:     Dim strPadrao As String = ""
         Dim strIdSql As String = ""
 19:
@@ -230,7 +230,7 @@ Partial Public Class frmSelVerbasPendentes
 24:         If MsgBox("Atenção: " & lblNome.Text & "!!" & vbCrLf & "Você confirma que vai REPROVAR o(s) registro(s) selecionado(s)?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Ateção!") = vbNo Then
 25:             Exit Sub
             Else
-27:             AuxMotivo = InputBox(descricao, motivo, strPadrao)
+27:             AuxMotivo = InputBox(strMsgPrincipal, strMsgSecundaria, strPadrao)
 28:
 29:
 30:
@@ -245,8 +245,8 @@ Partial Public Class frmSelVerbasPendentes
                     ' Ids are quoted and escaped for the IN list, while strIdVerbas keeps them
                     ' plain for the message.
                     strIdSql &= "'" & TextoSql(lstVerbas.Columns(0).Value) & "',"
-38:                 emitente = lstVerbas.Columns(4).Value
-39:                 nr_emitente = lstVerbas.Columns(5).Value
+38:                 intCodCliente = lstVerbas.Columns(4).Value
+39:                 strRazaoSocial = lstVerbas.Columns(5).Value
 41:                 strSql = "INSERT INTO logs (hora,ip,mensagem, IdVerba, supervisor, rca, cod_cli, vl_total_vb) " &
                               "VALUES ('" & clsGeral.ConverteData(Date.Now) & " " & dtData.ToShortTimeString & "', " &
                               " '" & strIp & "','Verba Reprovada: " & TextoSql(lstVerbas.Columns(0).Value) & " - usuário: " & TextoSql(lblNome.Text) &

@@ -33,7 +33,7 @@ Partial Public Class frmSelVerbasPendentes
 
 19:             Dim rowExcel As Long = 3
 
-20:             If lstVerbas.SelectionMode = 1 Then
+20:             If lstVerbas.SelectionMode = C1.Win.C1List.SelectionModeEnum.One Then
 21:                 For i As Integer = 0 To .ListCount - 1
 22:                     .Row = i
 23:                     pastaExcel.Range("A" & rowExcel).Value = .Columns(0).Value 'ID
@@ -48,7 +48,7 @@ Partial Public Class frmSelVerbasPendentes
 32:                     rowExcel += 1
 33:                 Next
 
-34:             ElseIf lstVerbas.SelectionMode = 4 Then
+34:             ElseIf lstVerbas.SelectionMode = C1.Win.C1List.SelectionModeEnum.CheckBox Then
 35:                 For i As Integer = 0 To .SelectedIndices.Count - 1
 36:                     .Row = i
 37:                     .Row = .SelectedIndices(i)

@@ -35,7 +35,7 @@ Partial Public Class frmSelVerbasPendentes
 
 22:  iRow = 3
 
-23:  If lstVerbas.SelectionMode = 1 Then
+23:  If lstVerbas.SelectionMode = C1.Win.C1List.SelectionModeEnum.One Then
 
 24:    For iR As Integer = 0 To lst.ListCount - 1
 
@@ -59,7 +59,7 @@ Partial Public Class frmSelVerbasPendentes
 
 39:    Next
 
-40:  ElseIf lstVerbas.SelectionMode = 4 Then
+40:  ElseIf lstVerbas.SelectionMode = C1.Win.C1List.SelectionModeEnum.CheckBox Then
 
 41:    For iR As Integer = 0 To lst.SelectedIndices.Count - 1
 

@@ -19,7 +19,6 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
         intLinha = 3
         Dim ComboLista As New ListaCombo
         intLinha = 4
-        Dim intCodRCA As Integer = CYVELIA.Conexao.CodSupervisor
         intLinha = 5
 
         Try
@@ -126,7 +125,7 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
         Dim intCodCliente As Integer = 0
 
         Dim DT As DataTable
-        Dim StrListaIDGeral As String = ""
+        Dim strFiltroSupervisor As String = ""
 
         Try
             intLinha = 14
@@ -134,13 +133,13 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
                 intLinha = 15
                 If cmbCodSupervisor.Text = "TODOS" Then
                     intLinha = 16
-                    StrListaIDGeral = ""
+                    strFiltroSupervisor = ""
                     intLinha = 17
                 Else
                     intLinha = 18
                     ' Columns(0) of the supervisor combo holds the supervisor code of the chosen
                     ' row, not the name.
-                    StrListaIDGeral = " and t.supervisor in (" & cmbCodSupervisor.Columns(0).Text & ")"
+                    strFiltroSupervisor = " and t.supervisor in (" & cmbCodSupervisor.Columns(0).Text & ")"
                     intLinha = 19
                 End If
                 intLinha = 20
@@ -151,7 +150,7 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
                 intLinha = 22
                 cmbCodSupervisor.Enabled = False
                 intLinha = 23
-                StrListaIDGeral = " and t.supervisor in (" & CYVELIA.Conexao.CodSupervisor & ") "
+                strFiltroSupervisor = " and t.supervisor in (" & CYVELIA.Conexao.CodSupervisor & ") "
                 intLinha = 24
             End If
 

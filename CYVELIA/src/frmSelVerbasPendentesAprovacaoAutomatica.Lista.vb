@@ -310,12 +310,12 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
         Dim X As Integer = 1
         Dim Sql As String = ""
         Dim DT As DataTable
-        Dim StrSql, StrStatus, StcCodRCA, StrTipoVerba, strCodCliente As String
+        Dim StrSupervisorIndustria, StrStatus, StrCodRCA, StrTipoVerba, strCodCliente As String
         X = 2
         X = 3
-        StrSql = ""
+        StrSupervisorIndustria = ""
         StrStatus = ""
-        StcCodRCA = ""
+        StrCodRCA = ""
         StrTipoVerba = ""
         strCodCliente = ""
         X = 4
@@ -335,11 +335,11 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
                 X = 11
                 If cmbCodSupervisor.Text = "TODOS" Then
                     X = 12
-                    StrSql = ""
+                    StrSupervisorIndustria = ""
                     X = 13
                 Else
                     X = 14
-                    StrSql = " and t.supervisor in(" & cmbCodSupervisor.Columns(0).Text & ")"
+                    StrSupervisorIndustria = " and t.supervisor in(" & cmbCodSupervisor.Columns(0).Text & ")"
                     X = 15
                 End If
                 X = 16
@@ -350,12 +350,12 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
                     X = 18
                     cmbCodSupervisor.Enabled = False
                     X = 19
-                    StrSql = " and t.supervisor in(" & Conexao.CodSupervisor & ") "
+                    StrSupervisorIndustria = " and t.supervisor in(" & Conexao.CodSupervisor & ") "
                     X = 20
                 End If
             End If
-            If cmbCodIndustria.Text.ToString().Trim <> "TODAS" Then
-                StrSql = StrSql & " and t.codforn =  " & cmbCodIndustria.SelectedValue
+            If cmbCodIndustria.Text.Trim <> "TODAS" Then
+                StrSupervisorIndustria = StrSupervisorIndustria & " and t.codforn =  " & cmbCodIndustria.SelectedValue
             End If
             chSelecionarTodos.CheckState = CheckState.Unchecked
             If rdPendentes.Checked = True Then
@@ -400,7 +400,7 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
             X = 49
             If txtCodRCA.Text.Trim <> "" Then
                 X = 50
-                StcCodRCA = " and t.rca = '" & txtCodRCA.Text.Replace("\", "\\").Replace("'", "''") & "'"
+                StrCodRCA = " and t.rca = '" & txtCodRCA.Text.Replace("\", "\\").Replace("'", "''") & "'"
                 X = 51
             End If
             X = 52
@@ -442,7 +442,7 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
                     "          t.dtAcaoSupervisor, t.dtAcaoInternos " & _
                     " from     tbl_pedverbas t " & _
                     " where    t.periodofim between '" & clsGeral.ConverteData(txtDataIni.Value) & "' and '" & clsGeral.ConverteData(txtDataFim.Value) & "' " & _
-                    "          " & StrSql & StrStatus & StcCodRCA & StrTipoVerba & strCodCliente & " " & _
+                    "          " & StrSupervisorIndustria & StrStatus & StrCodRCA & StrTipoVerba & strCodCliente & " " & _
                     " order by t.periodoini ASC "
             DT = Conexao.RetornaDT(Sql)
 

@@ -43,7 +43,6 @@ Public Class frmSincronizaVendasOracle
         Dim intEtapa As Int32 = 1
         Dim dtbVerbas As New DataTable
         intEtapa = 2
-        Dim bd As New ConexaoOracle
         intEtapa = 3
         Dim strSql As String
         intEtapa = 4
@@ -57,7 +56,6 @@ Public Class frmSincronizaVendasOracle
         intEtapa = 8
         Dim intId As Long
         intEtapa = 9
-        Dim dtbPdv As New DataTable
         intEtapa = 10
 
 

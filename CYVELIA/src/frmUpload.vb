@@ -75,15 +75,11 @@ Public Class frmUpload
 
         Dim smtp As System.Net.Mail.SmtpClient
 
-        Dim Credential As System.Net.NetworkCredential
-
         user = New System.Net.Mail.MailAddress("remetente@empresa.example", "Empresa.Sistema - Arquivo de Verbas")
 
         sender = Nothing
 
         mensagem = Nothing
-
-        Credential = Nothing
 
         sender = New System.Net.Mail.MailAddress("remetente@empresa.example")
 
@@ -152,18 +148,18 @@ Public Class frmUpload
 
     Private Sub BtnArquivo_Click(sender As Object, e As EventArgs) Handles BtnArquivo.Click
 
-        Dim dig As New OpenFileDialog()
+        Dim dlgArquivo As New OpenFileDialog()
 
-        dig.Filter = "Arquivos Válidos (*.pdf)|*.pdf"
+        dlgArquivo.Filter = "Arquivos Válidos (*.pdf)|*.pdf"
 
-        dig.Title = "Selecione o Arquivo para Envio"
+        dlgArquivo.Title = "Selecione o Arquivo para Envio"
 
-        If dig.ShowDialog() = DialogResult.OK Then
-            If System.IO.File.Exists(dig.FileName) Then
+        If dlgArquivo.ShowDialog() = DialogResult.OK Then
+            If System.IO.File.Exists(dlgArquivo.FileName) Then
                 ' Tag keeps the full path for the upload.
-                lblArquivo.Tag = dig.FileName
-                lblArquivo.Text = System.IO.Path.GetFileNameWithoutExtension(dig.FileName) &
-                                          System.IO.Path.GetExtension(dig.FileName)
+                lblArquivo.Tag = dlgArquivo.FileName
+                lblArquivo.Text = System.IO.Path.GetFileNameWithoutExtension(dlgArquivo.FileName) &
+                                          System.IO.Path.GetExtension(dlgArquivo.FileName)
             Else
                 xMsgBox.Show("Arquivo não localizado !", xMsgBox.Contexto.Warning, "Atenção", xMsgBox.Foco.Botao1, "", "", "", "", xMsgBox.Formato.Erro)
             End If

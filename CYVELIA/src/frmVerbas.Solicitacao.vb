@@ -278,16 +278,16 @@ Partial Public Class frmVerbas
             If txtEmailClienteConf.Text.Trim = txtEmailCliente.Text Then
 
                 ' Atualiza a tabela Entidades para o cliente enviar a VerbaDigital
-                Dim sql5 As String
+                Dim strSql As String
                 ' The confirmation text is stored as typed, with its apostrophes doubled.
                 ' EmailEnviado is reset to 'N' so the new address counts as not yet sent.
-                sql5 = "UPDATE Entidades SET  " &
+                strSql = "UPDATE Entidades SET  " &
                        "EmailVerbaDig = '" & txtEmailClienteConf.Text.Replace("'", "''") & "', " &
                        "EmailEnviado = 'N' " &
                        " WHERE CodEnt = '" & txtCodCliente.Text.Replace("'", "''") & "'"
                 ' The success message is shown only when Executa reports true. Otherwise the user
                 ' gets the warning and nothing else changes.
-                If Conexao.Executa(sql5) Then
+                If Conexao.Executa(strSql) Then
 
                     xMsgBox.Show("Parabéns! " & txtEmailCliente.Text & " já está quase pronto para as VERBAS DIGITAIS " & vbNewLine &
                                  "Basta aguardar alguns minutos, para o envio do email e solicitar ao Cliente que acesse o e-mail informado e clicar no ícone de confirmação!",
@@ -451,9 +451,9 @@ Partial Public Class frmVerbas
 
         cmbIndustrias.DisplayMember = "NomeIndustria"
         cmbIndustrias.ValueMember = "CodIndustria"
-        Combos.ParametrosCombo(ListaCombo.enTipo.Montar, cmbIndustrias, 0)
+        Combos.ParametrosCombo(ListaCombo.enTipo.Montar, cmbIndustrias, C1.Win.C1List.DataModeEnum.Normal)
         cmbIndustrias.DataSource = Conexao.RetornaDT(cSQL)
-        Combos.ParametrosCombo(ListaCombo.enTipo.Configurar, cmbIndustrias, 0)
+        Combos.ParametrosCombo(ListaCombo.enTipo.Configurar, cmbIndustrias, C1.Win.C1List.DataModeEnum.Normal)
         cmbIndustrias.DropDownWidth = 235
         cmbIndustrias.MaxDropDownItems = 15
         cmbIndustrias.DropdownPosition = 3
