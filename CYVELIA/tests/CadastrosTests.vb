@@ -1,6 +1,6 @@
 ''' <summary>The registers and small screens the main window opens.</summary>
 Public Class CadastrosTests
-    ''' <summary>Where the mail/FTP/opener stand-ins keep what they get (stubs/servers/start.sh's default).</summary>
+    ''' <summary>Reloads the database's schema and seed before each test.</summary>
     Public Sub New()
         Ui.ResetDb()
     End Sub

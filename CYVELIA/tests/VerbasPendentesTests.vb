@@ -1,7 +1,6 @@
 ''' <summary>frmSelVerbasPendentes (the verbas to approve) and frmGerentesModal, driven through their own controls.</summary>
 Public Class VerbasPendentesTests
 
-    ''' <summary>Where the Excel and xdg-open stand-ins write (stubs/servers/start.sh's default).</summary>
     ''' <summary>Logs in, opens the form from the main window (its default instance, which frmGerentesModal reads) and lists.</summary>
     Private Shared Function Abrir(ByVal email As String, ByVal senha As String) As frmSelVerbasPendentes
         Ui.Entrar(email, senha)

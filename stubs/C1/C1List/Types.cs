@@ -9,7 +9,6 @@ using C1.Win.C1List.ListBase;
 namespace C1.Win.C1List
 {
     public enum DataModeEnum { Normal = 0, AddItem = 1 }
-    // The program compares SelectionMode with the numbers 1 and 4.
     public enum SelectionModeEnum { One = 1, ExtendedMulti = 3, CheckBox = 4 }
     public enum AlignHorzEnum { Near, Center, Far }
     public enum LineStyleEnum { None }
