@@ -199,6 +199,10 @@ Public Class CfgGrid
             ' even when hidden, so data columns always start at index 1.
             .Columns.Insert(0, ColCheckBox)
             ColCheckBox.Width = 30
+            ColCheckBox.DefaultCellStyle.NullValue = Marcado
+            For Each dgvLinha As DataGridViewRow In .Rows
+                dgvLinha.Cells(0).Value = Marcado
+            Next
 
             If Mostrar Then
                 .Columns(0).Visible = True
