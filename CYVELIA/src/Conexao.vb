@@ -170,6 +170,9 @@ Public Class Conexao
 2:          If Not cmdSQLDiretoWeb Is Nothing Then
                 cmdSQLDiretoWeb.Dispose()
             End If
+            If Not connWeb Is Nothing Then
+                connWeb.Close()
+            End If
 
 3:          Return True
         Catch ex As Exception
@@ -189,6 +192,7 @@ Public Class Conexao
                             " (" & lngCodRCA & "," & lngCodSupervisor & ",'" & MySqlHelper.EscapeString(If(strTitulo, "")) & "','" & MySqlHelper.EscapeString(If(strDescricao, "")) & "',current_timestamp) "
 
             conn.Executa(strSql)
+            conn.Close()
 
         Catch ex As Exception
 
