@@ -150,6 +150,7 @@ Public Class FrmServidor
 81:         Call con.Executa(strSql)
 
 82:     Catch ex As Exception
+            xError.Show(Reflection.Assembly.GetExecutingAssembly.GetName.Name, Me.Name, System.Reflection.MethodBase.GetCurrentMethod().Name, ex.Message.ToString, Erl().ToString, False)
 
 83:     Finally
 84:         pbClientes.Value = 0
@@ -271,7 +272,7 @@ Public Class FrmServidor
                      "           NVL(i.bonific,'N') = 'N' and c.data between '" & Format(dttInicio, "dd.MM.yyyy") & "' and '" & Format(dttFim, "dd.MM.yyyy") & "' and " & vbCrLf &
                      "           e.codcliprinc in (select NVL(codcliprinc,0) from pcclient where codcli = " & lngCodCliente & ") and f.codfornec = " & lngCodForn
 
-9:          Conbd.RetornaDT(strSql, dt)
+9:          If Not Conbd.RetornaDT(strSql, dt) Then Throw New Exception("Consulta de vendas do cliente " & lngCodCliente & " falhou")
 10:         dblValor = 0
 11:         If dt IsNot Nothing Then
 12:             If dt.Rows.Count > 0 Then
@@ -283,7 +284,7 @@ Public Class FrmServidor
 18:         End If
 19:         Return dblValor
 20:     Catch ex As Exception
-21:         Return 0
+21:         Throw
 
         End Try
     End Function
