@@ -73,7 +73,11 @@ Public Class FrmVerbasNaoIdentificadas
             If Conexao.Nivel = 3 Then
                 ' Level 3 sees only receipts with CodEnt 0 or with a client from the cached list,
                 ' which is inserted as-is into the IN clause.
-                strSupervisor = " and (c.CodEnt = 0 or c.CodEnt in (" & strClientes & ")) "
+                If strClientes = "" Then
+                    strSupervisor = " and c.CodEnt = 0 "
+                Else
+                    strSupervisor = " and (c.CodEnt = 0 or c.CodEnt in (" & strClientes & ")) "
+                End If
             End If
             SQL = " select   id, RazaoSocial, valor, Arquivo, dtNow " & _
                   " from     Comprovantes c " & _

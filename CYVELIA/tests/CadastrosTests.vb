@@ -190,6 +190,11 @@ Public Class CadastrosTests
                    f.TxtCNPJ.Text = "11.222.333/000 18"
                    protegido("OnValidating").Invoke(f.TxtCNPJ, {New ComponentModel.CancelEventArgs()})
                    Assert.Equal("CNPJ Inválido!!!", msgs.Last())
+                   Ui.Entrar("supervisor2@empresaa.example", "senha8")
+                   Dim semClientes As New FrmVerbasNaoIdentificadas
+                   semClientes.Show()
+                   semClientes.BtnSelecionarComprovantes.PerformClick()
+                   Assert.Equal(1, semClientes.lstNaoIdentificados.Rows.Count)
                End Sub)
         Assert.Equal("http://verbas.empresa.example/comprovantes/comprovante_1002_200.pdf", IO.File.ReadAllText(abertos).Trim())
         Assert.Equal(1, Ui.Sql("select id from tbl_pedverbas where id = 2 and comprovante like '%comprovante_1002_200.pdf' and dtPgto is not null").Rows.Count)
