@@ -653,11 +653,11 @@ Public Class ListaCombo
         Catch ex As Exception
             Dim strMsg As String = ex.Message & " " & ex.StackTrace
             ' The text is lowered before comparing, so the English and Portuguese null-reference
-            ' messages match regardless of case. The If has no body, so every exception ends the
-            ' method the same way.
+            ' messages match regardless of case. Any other exception is passed on to the caller.
             If InStr(strMsg.ToLower, "object reference not set to an instance of an object") = 0 And
                InStr(strMsg.ToLower, "object reference") = 0 And
                InStr(strMsg.ToLower, "referência de objeto não definida para uma instância de um objeto") = 0 Then
+                Throw
             End If
 
         End Try
@@ -677,13 +677,14 @@ Public Class ListaCombo
 
             If Tipo = enTipo.Montar Then
                 'Coluna
-                Dim Coluna0 As C1.Win.C1List.C1DataColumn = New C1.Win.C1List.C1DataColumn
+                Dim Coluna0 As C1.Win.C1List.C1DataColumn
                 ' Removes all columns before the QtdColunas additions below.
                 Combo.Columns.Clear()
 
                 'cria colunas
                 Dim intx As Integer
                 For intx = 1 To QtdColunas
+                    Coluna0 = New C1.Win.C1List.C1DataColumn
                     Combo.Columns.Add(Coluna0)
                 Next
 
@@ -720,7 +721,7 @@ Public Class ListaCombo
             If InStr(strMsg.ToLower, "object reference not set to an instance of an object") = 0 And
                InStr(strMsg.ToLower, "object reference") = 0 And
                InStr(strMsg.ToLower, "referência de objeto não definida para uma instância de um objeto") = 0 Then
-
+                Throw
             End If
 
         End Try
