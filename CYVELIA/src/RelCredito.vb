@@ -96,7 +96,7 @@ Public Class RelCredito
                 & " where c.id in (" & String.Join(",", lstIds) & ")"
 
                 intFase = 11
-                dtSQL = Conexao.RetornaDT(strSQL)
+                If lstIds.Count > 0 Then dtSQL = Conexao.RetornaDT(strSQL) Else dtSQL = New DataTable
 
                 intFase = 12
                 ' An empty result shows a warning and prints nothing.
@@ -149,7 +149,7 @@ Public Class RelCredito
             intFase = 27
 
             ' This disposes the form on every path that reaches here, including when the dialog
-            ' was cancelled. An exception skips it.
+            ' was cancelled. On an exception the Catch disposes it.
             myFrmRelatorio.Dispose()
 
             intFase = 28
@@ -157,6 +157,8 @@ Public Class RelCredito
         Catch ex As Exception
             intFase = 29
             xError.Show(Reflection.Assembly.GetExecutingAssembly.GetName.Name, "RelVerbas", System.Reflection.MethodInfo.GetCurrentMethod.Name, ex.ToString, "0", True)
+
+            If myFrmRelatorio IsNot Nothing Then myFrmRelatorio.Dispose()
 
             intFase = 30
         End Try
@@ -504,7 +506,7 @@ Public Class RelCredito
                                 .DrawString(Mensagem, Fonte5, Brushes.Black, 5, intLin)
 
                                 intFase = 108
-                                Mensagem = Format(DateTime.Now, "dd/MM/yyyy hh:mm:ss")
+                                Mensagem = Format(DateTime.Now, "dd/MM/yyyy HH:mm:ss")
 
                                 intFase = 109
                                 .DrawString(Mensagem, Fonte5, Brushes.Black, 185, intLin)

@@ -110,6 +110,7 @@ Public Class RelCreditoLista
         Catch ex As Exception
             Etapa = 27
             xError.Show(Reflection.Assembly.GetExecutingAssembly().GetName().Name, "RelVerbas", System.Reflection.MethodBase.GetCurrentMethod().Name, ex.ToString, "0", True)
+            If myFrmRelatorio IsNot Nothing Then myFrmRelatorio.Dispose()
             Etapa = 28
         End Try
     End Sub
@@ -315,7 +316,7 @@ Public Class RelCreditoLista
                             Etapa = 75
                             .DrawString(Mensagem, Fonte5, Brushes.Black, 5, intLin)
                             Etapa = 76
-                            Mensagem = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+                            Mensagem = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
                             Etapa = 77
                             .DrawString(Mensagem, Fonte5, Brushes.Black, 185, intLin)
                             Etapa = 78
