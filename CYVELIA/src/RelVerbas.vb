@@ -102,7 +102,7 @@ Public Class RelVerbas
                          " t.cod_cli, t.periodo, cast(t.vl_verba as decimal(18,2)) as vl_verba, t.procent, t.cnpj, t.negociacao, t.neg_realizada, t.n_pdido, prod_envolv, t.status, t.motivo, " &
                          " t.dtAcaoSupervisor, t.dtAcaoInternos, t.dtAcaoSistema " &
                          " from   tbl_pedverbas t " &
-                         " where  t.arquivo in ('','N') and t.id in (" & FiltraIds(strIds) & ") order by t.razao ASC "
+                         " where  t.arquivo in ('','N') and t.id in (" & If(FiltraIds(strIds) = "", "NULL", FiltraIds(strIds)) & ") order by t.razao ASC "
 
                 i = 10
                 dtSQL = Conexao.RetornaDT(strSQL)
@@ -181,6 +181,10 @@ Public Class RelVerbas
                         "RelVerbas",
                         System.Reflection.MethodBase.GetCurrentMethod().Name,
                         ex.ToString, "0", True)
+
+            If myFrmRelatorio IsNot Nothing Then
+                myFrmRelatorio.Dispose()
+            End If
 
             i = 29
 
