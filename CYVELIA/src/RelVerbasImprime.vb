@@ -34,6 +34,7 @@ Public Class RelVerbasImprime
         intCol = 0
         dtRow = Nothing
         lngRow = 0
+        If imgLogo IsNot Nothing Then imgLogo.Dispose()
         imgLogo = Nothing
         ' The logo is optional; when the file is missing, pages are drawn without it.
         Dim logoPath As String = Application.StartupPath + "\Logo.bmp"
@@ -42,7 +43,7 @@ Public Class RelVerbasImprime
             ' A logo over 256 KB is skipped. imgLogo stays Nothing, and the page is drawn without
             ' it.
             If b.Length <= 256 * 1024 Then
-                imgLogo = Image.FromFile(logoPath)
+                imgLogo = Image.FromStream(New MemoryStream(b))
             End If
         End If
     End Sub
@@ -70,6 +71,8 @@ Public Class RelVerbasImprime
 
             ' Forces the print handler to reset its static row index at the start of this run.
             booInicio = True
+            Dim strIdsFiltrados As String = FiltraIds(strIds)
+            If strIdsFiltrados = "" Then strIdsFiltrados = "NULL"
 
             ' The form is given this PrintDocument, so both printing and the PDF export work with
             ' the same document.
@@ -86,7 +89,7 @@ Public Class RelVerbasImprime
                   "t.cnpj, t.negociacao, t.neg_realizada, t.n_pdido, prod_envolv, " &
                   "t.status, t.motivo,  t.dtAcaoSupervisor, t.dtAcaoInternos, t.dtAcaoSistema, " &
                   "t.inscricao, t.NomeRep, t.RGRep, t.CPFRep  " &
-                  "from   tbl_pedverbas t  where  t.arquivo in ('','N') and t.id in (" & FiltraIds(strIds) & ") order by t.data ASC "
+                  "from   tbl_pedverbas t  where  t.arquivo in ('','N') and t.id in (" & strIdsFiltrados & ") order by t.data ASC "
                 Me.dtSQL = Conexao.RetornaDT(strSQL)
                 myFrmRelatorio.chAbrirDocumento.Checked = False
                 myFrmRelatorio.SalvarPDF(False, False)
@@ -104,7 +107,7 @@ Public Class RelVerbasImprime
                       "t.cnpj, t.negociacao, t.neg_realizada, t.n_pdido, prod_envolv, " &
                       "t.status, t.motivo,  t.dtAcaoSupervisor, t.dtAcaoInternos, t.dtAcaoSistema, " &
                       "t.inscricao, t.NomeRep, t.RGRep, t.CPFRep  " &
-                      "from   tbl_pedverbas t  where  t.arquivo in ('','N') and t.id in (" & FiltraIds(strIds) & ") order by t.data ASC "
+                      "from   tbl_pedverbas t  where  t.arquivo in ('','N') and t.id in (" & strIdsFiltrados & ") order by t.data ASC "
                     Me.dtSQL = Conexao.RetornaDT(strSQL)
                     ' An empty result shows a warning and produces no pages.
                     If dtSQL.Rows.Count > 0 Then
@@ -132,6 +135,7 @@ Public Class RelVerbasImprime
             End If
             myFrmRelatorio.Dispose()
         Catch ex As Exception
+            If myFrmRelatorio IsNot Nothing Then myFrmRelatorio.Dispose()
             xError.Show(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "prtPaginaInteira", System.Reflection.MethodBase.GetCurrentMethod().Name, ex.ToString, "0", True)
         End Try
     End Sub
@@ -488,7 +492,7 @@ Public Class RelVerbasImprime
                                 intLin += 1
                                 Mensagem = "Sistemas Exemplo - Versão : " & System.Reflection.Assembly.GetExecutingAssembly().GetName().Version().ToString
                                 .DrawString(Mensagem, CFGRelatorios.Fonte5, Brushes.Black, 5, CSng(281))
-                                Mensagem = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+                                Mensagem = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
                                 .DrawString(Mensagem, CFGRelatorios.Fonte5, Brushes.Black, 182, CSng(281))
 
                                 Exit Sub
