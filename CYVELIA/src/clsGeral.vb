@@ -242,7 +242,7 @@ Public Class clsGeral
             ValidaKeyMoeda = intKeyAscii
         ElseIf intKeyAscii = 46 Then  'ponto
             ' A typed "." is turned into "," as the decimal separator.
-            ValidaKeyMoeda = 44
+            If intPos <> 0 Then ValidaKeyMoeda = 0 Else ValidaKeyMoeda = 44
         ElseIf intKeyAscii = 45 And Objeto.Text <> "" Then
             ValidaKeyMoeda = 0
         ElseIf intKeyAscii = 44 And intPos <> 0 Then
