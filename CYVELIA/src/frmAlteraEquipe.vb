@@ -145,12 +145,10 @@ Public Class frmAlteraEquipe
 
         rs = Conexao.RetornaDT(Sql)
 
-        ' With no rows, the list keeps its earlier contents.
-        If rs.Rows.Count > 0 Then
-            lstSupAtual.DataSource = rs
-            Call ConfiguraLista(ListaCombo.enTipo.Configurar)
-
-        End If
+        ' With no rows, the list is emptied.
+        lstSupAtual.DataSource = rs
+        Call ConfiguraLista(ListaCombo.enTipo.Configurar)
+        lblrepresentanteatual.Text = lstSupAtual.ListCount & " Representantes"
 
         Sql = ""
         Sql = " SELECT u.rca, upper(u.nome) " &
@@ -159,12 +157,9 @@ Public Class frmAlteraEquipe
 
         rs = Conexao.RetornaDT(Sql)
 
-        If rs.Rows.Count > 0 Then
-
-            lstEquipeNova.DataSource = rs
-            Call ConfiguraListaNova(ListaCombo.enTipo.Configurar)
-
-        End If
+        lstEquipeNova.DataSource = rs
+        Call ConfiguraListaNova(ListaCombo.enTipo.Configurar)
+        lblNovaLista.Text = lstEquipeNova.ListCount & " Representantes"
 
     End Sub
 
@@ -204,11 +199,12 @@ Public Class frmAlteraEquipe
 
             dtTable = Conexao.RetornaDT(Sql)
 
+            lstSupAtual.DataSource = dtTable
+            Call ConfiguraLista(ListaCombo.enTipo.Configurar)
+            lblrepresentanteatual.Text = lstSupAtual.ListCount & " Representantes"
+
             If dtTable.Rows.Count > 0 Then
 
-                lstSupAtual.DataSource = dtTable
-                Call ConfiguraLista(ListaCombo.enTipo.Configurar)
-                lblrepresentanteatual.Text = lstSupAtual.ListCount & " Representantes"
                 ' The target combo is rebuilt after each change of current supervisor, so it
                 ' always leaves out that supervisor. It is only filled once the current supervisor
                 ' has at least one representative.
@@ -281,13 +277,9 @@ Public Class frmAlteraEquipe
 
             dtTable = Conexao.RetornaDT(Sql)
 
-            If dtTable.Rows.Count > 0 Then
-
-                lstEquipeNova.DataSource = dtTable
-                Call ConfiguraListaNova(ListaCombo.enTipo.Configurar)
-                lblNovaLista.Text = lstEquipeNova.ListCount & " Representantes"
-
-            End If
+            lstEquipeNova.DataSource = dtTable
+            Call ConfiguraListaNova(ListaCombo.enTipo.Configurar)
+            lblNovaLista.Text = lstEquipeNova.ListCount & " Representantes"
 
         End If
 

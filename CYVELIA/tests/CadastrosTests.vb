@@ -125,7 +125,11 @@ Public Class CadastrosTests
                    Assert.Equal("20", CStr(Ui.Sql("select supervisor from tbl_usuarios where id = " & id).Rows(0)(0)))
                    Assert.Equal(2, f.lstEquipeNova.ListCount)
                    Assert.Contains("Representante alterado de equipe com sucesso!", msgs)
+                   f.lstSupAtual.Row = 0
+                   f.btnMoveAtual.PerformClick()
+                   Assert.Equal(0, f.lstSupAtual.ListCount)
                End Sub)
+        Ui.ResetDb()
     End Sub
 
     <Fact>
