@@ -52,11 +52,11 @@ Public Class frmAtualizaClientes
             dt = Conexao.RetornaDT(sSql)
 
             If dt.Rows.Count > 0 Then
-                ' RazaoSocial, CNPJ, Inscricao and EmailConfirmado are read without a DBNull
-                ' check. A NULL in any of them raises an error, which goes to the Catch below.
-                txtRazaoSocial.Text = dt.Rows(0)("RazaoSocial")
-                txtCNPJ.Text = Trim(dt.Rows(0)("CNPJ"))
-                txtIE.Text = dt.Rows(0)("Inscricao")
+                ' RazaoSocial, CNPJ, Inscricao and EmailConfirmado are read through ToString, so a
+                ' NULL in any of them becomes an empty string.
+                txtRazaoSocial.Text = dt.Rows(0)("RazaoSocial").ToString()
+                txtCNPJ.Text = Trim(dt.Rows(0)("CNPJ").ToString())
+                txtIE.Text = dt.Rows(0)("Inscricao").ToString()
                 cmbBanco.Text = IIf(IsDBNull(dt.Rows(0)("NomeBanco")) = True, "", dt.Rows(0)("NomeBanco"))
                 txtAgencia.Text = IIf(IsDBNull(dt.Rows(0)("Agencia")) = True, "", dt.Rows(0)("Agencia"))
                 txtConta.Text = IIf(IsDBNull(dt.Rows(0)("Conta")) = True, "", dt.Rows(0)("Conta"))
@@ -64,7 +64,7 @@ Public Class frmAtualizaClientes
                 ' Copies the stored address into the confirmation box, so saving right after a
                 ' lookup passes the equality check.
                 txtEmailClienteConf.Text = txtEmailCliente.Text
-                ConfEmail = Trim(dt.Rows(0)("EmailConfirmado"))
+                ConfEmail = Trim(dt.Rows(0)("EmailConfirmado").ToString())
 
                 ' The status label changes only for these three combinations. An empty e-mail with
                 ' EmailConfirmado = "S", or any other flag value, leaves the previous label text
@@ -131,6 +131,8 @@ Public Class frmAtualizaClientes
 
         sData = Now()
         erro = 1
+        Dim smtp As SmtpClient = Nothing
+        Dim MailMsg As MailMessage = Nothing
 
         Try
             erro = 2
@@ -139,10 +141,10 @@ Public Class frmAtualizaClientes
             erro = 5
             Dim mailAddressTo As New System.Net.Mail.MailAddress("verbas@comercial.example", "Confirmação de Cadastro!")
             erro = 7 : Dim mail As MailAddress = Nothing
-            erro = 8 : Dim MailMsg As MailMessage = Nothing
+            erro = 8 : MailMsg = Nothing
             erro = 9 : Dim cred As NetworkCredential = Nothing
             erro = 10 : Dim mailAddressFrom As New MailAddress("verbas@comercial.example", "Exemplo Comercial")
-            erro = 11 : Dim smtp As New SmtpClient()
+            erro = 11 : smtp = New SmtpClient()
             erro = 12 : smtp.Host = "smtp.comercial.example"
             erro = 14 : smtp.Credentials = New NetworkCredential("verbas@comercial.example", "<SMTP_PASSWORD>")
             erro = 15 : smtp.Port = 587
@@ -178,7 +180,7 @@ Public Class frmAtualizaClientes
             erro = 25 : MailMsg.Body = _body
             erro = 26 : smtp.Send(MailMsg)
             erro = 27 : MailMsg.Dispose()
-            erro = 28 : smtp = Nothing
+            erro = 28 : smtp.Dispose() : smtp = Nothing
             erro = 29 : mail = Nothing
 
             strSQL = "INSERT INTO logs (hora,ip,mensagem, IdVerba, supervisor, rca, cod_cli, vl_total_vb) " &
@@ -194,6 +196,9 @@ Public Class frmAtualizaClientes
         Catch ex As Exception
             erro = 32
             EmailVerbaDigital = False
+        Finally
+            If MailMsg IsNot Nothing Then MailMsg.Dispose()
+            If smtp IsNot Nothing Then smtp.Dispose()
         End Try
     End Function
 
@@ -264,6 +269,11 @@ Public Class frmAtualizaClientes
             Dim sagora As String = clsGeral.ConverteData(DateTime.Now) & " " & sData.ToShortTimeString
 
             Email = txtEmailClienteConf.Text
+            If Email <> txtEmailCliente.Text Or Not VerificaEmail(Trim(Email)) Then
+                xMsgBox.Show("O e-mail de confirmação:" & Email & " está diferente do email principal ou não é válido. Corrija antes de continuar!",
+                    xMsgBox.Contexto.Warning, "E-mail Diferente!", xMsgBox.Foco.Botao1, "", "", "", "", xMsgBox.Formato.Erro)
+                Exit Sub
+            End If
             ChaveAtivacao = Gerar(8)
             ' The key is eight random characters followed by the CNPJ with its dots, slash and
             ' dash removed. For example, "aB3dE9xZ" plus "12.345.678/0001-90" gives
