@@ -40,7 +40,7 @@ Public Class frmClientes
 
         ' The union adds a placeholder row with key 0 to the real banks. Ordering by the first
         ' column puts it ahead of any bank with a positive number.
-        SQL = "select 0 as supervisor, 'SELECIONE O BANCO' as nome union select b.numero, b.NomeBanco  from   tbl_bancos b  order by 1 "
+        SQL = "select 0 as numero, 'SELECIONE O BANCO' as NomeBanco union select b.numero, b.NomeBanco  from   tbl_bancos b  order by 1 "
 
         oArgumentos.QtdColunas = 2
         oArgumentos.Col0Nome = "nº"
