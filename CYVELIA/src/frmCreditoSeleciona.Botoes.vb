@@ -67,13 +67,11 @@ Partial Public Class frmCreditoSeleciona
                         strCodigoLog = "Reprovação"
                         strAcao = "Reprovada Financeiro"
                     ElseIf chkPendFinanceira.Checked = True Then
-                        ' This branch sets LiberacaoGerFin instead of Situacao and leaves
-                        ' strAcao and strCodigoLog empty, so the notifications and the success
-                        ' message below carry no action name. EmailLiberacaoFinanceira is
-                        ' called before the update runs, so the email goes out whatever
-                        ' Executa returns.
+                        ' This branch sets LiberacaoGerFin instead of Situacao. The release
+                        ' email is sent only after the update below succeeds.
                         strSql = "UPDATE Credito SET LiberacaoGerFin = 'S', Obs2 = '" & Replace(txtObs2.Text, "'", "''") & "', dtAcaoFinanceiro = '" & ConverteData(Date.Now) & " " & dtDataHora.ToShortTimeString & "' WHERE id in(" & intSolicitacao & ")"
-                        EmailLiberacaoFinanceira()
+                        strCodigoLog = "Liberação Financeira"
+                        strAcao = "Liberação Financeira"
                     End If
 
 
@@ -83,6 +81,7 @@ Partial Public Class frmCreditoSeleciona
                         ' Salvou
                         Conexao.Notificacoes(SolRCA, 0, "Solicitação " & strAcao, "Cliente : " & Me.lblRazaoSocial.Text)
                         Conexao.Notificacoes(0, SolSupervisor, "Solicitação " & strAcao, "Cliente : " & Me.lblRazaoSocial.Text)
+                        If chkAprovar.Checked = False And chkAprovarParcial.Checked = False And chkReprovar.Checked = False Then EmailLiberacaoFinanceira()
                         MsgBox(" " & strCodigoLog & " Relizada com sucesso!", vbInformation, "Tudo certo " & strNome & "... ")
 
                         Conexao.Close()
@@ -195,9 +194,10 @@ Partial Public Class frmCreditoSeleciona
 
 
                     ' InputBox returns an empty string when cancelled or left blank, and the
-                    ' update below still runs with that empty reason. The text is upper-cased
+                    ' rejection is then abandoned. The text is upper-cased
                     ' before quotes are doubled.
                     Dim motivo As Object = InputBox(strMsgPrincipal, strMsgSecundaria, strValPadrao)
+                    If Trim(motivo) = "" Then Exit Sub
 
                     ' Reprovação pelo supervisor
                     strSql = "UPDATE Credito SET Situacao = '2', MotivoReprovado = '" & Replace(UCase(motivo), "'", "''") & "', dtAcaoSupervisor = '" & ConverteData(Date.Now) & " " & dtDataHora.ToShortTimeString & "' WHERE id in(" & intSolicitacao & ")"

@@ -125,17 +125,22 @@ Public Class CreditoTests
                    Ui.Responder()
                    Dim s = Lista("supervisor@empresaa.example", "senha3")
                    Clicar(s, 1)
-                   Dim tm As New Timer With {.Interval = 50}
-                   AddHandler tm.Tick, Sub()
-                                           Dim ib = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType() Is GetType(Form) AndAlso x.Visible)
-                                           If ib Is Nothing Then Return
-                                           tm.Stop()
-                                           ib.Controls.OfType(Of TextBox).First().Text = "sem movimento"
-                                           ib.AcceptButton.PerformClick()
-                                       End Sub
-                   tm.Start()
-                   s.btnReprovar.PerformClick()
-                   tm.Dispose()
+                   Dim reprovar = Sub(motivo As String)
+                                      Dim tm As New Timer With {.Interval = 50}
+                                      AddHandler tm.Tick, Sub()
+                                                              Dim ib = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType() Is GetType(Form) AndAlso x.Visible)
+                                                              If ib Is Nothing Then Return
+                                                              tm.Stop()
+                                                              ib.Controls.OfType(Of TextBox).First().Text = motivo
+                                                              ib.AcceptButton.PerformClick()
+                                                          End Sub
+                                      tm.Start()
+                                      s.btnReprovar.PerformClick()
+                                      tm.Dispose()
+                                  End Sub
+                   reprovar("")
+                   Assert.Equal("0", Ui.Sql("select Situacao from Credito where id = 1").Rows(0)(0).ToString())
+                   reprovar("sem movimento")
                    Dim r = Ui.Sql("select Situacao, MotivoReprovado from Credito where id = 1").Rows(0)
                    Assert.Equal({"2", "SEM MOVIMENTO"}, {r(0).ToString(), r(1)})
                End Sub)
