@@ -39,6 +39,7 @@ Public Class frmDownload
 
 
     Public Sub AlterarTextos(length As Long, position As Integer, percent As Integer, speed As Double)
+        ProgressBar1.Value = percent
         lblpercent.Text = (ProgressBar1.Value) & " %"
         If ProgressBar1.Value > 0 And ProgressBar1.Value < 15 Then
             lblMsg.Text = "Aguarde, dentro de alguns minutos você já estará com a mais nova atualização do Sistema disponível no seu computador."
@@ -52,12 +53,10 @@ Public Class frmDownload
         ElseIf ProgressBar1.Value > 50 And ProgressBar1.Value < 70 Then
             lblMsg.Text = "Prezado(a) Cliente, obrigado por manter o seu Sistema Atualizado, lembre-se de fazer a atualização nos demais computadores que utilizam o Sistema."
             Application.DoEvents()
-        ElseIf ProgressBar1.Value > 98 And ProgressBar1.Value < 99 Then
+        ElseIf ProgressBar1.Value >= 98 Then
             lblMsg.Text = "Download da Atualização Concluído com Sucesso. Aguarde que o Programa de Atualização irá iniciar automaticamente no seu computador."
             Application.DoEvents()
         End If
-
-        ProgressBar1.Value = percent
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
@@ -69,16 +68,20 @@ Public Class frmDownload
             req = WebRequest.Create(_LinkDownload)
             resp = req.GetResponse
         Catch ex As Exception
-            xMsgBox.Show("Um erro ocorreu durante o download do arquivo. Possíveis causas :" & vbCrLf & _
-                            "1) Arquivo não existe" & vbCrLf & _
-                            "2) Erro no sevidor remoto ", xMsgBox.Contexto.Erro, "Atenção", xMsgBox.Foco.Botao1, "", "", "", "", xMsgBox.Formato.Erro)
+            Invoke(New MethodInvoker(Sub()
+                                         xMsgBox.Show("Um erro ocorreu durante o download do arquivo. Possíveis causas :" & vbCrLf & _
+                                                         "1) Arquivo não existe" & vbCrLf & _
+                                                         "2) Erro no sevidor remoto ", xMsgBox.Contexto.Erro, "Atenção", xMsgBox.Foco.Botao1, "", "", "", "", xMsgBox.Formato.Erro)
+                                     End Sub))
 
             ' Atualiza tela
             Dim delDownloadCompleto As New DownloadCompletoSafe(AddressOf DownloadComplete)
             Invoke(delDownloadCompleto, True)
 
-            btnFechar.Visible = True
-            btnDownload.Visible = True
+            Invoke(New MethodInvoker(Sub()
+                                         btnFechar.Visible = True
+                                         btnDownload.Visible = True
+                                     End Sub))
             Exit Sub
         End Try
 
@@ -86,11 +89,15 @@ Public Class frmDownload
         Dim delAlterarTextos As New AlterarTextosSafe(AddressOf AlterarTextos)
         Invoke(delAlterarTextos, length, 0, 0, 0.0)
 
-        Dim fs As New FileStream(whereToSave, FileMode.Create)
+        Dim fs As FileStream = Nothing
         Dim ts As New Stopwatch
         Dim numbytes As Integer
         Dim speed As Double = -1
         Dim i As Integer = 0
+        Dim falhou As Boolean = False
+
+        Try
+        fs = New FileStream(whereToSave, FileMode.Create)
 
         ' Download em andamento
         Do
@@ -107,7 +114,7 @@ Public Class frmDownload
             numbytes += bytesread
 
             ' Calculate speed and values
-            Dim percent As Int16 = numbytes / length * 100
+            Dim percent As Int16 = If(length > 0, CShort(numbytes / length * 100), 0S)
 
             ' Atualiza tela
             Invoke(delAlterarTextos, length, numbytes, percent, speed)
@@ -124,12 +131,15 @@ Public Class frmDownload
                 i = 0
             End If
         Loop
+        Catch ex As Exception
+            falhou = True
+        Finally
+            ' Fecha conexoes
+            If fs IsNot Nothing Then fs.Close()
+            resp.Close()
+        End Try
 
-        ' Fecha conexoes
-        resp.GetResponseStream().Close()
-        fs.Close()
-
-        If BackgroundWorker1.CancellationPending Then
+        If falhou OrElse BackgroundWorker1.CancellationPending Then
             File.Delete(whereToSave)
             ' Atualiza tela
             Dim delDownloadCompleto As New DownloadCompletoSafe(AddressOf DownloadComplete)
@@ -181,9 +191,11 @@ Public Class frmDownload
                 lblsloc.Text = whereToSave
 
                 ' Inicia download
+                BackgroundWorker1.WorkerSupportsCancellation = True
                 BackgroundWorker1.RunWorkerAsync()
 
                 btnDownload.Text = "&Cancelar Download"
+                btnDownload.Visible = True
             Else
                 MessageBox.Show("URL Inválida ", "Aviso", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
