@@ -59,7 +59,7 @@ Public Class frmInputBox
     Function SomenteTexto(ByVal KeyAscii As Integer) As Integer
         ' Upper-cases first so lower-case letters match the list, e.g. "é" becomes "É".
         KeyAscii = Asc(UCase(Chr(KeyAscii)))
-        If InStr("AÃÁBCÇDEÉÊFGHIÍJKLMNOPQRSTUÚVWXYZ", Chr(KeyAscii)) = 0 Then
+        If InStr("AÃÁBCÇDEÉÊFGHIÍJKLMNOPQRSTUÚVWXYZ", Chr(KeyAscii)) = 0 AndAlso KeyAscii <> CInt(System.Windows.Forms.Keys.Back) AndAlso KeyAscii <> CInt(System.Windows.Forms.Keys.Space) Then
             Return 0
         Else
             Return KeyAscii
