@@ -39,7 +39,7 @@ Public Class frmLogin
 15:             txtEmail.Text = Cript.Decrypt(frmLogin.LeArquivoIni(strArquivo, Cript.Encrypt("Login Automático"), "1", "")).Split("|"c).GetValue(0)
 16:             txtSenha.Text = Cript.Decrypt(frmLogin.LeArquivoIni(strArquivo, Cript.Encrypt("Login Automático"), "1", "")).Split("|"c).GetValue(1)
 17:             chSalvarEmail.Checked = True
-18:             chSalvarSenha.Checked = True
+18:             chSalvarSenha.Checked = txtSenha.Text <> ""
 19:
             End If
 20:         lblversao.Text = System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.Major & "." & Format(System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.Minor, "00") & "-" & Format(System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.Build, "00")
@@ -151,6 +151,7 @@ ByVal lpFileName As String) As Int32
                     Else
 18:                     MsgBox("O sistema está sendo atualizado para melhorar cada vez mais!" & vbCrLf & "Impossível continuar nessa versão desatualizada!", vbExclamation, "SISTEMA SERÁ FECHADO!")
 19:                     Application.Exit()
+                        Exit Sub
 20:
                     End If
 21:
@@ -166,7 +167,7 @@ ByVal lpFileName As String) As Int32
 28:                 Conexao.id = dtConsulta.Rows(0)("id")
 29:                 Conexao.Nome = dtConsulta.Rows(0)("nome")
 30:                 Conexao.Email = dtConsulta.Rows(0)("email")
-31:                 If chSalvarEmail.Checked = True OrElse chSalvarSenha.Checked = True Then Salvar(Conexao.Email, txtSenha.Text)
+31:                 If chSalvarEmail.Checked = True OrElse chSalvarSenha.Checked = True Then Salvar(Conexao.Email, If(chSalvarSenha.Checked, txtSenha.Text, ""))
 32:                 Conexao.CodSupervisor = CInt(IIf(dtConsulta.Rows(0)("supervisor") = "", 0, dtConsulta.Rows(0)("supervisor")))
 33:                 Conexao.CodRepresentante = CInt(IIf(dtConsulta.Rows(0)("rca") = "", 0, dtConsulta.Rows(0)("rca")))
 34:                 Conexao.Departamento = IIf(IsDBNull(dtConsulta.Rows(0)("Departamento")), "", dtConsulta.Rows(0)("Departamento"))

@@ -79,8 +79,8 @@ Public Class LoginTests
                    outro.Show()
                    Assert.Equal("", String.Join("|", msgs))
                    Assert.Equal("gerente@empresaa.example", outro.txtEmail.Text)
-                   Assert.Equal("senha2", outro.txtSenha.Text)
-                   Assert.True(outro.chSalvarSenha.Checked)
+                   Assert.Equal("", outro.txtSenha.Text)
+                   Assert.False(outro.chSalvarSenha.Checked)
                    IO.File.Delete(ini)
                End Sub)
     End Sub
