@@ -66,15 +66,15 @@ Partial Public Class frmSelVerbasPendentes
 
 49:             End If
 
-50:             pastaExcel.Range("A1:I" & rowExcel).Font.Name = "Calibri"
-51:             pastaExcel.Range("A1:I" & rowExcel).Font.Size = 10
+50:             pastaExcel.Range("A1:I" & rowExcel - 1).Font.Name = "Calibri"
+51:             pastaExcel.Range("A1:I" & rowExcel - 1).Font.Size = 10
 
 52:             pastaExcel.Range("A2:I2").Font.Bold = True
 53:             pastaExcel.Range("A2:I2").horizontalAlignment = Excel.Constants.xlCenter
 
 54:             pastaExcel.range("A:I").EntireColumn.AutoFit()
 
-55:             With pastaExcel.Range("A1:I" & rowExcel)
+55:             With pastaExcel.Range("A1:I" & rowExcel - 1)
 
 56:                 With .Borders(Excel.XlBordersIndex.xlEdgeLeft)
 57:                     .LineStyle = Excel.XlLineStyle.xlDouble
@@ -127,6 +127,10 @@ Partial Public Class frmSelVerbasPendentes
 94:         pastaExcel.Visible = True
 
 95:     Catch ex As Exception
+            If pastaExcel IsNot Nothing Then
+                pastaExcel.DisplayAlerts = False
+                pastaExcel.Quit()
+            End If
 96:         xError.Show(Reflection.Assembly.GetExecutingAssembly().GetName().Name, lstVerbas.FindForm().Name, Reflection.MethodBase.GetCurrentMethod().Name, ex.Message.ToString, Erl.ToString, True)
 97:     End Try
 

@@ -85,15 +85,15 @@ Partial Public Class frmSelVerbasPendentes
 
 57:  End If
 
-58:  eApp.Range("A1:L" & CStr(iRow)).Font.Name = "Calibri"
-59:  eApp.Range("A1:L" & CStr(iRow)).Font.Size = 10
+58:  eApp.Range("A1:L" & CStr(iRow - 1)).Font.Name = "Calibri"
+59:  eApp.Range("A1:L" & CStr(iRow - 1)).Font.Size = 10
 
 60:  eApp.Range("A2:L2").Font.Bold = True
 61:  eApp.Range("A2:L2").horizontalAlignment = Excel.Constants.xlCenter
 
 62:  eApp.range("A:L").EntireColumn.AutoFit
 
-63:  With eApp.Range("A1:L" & CStr(iRow))
+63:  With eApp.Range("A1:L" & CStr(iRow - 1))
 64:    With .Borders(Excel.XlBordersIndex.xlEdgeLeft)
 65:      .LineStyle = Excel.XlLineStyle.xlDouble
 66:      .ColorIndex = 0
@@ -146,6 +146,10 @@ Partial Public Class frmSelVerbasPendentes
 102: eApp.Visible = True 'Torna visivel o arquivo do Excel em execução
 
 103: Catch ex As Exception
+       If eApp IsNot Nothing Then
+         eApp.DisplayAlerts = False
+         eApp.Quit()
+       End If
 104:   xError.Show(Reflection.Assembly.GetExecutingAssembly().GetName().Name, _
               Me.Name, _
               System.Reflection.MethodBase.GetCurrentMethod().Name, _

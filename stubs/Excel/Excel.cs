@@ -21,6 +21,10 @@ namespace Excel
     {
         private bool visible;
         public Workbooks Workbooks { get; } = new Workbooks();
+        public bool DisplayAlerts { get; set; } = true;
+
+        // Closes the workbook unsaved.
+        public void Quit() { Workbooks.Active = null; }
 
         public Range Range(string address)
         {
