@@ -198,8 +198,8 @@ Partial Public Class frmSelVerbasPendentes
 
     ''' <summary>
     ''' Rejects the selected requests after a Yes/No confirmation and a reason prompt. The reason is
-    ''' stored upper-cased. InputBox returns an empty string on Cancel, so the rejection then
-    ''' proceeds with an empty reason.
+    ''' stored upper-cased. InputBox returns an empty string on Cancel, and the rejection is then
+    ''' abandoned, as it is when the reason is left blank.
     ''' </summary>
     Private Sub btnReprovar_Click(sender As Object, e As EventArgs) Handles btnReprovar.Click
 1:      Dim l As Integer
@@ -231,6 +231,7 @@ Partial Public Class frmSelVerbasPendentes
 25:             Exit Sub
             Else
 27:             AuxMotivo = InputBox(strMsgPrincipal, strMsgSecundaria, strPadrao)
+                If Trim(AuxMotivo) = "" Then Exit Sub
 28:
 29:
 30:
@@ -267,6 +268,14 @@ Partial Public Class frmSelVerbasPendentes
                               dtData.ToShortTimeString & "', motivo = '" & TextoSql(UCase(AuxMotivo)) & "'  WHERE id in(" & strIdSql & ")"
 48:                 RetornaDado_DS = Conexao.RetornaDS((strSql), "")
 49:
+                ElseIf intNivel = 2 Then
+                    strIdVerbas = strIdVerbas.Remove(strIdVerbas.Length - 1)
+                    ' Level 2 sets status '4' and fills dtAcaoGerente.
+                    strIdSql = strIdSql.Remove(strIdSql.Length - 1)
+                    strSql = "UPDATE tbl_pedverbas SET status = '4', dtAcaoGerente = '" & clsGeral.ConverteData(Date.Now) & " " &
+                              dtData.ToShortTimeString & "', motivo = '" & TextoSql(UCase(AuxMotivo)) & "'  WHERE id in(" & strIdSql & ")"
+                    RetornaDado_DS = Conexao.RetornaDS((strSql), "")
+
                 ElseIf intNivel = 3 Then
 50:                 strIdVerbas = strIdVerbas.Remove(strIdVerbas.Length - 1)
                     ' Level 3 sets status '2' and fills dtAcaoSupervisor.

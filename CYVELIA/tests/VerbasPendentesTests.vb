@@ -173,22 +173,24 @@ Public Class VerbasPendentesTests
         Assert.Equal(1, Logs("Verba Aprovada: 1 - usuário: SUPERVISOR DEZ"))
     End Sub
 
-    <Fact>
-    Public Sub ReprovaComMotivo()
+    <Theory>
+    <InlineData("supervisor@empresaa.example", "senha3", 1, 2, "dtAcaoSupervisor")>
+    <InlineData("gerente@empresaa.example", "senha2", 2, 4, "dtAcaoGerente")>
+    Public Sub ReprovaComMotivo(ByVal email As String, ByVal senha As String, ByVal id As Integer, ByVal status As Integer, ByVal campoData As String)
         Ui.ResetDb()
         Ui.Run(Sub()
-                   Dim f = Abrir("supervisor@empresaa.example", "senha3")
-                   Marcar(f, 1)
+                   Dim f = Abrir(email, senha)
+                   Marcar(f, id)
                    Dim msgs = Ui.Responder()
                    Digitar("sem nota fiscal")
                    f.btnReprovar.PerformClick()
                    Assert.StartsWith("VERBAS REPROVADAS COM SUCESSO!", msgs.Last())
                End Sub)
-        Dim v = Verba(1)
-        Assert.Equal(2, v("status"))
+        Dim v = Verba(id)
+        Assert.Equal(status, v("status"))
         Assert.Equal("SEM NOTA FISCAL", v("motivo"))
-        Assert.False(IsDBNull(v("dtAcaoSupervisor")))
-        Assert.Equal(1, Logs("Verba Reprovada: 1"))
+        Assert.False(IsDBNull(v(campoData)))
+        Assert.Equal(1, Logs("Verba Reprovada: " & id))
     End Sub
 
     <Fact>
@@ -311,9 +313,9 @@ Public Class VerbasPendentesTests
         Assert.True(aberta)
     End Sub
 
-    ''' <summary>What the code checks: approve and reject need a selected row; an empty reason still rejects.</summary>
+    ''' <summary>What the code checks: approve and reject need a selected row; an empty reason abandons the rejection.</summary>
     <Fact>
-    Public Sub SemSelecaoNaoAprovaEMotivoVazioReprova()
+    Public Sub SemSelecaoOuMotivoVazioNaoAprovaNemReprova()
         Ui.ResetDb()
         Ui.Run(Sub()
                    Dim f = Abrir("interno@empresaa.example", "senha1")
@@ -326,8 +328,7 @@ Public Class VerbasPendentesTests
                    f.btnReprovar.PerformClick()
                End Sub)
         Assert.Equal(0, Logs("Verba Aprovada Internos: 2"))
-        Dim v = Verba(2)
-        Assert.Equal(4, v("status"))
-        Assert.Equal("", v("motivo"))
+        Assert.Equal(0, Logs("Verba Reprovada: 2"))
+        Assert.Equal(1, Verba(2)("status"))
     End Sub
 End Class
