@@ -438,7 +438,7 @@ Partial Public Class frmSelVerbasPendentes
                         ' The status 1 condition stops requests already moved to another status
                         ' from being changed again.
                         sql = "UPDATE tbl_pedverbas SET status = '3', dtAcaoInternos = current_timestamp WHERE " &
-                                "id in(" & strIDsAprovar & ") and status = 1 "
+                                "id in(" & strIDsAprovar & ") and status = 1 and valorvendareal >= vl_verba "
                         intCursor = 28
                         Conexao.Executa(sql)
                         intCursor = 29

@@ -267,6 +267,7 @@ Public Class VerbasPendentesTests
         Assert.True(New IO.FileInfo(pdf).Length > 0)
         IO.File.Delete(pdf)
         Assert.Equal(3, Verba(3)("status"))
+        Assert.Equal(1, Verba(2)("status"))
         Assert.Equal(0, Logs("Verba Aprovada: 2 - usuário: USUARIO INTERNO"))
         Assert.Equal(1, Logs("Verba Aprovada: 3 - usuário: USUARIO INTERNO"))
     End Sub
