@@ -111,13 +111,13 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
             X = 49
             LstParam.Col13Nome = "Periodo"
             X = 50
-            LstParam.Col12Tamanho = 150
+            LstParam.Col13Tamanho = 150
             X = 51
             LstParam.Col13Visivel = False
             X = 52
             LstParam.Col14Nome = "Porcentagem"
             X = 53
-            LstParam.Col12Tamanho = 80
+            LstParam.Col14Tamanho = 80
             X = 54
             LstParam.Col14Visivel = False
             X = 55
