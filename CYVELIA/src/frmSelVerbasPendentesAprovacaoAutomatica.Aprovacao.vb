@@ -72,7 +72,7 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
             strSQL = " select  0 as Codigo, ' TODAS' as Nome union " & _
                      "select 	t.codforn as Codigo, i.NomeIndustria as Nome " & _
                      " from     tbl_pedverbas t, Industrias i " & _
-                     " where    t.codforn = i.CodIndustria and t.data > DATE_ADD(t.data,interval -90 day) " & _
+                     " where    t.codforn = i.CodIndustria and t.data > DATE_ADD(CURDATE(),interval -90 day) " & _
                      " group by t.codforn, i.NomeIndustria " & _
                      " order by 2 "
 
@@ -444,6 +444,8 @@ Partial Public Class frmSelVerbasPendentesAprovacaoAutomatica
                         ' id.
                         strVerbas = strVerbas.Remove(strVerbas.Length - 1)
                         intLinha = 16
+                    Else
+                        Exit Sub
                     End If
 
                     intLinha = 17
