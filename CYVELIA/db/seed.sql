@@ -1,10 +1,11 @@
 -- CYVELIA seed data for a first run and the tests. Keys match the ERP stand-in's seed.
 -- Dates are relative to the day it is loaded: "last month" is the calendar month before CURDATE().
+-- "Today" is 08:00, or the load time when it is earlier, so no record lies in the future.
 
 SET @ini = DATE_SUB(DATE_FORMAT(CURDATE(), '%Y-%m-01'), INTERVAL 1 MONTH);
 SET @fim = LAST_DAY(@ini);
 SET @periodo = CONCAT(DATE_FORMAT(@ini, '%d/%m/%Y'), ' até ', DATE_FORMAT(@fim, '%d/%m/%Y'));
-SET @hoje = CURDATE() + INTERVAL 8 HOUR;
+SET @hoje = LEAST(CURDATE() + INTERVAL 8 HOUR, NOW());
 SET @mespassado = @ini + INTERVAL 9 DAY + INTERVAL 10 HOUR;
 SET @pendente = '2021-05-01 00:00';
 
