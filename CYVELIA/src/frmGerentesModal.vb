@@ -21,9 +21,9 @@ Public Class frmGerentesModal
     ''' </summary>
     Public Sub CalculaVerba()
 
-        ' The percentage text is converted implicitly to Double, so the box must hold a number
-        ' when this runs.
-        Dim vl_porc As Double = txtPorcentagem.Text
+        ' An empty or non-numeric percentage counts as 0.
+        Dim vl_porc As Double
+        Double.TryParse(txtPorcentagem.Text, vl_porc)
         Dim vl_verba As Double
         Dim vl_venda As Double = txtValorVenda.Value
         vl_verba = txtValorVerba.Value
@@ -45,6 +45,7 @@ Public Class frmGerentesModal
         Dim cSQL As String
         Dim objConexao As New Conexao
         Dim Combos As New ListaCombo
+        Dim strIndustria As String = cmbIndustrias.Text
 
         ' Sorting by column 2 orders the list by NomeIndustria.
         cSQL = "select i.CodIndustria, i.NomeIndustria  " &
@@ -68,9 +69,8 @@ Public Class frmGerentesModal
         cmbIndustrias.DataSource = objConexao.RetornaDT(cSQL)
         Combos.ParametrosCombo(ListaCombo.enTipo.Configurar, cmbIndustrias, C1.Win.C1List.DataModeEnum.Normal)
         cmbIndustrias.MaxDropDownItems = cmbIndustrias.ListCount + 1
-        ' Every time edit mode is entered, this moves the selection to the first industry by name.
-        ' It replaces the industry text that was loaded from the list row.
-        cmbIndustrias.SelectedIndex = 0
+        ' Keeps the industry that was loaded from the list row selected.
+        cmbIndustrias.Text = strIndustria
         cmbIndustrias.DropDownWidth = 235
         cmbIndustrias.MaxDropDownItems = 15
         cmbIndustrias.DropdownPosition = 3
@@ -229,7 +229,7 @@ Public Class frmGerentesModal
                     "WHERE id = '" & MySqlHelper.EscapeString(txtIdVerba.Text.Trim) & "'"
 
             Conexao.Open()
-            Conexao.Executa(cSql)
+            If Not Conexao.Executa(cSql) Then Throw New Exception("Solicitação nº " & txtIdVerba.Text & " não foi alterada.")
             MsgBox("Solicitação nº " + txtIdVerba.Text + " alterada com sucesso!", MsgBoxStyle.Information, "Pedido Alterado com Sucesso!")
             Conexao.Close()
             ' The list is refreshed before this form closes, so the grid shows the saved values.
@@ -237,6 +237,7 @@ Public Class frmGerentesModal
             Me.Close()
 
         Catch ex As Exception
+            xError.Show(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod().Name, ex.Message.ToString, Erl.ToString, True)
         End Try
     End Sub
 

@@ -226,6 +226,8 @@ Public Class VerbasPendentesTests
                    Quando(Function(x) TypeOf x Is frmGerentesModal, Sub(d)
                                                                         Dim m As frmGerentesModal = d
                                                                         visto.Add(m.txtIdVerba.Text & "|" & m.txtSituacao.Text & "|" & m.txtValorVerba.ReadOnly)
+                                                                        m.txtPorcentagem.Text = ""
+                                                                        m.CalculaVerba()
                                                                         m.btnZerar.PerformClick()
                                                                         visto.Add(CDbl(m.txtValorVerba.Value) & "|" & m.txtPorcentagem.Text)
                                                                         m.txtValorVenda.Value = 2000
@@ -242,6 +244,7 @@ Public Class VerbasPendentesTests
         Assert.Equal(2000D, CDec(v("vl_verba")))
         Assert.Equal(100D, CDec(v("vl_total_vb")))
         Assert.Equal("5", v("procent"))
+        Assert.Equal("INDUSTRIA BETA", v("negociacao"))
     End Sub
 
     ''' <summary>Prints the selection (saved as PDF here) and then approves those in status 1 whose real sales reach the target.</summary>
