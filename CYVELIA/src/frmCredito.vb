@@ -327,8 +327,8 @@ Public Class frmCredito
                          "PrazoAtual, PrazoSolicitado, CobrancaAtual, CobrancaSolicitada" &
                          ",  DtSolicitacao, DtAcaoSupervisor, DtAcaoFinanceiro, Obs1, Situacao) " &
                          " VALUES ('" & lblCodSV.Text & "', '" & lblCodRCA.Text & "', '" & TipoSolicitacao & "', '" & lblCNPJ.Text & "', " &
-                         " '" & lblCNPJMatriz.Text & "', '" & MySqlHelper.EscapeString(txtCodCliente.Text) & "', '" & MySqlHelper.EscapeString(lblRazaoSocial.Text) & "', '" & LimiteTotalExistente & "', " &
-                         " '" & LimiteTotalDesejado & "', '" & LimiteUtilizado & "', '" & LimiteDisp & "', '" & lblPrazoAtual.Text & "','" & cmbComboPrazo.Text & "','" & lblCobAtual.Text & "','" & cmbCobSolicitada.Text & "', " &
+                         " '" & lblCNPJMatriz.Text & "', '" & MySqlHelper.EscapeString(txtCodCliente.Text) & "', '" & MySqlHelper.EscapeString(lblRazaoSocial.Text) & "', '" & LimiteTotalExistente.ToString(Globalization.CultureInfo.InvariantCulture) & "', " &
+                         " '" & LimiteTotalDesejado.ToString(Globalization.CultureInfo.InvariantCulture) & "', '" & LimiteUtilizado.ToString(Globalization.CultureInfo.InvariantCulture) & "', '" & LimiteDisp.ToString(Globalization.CultureInfo.InvariantCulture) & "', '" & lblPrazoAtual.Text & "','" & cmbComboPrazo.Text & "','" & lblCobAtual.Text & "','" & cmbCobSolicitada.Text & "', " &
                          " '" & clsGeral.ConverteData(Date.Now) & " " & dtmDataHora.ToShortTimeString & "', '2021-05-01 00:00','2021-05-01 00:00', '" & MySqlHelper.EscapeString(txtObs1.Text) & "', '0'); " &
                          "select last_insert_id() "
 
@@ -358,7 +358,7 @@ Public Class frmCredito
 
                 strSql = " update Credito " &
                          " Set   TipoSolicitacao = '" & TipoSolicitacao & "', " &
-                         " 	  LimiteSolicitado = '" & LimiteTotalDesejado & "', " &
+                         " 	  LimiteSolicitado = '" & LimiteTotalDesejado.ToString(Globalization.CultureInfo.InvariantCulture) & "', " &
                          " PrazoSolicitado = '" & cmbComboPrazo.Text & "', " &
                          "        CobrancaSolicitada = '" & cmbCobSolicitada.Text & "', " &
                          " DtAcaoSupervisor = current_timestamp " &

@@ -222,6 +222,7 @@ Public Class CreditoTests
                                            marcados = {c.chkLimite.Checked, c.chkDesbloqueio.Checked, c.chkPrazo.Checked, c.txtCodCliente.Enabled}
                                            c.chkPrazo.Checked = True
                                            c.cmbComboPrazo.SelectedIndex = 2
+                                           c.txtLimiteTotalDesejado.Text = "15000,50"
                                            c.btnGravar.PerformClick()
                                        End Sub
                    For Each vez In {"Sair", "Gravar"}
@@ -233,8 +234,8 @@ Public Class CreditoTests
                    Assert.True(abertos(0).IsDisposed)
                    Assert.Equal({True, True, True, False}, marcados)
                    Assert.Equal("Solicitação Editada!", msgs.Last())
-                   Dim r = Ui.Sql("select TipoSolicitacao, PrazoSolicitado from Credito where id = 1").Rows(0)
-                   Assert.Equal({"LIMITE;DESBLOQUEIO;PRAZO;COBRANÇA", "7 DIAS"}, r.ItemArray)
+                   Dim r = Ui.Sql("select TipoSolicitacao, PrazoSolicitado, LimiteSolicitado from Credito where id = 1").Rows(0)
+                   Assert.Equal({"LIMITE;DESBLOQUEIO;PRAZO;COBRANÇA", "7 DIAS", 15000.5D}, r.ItemArray)
                    Assert.Equal(1L, Valor("select count(*) from logsCredito where idSolicitacao = 1 and mensagem like '%Alterou%'"))
                End Sub)
     End Sub
