@@ -146,10 +146,10 @@ Public Class frmAtualizaClientes
             erro = 10 : Dim mailAddressFrom As New MailAddress("verbas@comercial.example", "Exemplo Comercial")
             erro = 11 : smtp = New SmtpClient()
             erro = 12 : smtp.Host = "smtp.comercial.example"
-            erro = 14 : smtp.Credentials = New NetworkCredential("verbas@comercial.example", "<SMTP_PASSWORD>")
+            erro = 14 : smtp.Credentials = New NetworkCredential("verbas@comercial.example", My.Settings.SenhaEmailVerbas)
             erro = 15 : smtp.Port = 587
             erro = 16 : smtp.TargetName = "Sistema de Verbas"
-            erro = 17 : smtp.EnableSsl = False
+            erro = 17 : smtp.EnableSsl = True
 
             erro = 18 : MailMsg = New MailMessage(mailAddressFrom, mailAddressTo)
             ' Clears the placeholder recipient passed to the constructor, so the message goes only

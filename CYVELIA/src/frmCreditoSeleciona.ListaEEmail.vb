@@ -69,7 +69,7 @@ Partial Public Class frmCreditoSeleciona
 
             Dim smtp As New SmtpClient With {
              .Host = "smtp.gmail.com",
-             .Credentials = New System.Net.NetworkCredential("notificacoes@empresa.example", "<SMTP_PASSWORD>"),
+             .Credentials = New System.Net.NetworkCredential("notificacoes@empresa.example", My.Settings.SenhaEmailNotificacoes),
              .Port = 587,
              .TargetName = "Contrato",
              .EnableSsl = True

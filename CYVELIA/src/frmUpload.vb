@@ -19,7 +19,7 @@ Public Class frmUpload
             ' each blocking FTP step.
             Application.DoEvents()
 
-            Dim MinhaConexao As New FtpLib.FtpConnection("ftp.empresa.example", "FTP_USER", "FTP_PASSWORD")
+            Dim MinhaConexao As New FtpLib.FtpConnection("ftp.empresa.example", My.Settings.UsuarioFTP, My.Settings.SenhaFTP)
 
             lblStatus.Text = "Conectando no Servidor"
             Application.DoEvents()
@@ -29,7 +29,7 @@ Public Class frmUpload
             lblStatus.Text = "Efetuando Login no Servidor"
             Application.DoEvents()
 
-            MinhaConexao.Login("FTP_USER", "FTP_PASSWORD")
+            MinhaConexao.Login(My.Settings.UsuarioFTP, My.Settings.SenhaFTP)
 
             lblStatus.Text = "Aguarde.... Enviando Arquivo - " & lblArquivo.Text
             Application.DoEvents()
@@ -89,7 +89,7 @@ Public Class frmUpload
 
             smtp.Host = "smtp.gmail.com"
 
-            smtp.Credentials = New System.Net.NetworkCredential("remetente@empresa.example", "SMTP_PASSWORD")
+            smtp.Credentials = New System.Net.NetworkCredential("remetente@empresa.example", My.Settings.SenhaEmailRemetente)
 
             smtp.Port = 587
 

@@ -4,7 +4,8 @@ Imports System.Threading
 
 ''' <summary>
 ''' Test harness: runs form code on a fresh UI thread, answers the program's message boxes,
-''' reloads the seeded database and points the program's server settings at this machine.
+''' reloads the seeded database, reads the program's settings from its config and points its
+''' server settings at this machine.
 ''' </summary>
 Public Module Ui
     Public ReadOnly Raiz As String = AcharRaiz()
@@ -17,6 +18,10 @@ Public Module Ui
     End Function
 
     Sub New()
+        Dim programa = Configuration.ConfigurationManager.OpenExeConfiguration(GetType(Global.CYVELIA.My.MySettings).Assembly.Location)
+        For Each s As Configuration.SettingElement In CType(programa.GetSection("applicationSettings/CYVELIA.My.MySettings"), Configuration.ClientSettingsSection).Settings
+            Global.CYVELIA.My.MySettings.Default(s.Name) = s.Value.ValueXml.InnerText
+        Next
         Global.CYVELIA.My.MySettings.Default("ServidorBD") = "127.0.0.1"
         Global.CYVELIA.My.MySettings.Default("ServidorERP") = "127.0.0.1"
     End Sub

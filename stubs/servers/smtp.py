@@ -29,8 +29,7 @@ tls.load_cert_chain(cert, key)
 tls.minimum_version = ssl.TLSVersion.MINIMUM_SUPPORTED
 tls.set_ciphers("DEFAULT:@SECLEVEL=0")
 os.makedirs(folder, exist_ok=True)
-# frmAtualizaClientes sends with EnableSsl = False, so AUTH is offered without TLS too.
-Controller(KeepAsFile(), hostname="127.0.0.1", port=port, tls_context=tls,
-           authenticator=lambda *args: AuthResult(success=True),
-           auth_require_tls=False).start()
+# As the real servers do, no mail is taken before STARTTLS.
+Controller(KeepAsFile(), hostname="127.0.0.1", port=port, tls_context=tls, require_starttls=True,
+           authenticator=lambda *args: AuthResult(success=True)).start()
 threading.Event().wait()

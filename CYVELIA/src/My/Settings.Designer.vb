@@ -56,6 +56,46 @@ Namespace My
                 Return CType(Me("ServidorERP"),String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public ReadOnly Property UsuarioFTP() As String
+            Get
+                Return CType(Me("UsuarioFTP"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public ReadOnly Property SenhaFTP() As String
+            Get
+                Return CType(Me("SenhaFTP"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public ReadOnly Property SenhaEmailRemetente() As String
+            Get
+                Return CType(Me("SenhaEmailRemetente"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public ReadOnly Property SenhaEmailVerbas() As String
+            Get
+                Return CType(Me("SenhaEmailVerbas"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public ReadOnly Property SenhaEmailNotificacoes() As String
+            Get
+                Return CType(Me("SenhaEmailNotificacoes"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
