@@ -13,7 +13,7 @@ Public Class ConexaoB
 
         Try
 
-            Dim myRequest As HttpWebRequest = DirectCast(WebRequest.Create("http://www.servidor-verbas.example/verbas/query.php"), HttpWebRequest)
+            Dim myRequest As HttpWebRequest = DirectCast(WebRequest.Create("https://www.servidor-verbas.example/verbas/query.php"), HttpWebRequest)
 
             myRequest.Method = "POST"
 
@@ -33,6 +33,10 @@ Public Class ConexaoB
             Dim reader As StreamReader = New StreamReader(stream)
             Dim responseData As String = reader.ReadToEnd()
 
+            stream.Dispose()
+            myResponse.Close()
+            reader.Dispose()
+
         Catch ex As Exception
 
         End Try
@@ -43,7 +47,7 @@ Public Class ConexaoB
 
         Try
 
-            Dim myRequest As HttpWebRequest = DirectCast(WebRequest.Create("http://www.servidor-verbas.example/verbas/query.php"), HttpWebRequest)
+            Dim myRequest As HttpWebRequest = DirectCast(WebRequest.Create("https://www.servidor-verbas.example/verbas/query.php"), HttpWebRequest)
 
             myRequest.Method = "POST"
             Dim data() As Byte = Text.Encoding.UTF8.GetBytes(strSql)
@@ -228,6 +232,9 @@ Public Class ConexaoB
 
             If Not cmdSQLDiretoWeb Is Nothing Then
                 cmdSQLDiretoWeb.Dispose()
+            End If
+            If Not connWeb Is Nothing Then
+                connWeb.Close()
             End If
 
             Return True
