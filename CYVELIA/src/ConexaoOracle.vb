@@ -74,6 +74,8 @@ Public Class ConexaoOracle
             xError.Show(Reflection.Assembly.GetExecutingAssembly.GetName.Name, "ExecutaProcedure", Reflection.MethodBase.GetCurrentMethod.Name, ex.Message.ToString + " - Query : " + strSQL, Erl.ToString, True)
             ln_Number = 11
             Return False
+        Finally
+            If cmdSQL.Connection IsNot Nothing Then cmdSQL.Connection.Close()
         End Try
     End Function
 
@@ -101,6 +103,8 @@ Public Class ConexaoOracle
             xError.Show(Reflection.Assembly.GetExecutingAssembly.GetName.Name, "ExecutaProcedure", Reflection.MethodBase.GetCurrentMethod.Name, ex.Message.ToString + " - Procedure : " + strProcedure, Erl.ToString, True)
             ln_Number = 11
             Return False
+        Finally
+            If Comando.Connection IsNot Nothing Then Comando.Connection.Close()
         End Try
     End Function
         Function LancamentoVerba(ByVal strIDs As String, ByRef lblStatus As Label) As Boolean
@@ -173,7 +177,7 @@ Public Class ConexaoOracle
 
                     Dim PVDTVENC As New OracleParameter("VDTVENC", OracleDbType.Date)
                     PVDTVENC.Direction = ParameterDirection.Input
-                    PVDTVENC.Value = CDate("31/10/2020")
+                    PVDTVENC.Value = #10/31/2020#
                     CmdLancto.Parameters.Add(PVDTVENC)
 
                     Dim PVTIPOPARCEIRO As New OracleParameter("VTIPOPARCEIRO", OracleDbType.Varchar2, 1)
