@@ -124,7 +124,7 @@ Public Class frmSincronizaVendasOracle
                     Application.DoEvents()
                     intEtapa = 31
                     ' This overwrites the stored valorvendareal, rounded to two decimals. It
-                    ' writes 0 when no sales were found, and also when the lookup failed.
+                    ' writes 0 when no sales were found. A failed lookup ends the run in the Catch.
                     strSql = " update   tbl_pedverbas " &
                              " set      valorvendareal = " & Str(FormatNumber(dblVerbas, 2, False, False, False)) & " " &
                              " where    id = " & row("id")
@@ -169,7 +169,7 @@ Public Class frmSincronizaVendasOracle
     ''' Sums quantity times price for orders with condvenda 1 that are not cancelled and not bonus;
     ''' a null bonific counts as N. The range runs from 00:00 on dttInicio through 23:59:59 on
     ''' dttFim. It covers all customers sharing the given customer's codcliprinc, for this supplier
-    ''' only. Returns 0 on any error.
+    ''' only. A failed query raises an error.
     ''' </summary>
     Public Function ConsultaValorVendaCliente(lngCodCliente As Long, lngCodForn As Long, dttInicio As Date, dttFim As Date) As Double
         Dim intEtapa As Int32 = 1
@@ -197,7 +197,7 @@ Public Class frmSincronizaVendasOracle
                      " and f.codfornec = " & lngCodForn 'Pegar somente na marca selecionada
 
             intEtapa = 9
-            bdOracle.RetornaDT(strSql, dtbVendaReal)
+            If Not bdOracle.RetornaDT(strSql, dtbVendaReal) Then Throw New Exception("Consulta de vendas do cliente " & lngCodCliente & " falhou")
             intEtapa = 10
             dblValVenda = 0
             intEtapa = 11
@@ -221,7 +221,7 @@ Public Class frmSincronizaVendasOracle
             ConsultaValorVendaCliente = dblValVenda
         Catch ex As Exception
             intEtapa = 21
-            ConsultaValorVendaCliente = 0
+            Throw
         End Try
     End Function
 
