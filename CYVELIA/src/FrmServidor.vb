@@ -301,7 +301,7 @@ Public Class FrmServidor
 
     Private Sub bkwClientes_DoWork(sender As Object, e As ComponentModel.DoWorkEventArgs) Handles bkwClientes.DoWork
 1:      Try
-2:          AtualizaInformacoes()
+2:          Invoke(New MethodInvoker(AddressOf AtualizaInformacoes))
 4:      Catch ex As Exception
 5:          xError.Show(Reflection.Assembly.GetExecutingAssembly.GetName.Name, Me.Name, System.Reflection.MethodBase.GetCurrentMethod().Name, ex.Message.ToString, Erl().ToString, False)
 6:      End Try
@@ -317,7 +317,7 @@ Public Class FrmServidor
 
     Private Sub bkwVerbas_DoWork(sender As Object, e As ComponentModel.DoWorkEventArgs) Handles bkwVerbas.DoWork
 1:      Try
-3:          AtualizaVerbas()
+3:          Invoke(New MethodInvoker(AddressOf AtualizaVerbas))
 4:      Catch ex As Exception
 5:          xError.Show(Reflection.Assembly.GetExecutingAssembly.GetName.Name, Me.Name, System.Reflection.MethodBase.GetCurrentMethod().Name, ex.Message.ToString, Erl().ToString, False)
 6:      End Try
