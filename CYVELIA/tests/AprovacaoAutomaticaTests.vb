@@ -195,7 +195,7 @@ Public Class AprovacaoAutomaticaTests
         Dim pdf = IO.Path.Combine(IO.Path.GetTempPath(), "aprovacao-automatica-teste.pdf")
         IO.File.Delete(pdf)
         Ui.Run(Sub()
-                   Dim msgs = Ui.Responder()
+                   Dim msgs = Ui.Responder(xMsgBox.enRetorno.Botao2)
                    Dim f = Abrir("financeiro@empresaa.example", "senha7")
                    f.lstVerbas.SelectedIndex = Enumerable.Range(0, f.lstVerbas.ListCount).First(Function(i) f.lstVerbas.Columns(0).CellValue(i) = 3)
                    Dim tm As New Timer With {.Interval = 100}
@@ -211,8 +211,11 @@ Public Class AprovacaoAutomaticaTests
                    tm.Start()
                    f.btnImprimir.PerformClick()
                    f.lstImprimeVerbas.SelectedItem = "Imprimir de A a Z (Internos)"
-                   Assert.Equal(1, msgs.Count)
-                   Assert.Contains("impressão", msgs(0))
+                   Assert.False(IO.File.Exists(pdf))
+                   f.lstImprimeVerbas.SelectedIndex = -1
+                   f.lstImprimeVerbas.SelectedItem = "Imprimir de A a Z (Internos)"
+                   Assert.Equal(2, msgs.Count)
+                   Assert.Contains("impressão", msgs(1))
                End Sub)
         Assert.StartsWith("%PDF", IO.File.ReadAllText(pdf).Substring(0, 4))
     End Sub
